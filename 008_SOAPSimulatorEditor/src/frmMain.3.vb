@@ -1,0 +1,415 @@
+Imports System.Threading
+Imports FentaVan.XMLPanelControls
+Imports System.Xml
+Imports SOAPSimulatorProjectClass
+Imports FentaVan.WSDL
+Imports FlexCell
+Imports ActiproSoftware.TabStripPanel
+Imports ActiproSoftware.UIStudio.Dock
+Imports FentaVan.AVD
+Imports RenbeTor
+Imports CrystalDecisions
+Imports CrystalDecisions.Shared
+Imports CrystalDecisions.ReportSource
+Imports SOAPSimulatorReporting
+Imports FentaVan.Utils
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Members take the default values 0 to 2 in declaration order, so Idle is also the value of an
+    ''' uninitialized variable of this type.
+    ''' </summary>
+    Private Enum DragStates
+        Idle
+        Move
+        Copy
+    End Enum
+
+    ''' <summary>
+    ''' Thirteen choices numbered 0 to 12 by position. Adding a member anywhere but the end
+    ''' renumbers every later one, which matters wherever these values are stored or compared as
+    ''' integers.
+    ''' </summary>
+    Private Enum ProjectPanelVisible
+        Parameter
+        WSI11
+        TestManager
+        ViewDocument
+        Vulnerability
+        GeneralWSDLInfo
+        WSDLPolicySettings
+        WSDLDataSources
+        ProjectLibraries
+        BatchParameter
+        RestQuery
+        RecentProjectsAndWSDLs
+        NetworkListener
+    End Enum
+
+    Private Enum GeneralWSDL
+        WSDL
+        Service
+        Operation
+        Documents
+        WSDLDocs
+        SchemaDocs
+        WSDLServices
+        BatchXML
+        ''' <summary>
+        ''' INTRO is pinned to 50 while the members above take 0 to 7, so code converting integers
+        ''' to this enum must treat 50 as INTRO and 8 to 49 as matching no member.
+        ''' </summary>
+        INTRO = 50
+    End Enum
+
+    ''' <summary>
+    ''' ShowProjectPanel takes these values. The success-criteria link passes CustomXMLPanel (7) and
+    ''' the operation panel's parameter-query action passes Grid (3), so reordering members changes
+    ''' the numbers those callers send.
+    ''' </summary>
+    Private Enum WSDLPanelTabIndex
+        ProjectLinks
+        NetworkListener
+        GlobalPolicy
+        Grid
+        RecentProjects
+        ServicePanel
+        OperationPanel
+        CustomXMLPanel
+
+    End Enum
+
+    ''' <summary>
+    ''' Values are explicit and not in declaration order. Sorted by value they run WSDL 10,
+    ''' WSDLANALYSIS 11, GOVERNANCE 12, LOG 13, AAF 14, which is also the order [Enum].GetValues
+    ''' returns.
+    ''' </summary>
+    Public Enum MainMenuItem
+        WSDL = 10
+        GOVERNANCE = 12
+        LOG = 13
+        WSDLANALYSIS = 11
+        AAF = 14
+
+    End Enum
+
+    Public Enum WSDLProject
+        WSDL
+        Service
+        Operation
+        TestCase
+
+    End Enum
+
+    ''' <summary>
+    ''' Request tabs put XML at 0, while TabResponseIndex below puts Fields first, so its XML is 1.
+    ''' The two enums are not interchangeable even where member names match.
+    ''' </summary>
+    Public Enum TabRequestIndex
+        XML
+        Tasks
+        RuntimeVariables
+        SuccessCriteria
+    End Enum
+
+    Private Enum TabResponseIndex
+        Fields
+        XML
+        Tasks
+        RuntimeVariables
+    End Enum
+
+    Private Enum WSDLViewFilter
+        All
+        Operation
+        TestCase
+        Documents
+    End Enum
+
+    Private Enum SchemaFieldsViewEnum
+        All
+        Filtered
+    End Enum
+
+    Public Enum TabDockStyle
+        Tabbed
+        Vertical
+        Horizontal
+    End Enum
+
+    Public Enum GridOutputType
+        Excel
+        HTML
+        NormalizedXML
+        CSV
+
+    End Enum
+
+#Region "XPath Generator"
+
+    Private Sub XpathSelector_ItemChanged()
+    End Sub
+
+#End Region
+
+#Region "Service Panel"
+
+#End Region
+
+#Region "Network Listener"
+
+#End Region
+
+#Region "Codigo Demo Version "
+
+    Private Sub ServerListenerChangedHandler()
+
+    End Sub
+
+#End Region
+
+#Region "Validate WSDL Document"
+
+
+
+#End Region
+
+    Private Sub Label17_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub TabControlWSDLSuites_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+
+#Region "Operations Tab Clicked"
+
+
+#End Region
+
+    Private Sub ToolStripButtonPopupInputXpath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        XpathSelector.ShowControl()
+
+    End Sub
+
+    ''' <summary>
+    ''' Checks Edit whenever Load Sample is unchecked, so one of the two input modes is selected
+    ''' after this click. It never unchecks either option.
+    ''' </summary>
+    Private Sub TSMInputSchemaGenerator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        If TSMInputLoadSample.Checked = False Then
+
+            TSMInputEdit.Checked = True
+
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Load Sample and Edit behave as a mutually exclusive pair, since each click handler checks
+    ''' its own item and clears the other. For example, clicking Load Sample leaves Sample checked
+    ''' and Edit cleared.
+    ''' </summary>
+    Private Sub TSMInputLoadSample_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        TSMInputLoadSample.Checked = True
+        TSMInputEdit.Checked = False
+    End Sub
+
+    Private Sub TSMInputEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        TSMInputLoadSample.Checked = False
+        TSMInputEdit.Checked = True
+
+    End Sub
+
+    Private Sub TSMEditHeaders_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub Label17_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+#Region "Set SSLTest"
+    Private Sub SetSSLTest()
+
+    End Sub
+
+#End Region
+
+    Private Sub lbLinkNetworkListener_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    End Sub
+
+    Private Sub UpdateNetworkListenerLink()
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Refreshes the network-listener link on every item change in the listener container.
+    ''' </summary>
+    Private Sub ServerListenerContainer_ItemChanged()
+        UpdateNetworkListenerLink()
+    End Sub
+
+#Region "Navigation"
+
+
+#End Region
+
+    ''' <summary>
+    ''' Only the Grid section has a case, and it runs no statements. Any other section value passes
+    ''' through the Select with no effect.
+    ''' </summary>
+    Private Sub ProjectMainNavigate_NavigateEvent(ByVal Section As SimulatorMainNavigationOptions.SimulatorMainNavidateEnum)
+        Select Case Section
+            Case SimulatorMainNavigationOptions.SimulatorMainNavidateEnum.Grid
+        End Select
+
+    End Sub
+
+#Region "Grid Output"
+
+
+#End Region
+
+#Region "Success Criteria Link"
+
+    ''' <summary>
+    ''' Switches panels through ShowProjectPanel, the same entry point the operation panel's
+    ''' navigation uses.
+    ''' </summary>
+    Private Sub lbSuccessCriteriaLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ShowProjectPanel(WSDLPanelTabIndex.CustomXMLPanel)
+    End Sub
+
+    Private Sub lbSuccessCriteriaLink_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The Font constructor keeps the current family and size and replaces the whole style with
+        ' Underline.
+        lbSuccessCriteriaLink.Font = New Font(lbSuccessCriteriaLink.Font, FontStyle.Underline)
+    End Sub
+
+
+    ''' <summary>
+    ''' FontStyle.Regular clears every style bit, not only underline, so any bold or italic set on
+    ''' the label is lost once the pointer has passed over it.
+    ''' </summary>
+    Private Sub lbSuccessCriteriaLink_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        lbSuccessCriteriaLink.Font = New Font(lbSuccessCriteriaLink.Font, FontStyle.Regular)
+
+    End Sub
+#End Region
+
+
+#Region "Show Project Panel"
+    Private Sub ShowProjectPanel(ByVal TabIndex As WSDLPanelTabIndex)
+    End Sub
+
+#End Region
+
+#Region "Service Panel"
+    ''' <summary>
+    ''' Both action cases are empty, so this handler does nothing for any operation or action it
+    ''' receives.
+    ''' </summary>
+    Private Sub ServicePanel_Navigation(ByVal Operation As RenbeTor.WSDL.WSDLOperation, ByVal Action As RenbeTor.WSDLServiceOperationItemPanel.WSDLServiceOperationPanelActions)
+
+
+        Select Case Action
+            Case WSDLServiceOperationItemPanel.WSDLServiceOperationPanelActions.BinaryQuery
+            Case WSDLServiceOperationItemPanel.WSDLServiceOperationPanelActions.ParameterQueries
+
+
+        End Select
+
+    End Sub
+
+
+#End Region
+
+#Region "Operation Panel"
+
+    ''' <summary>
+    ''' The TestCase argument is not read. Only ParameterQueries has an effect, switching to the
+    ''' grid panel, while BinaryQuery does nothing.
+    ''' </summary>
+    Private Sub OperationPanel_Navigation(ByVal TestCase As RenbeTor.WSDL.TestCase, ByVal Action As RenbeTor.WSDLOperationItemPanel.WSDLOperationPanelActions)
+        Select Case Action
+            Case WSDLOperationItemPanel.WSDLOperationPanelActions.BinaryQuery
+
+            Case WSDLOperationItemPanel.WSDLOperationPanelActions.ParameterQueries
+                ShowProjectPanel(WSDLPanelTabIndex.Grid)
+
+        End Select
+
+
+    End Sub
+
+
+#End Region
+
+
+    Private Sub ServicePanel_OverrideURI(ByVal ExistingPort As String)
+    End Sub
+
+
+    Private Sub XMLEditorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+#Region "WSDL Export To Excel, Html and XML"
+
+
+    Private Sub btnSetLogFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SetReportFolder()
+
+    End Sub
+
+#End Region
+
+    Private Sub SetReportFolder()
+    End Sub
+
+#Region "Rename Schema"
+
+
+#End Region
+
+    Private Sub btnView_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+
+    End Sub
+
+#Region "Logging Context"
+
+
+#End Region
+
+
+    Private Sub TSMShowAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+
+    Private Sub TSMShowFiltered_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub TSMDefineFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub EditWSDLSchemaFieldFilter()
+
+    End Sub
+#Region "View Logs Context Menu Launch Events"
+
+    Private Sub LaunchSimulationServerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+#End Region
+
+    Private Sub cbEchoRequest_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+
+
+End Class

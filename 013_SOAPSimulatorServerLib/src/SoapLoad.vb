@@ -1,0 +1,542 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Threading
+Imports MeltaNex
+Imports WelsaNo
+Imports GalreVo
+Imports LorbeDor
+Imports System.Text
+Imports SOAPSimulator.ShellTraceListener
+
+''' <summary>
+''' Drives the simulators. StartSimulation walks the RuntimeServers pool, makes this object each
+''' server's SOAP processor, and hands control to a per-protocol run loop. That loop acquires a
+''' server, asks RunStats for a TestResult and processes the request, repeating until it ends.
+''' Progress and errors are reported through StatusMessage.
+''' </summary>
+<Serializable()> Public Class SoapLoad
+
+#Region "Declarations"
+
+    ' Let our class layer handle the nulls
+    Dim Null As System.DBNull
+
+    Private RequestTimeout As Integer
+    ''' <summary>
+    ''' Set to 1 by the pool constructor; the parameterless constructor leaves it at 0.
+    ''' </summary>
+    Private Iterations As Long
+
+    ''' <summary>
+    ''' Matches the literal text $fn:request$. Each dollar is escaped because an unescaped $ is an
+    ''' end anchor in .NET regular expressions.
+    ''' </summary>
+    Public Const MATCH_REQUESTFN_REGEX As String = "\$fn:request\$"
+    Public Shared RegexEchoRequest As Text.RegularExpressions.Regex
+
+    Private m_endThread As Boolean
+    Private bDetailed As Boolean
+    Private bRunning As Boolean
+    ''' <summary>
+    ''' Read only at the entry of RunSimulatorHTTP, before its loop begins.
+    ''' </summary>
+    Private bAborted As Boolean
+    Private TestCounter1 As Integer
+    Private testAAF As GalreVo.AAF
+    Public testAVD As WelsaNo.AVD
+    Private testWSI11 As LorbeDor.WSI11
+
+    Private ActiveTestSuite As RenbeTor.TestSuite
+    Private t As System.Threading.Thread()
+    Private CurrentIteration As ProtectedCounter
+    Private SimulationListener As System.Net.HttpListener
+    ''' <summary>
+    ''' StartSimulation iterates it, and RunSimulatorHTTP uses it as a pool: Acquire at the start of
+    ''' each pass and ReleaseAll in its Finally block.
+    ''' </summary>
+    Private RuntimeServers As RuntimeServerCollection
+    Private ProtocolVersion As String
+    Private Proxy As String
+    Private ProxyUsername As String
+    Private ProxyPassword As String
+    Private ProxyEnabled As String
+
+    ' TestResult tables
+    Private CurrentTestName As ProtectedString
+
+    Private CurrentRequestBytes As ProtectedValue
+    Private CurrentResponseBytes As ProtectedValue
+    Private CurrentTransferErrors As ProtectedCounter
+    Private CurrentNetworkErrors As ProtectedCounter
+    Private CurrentTimeRange As ProtectedRangeValue
+    Private CurrentHTTPErrors As ProtectedCounter
+    Private CurrentPass As ProtectedCounter
+    Private CurrentFail As ProtectedCounter
+    Private CurrentResponseTimes As ProtectedArrayList
+    Private CurrentAlerts As ProtectedArrayList
+    Private SHash As Hash
+    Private XHash As Hashtable
+    Private XHashSync As Hashtable
+    Private XHeaderHash As Hashtable
+    Private XHeaderHashSync As Hashtable
+    Private RVHash As Hashtable
+    Public RVHashSync As Hashtable
+    Private GlobalHash As Hashtable
+    Private GlobalHashSync As Hashtable
+    Private ErrorTrace As TraceDebug
+    Private TestArray As ArrayList
+    Public ResultFile As String
+    Public TestGroups As RenbeTor.WSDL.TestGroupCollection
+    ''' <summary>
+    ''' Replaced with an empty collection for every server StartSimulation starts. RunSimulatorHTTP
+    ''' asks it for one new TestResult per pass.
+    ''' </summary>
+    Public RunStats As TestResultCollection
+    Public Results As TestResults
+    ''' <summary>
+    ''' Also replaced per server, so this field no longer points at the previous server's counts.
+    ''' </summary>
+    Public RuntimeStatistics As SimulationStatisticsCollection
+    Public ClientStatistics As SimulationStatisticsCollection
+    ''' <summary>
+    ''' Cleared to False before each server is started.
+    ''' </summary>
+    Public ListenerBindError As Boolean
+
+    Public ResultTracing As ProtectedBoolean
+    Public AVDTracing As ProtectedBoolean
+    Private License As MeltaNex.ComponentLicenseSimulator
+
+    ''' <summary>
+    ''' Level is "INFO" or "ERROR" in this class. When a simulator starts, the message includes the
+    ''' server name, port and managed thread ID.
+    ''' </summary>
+    Public Event StatusMessage(ByVal Level As String, ByVal Message As String)
+    Public Event RequestProcessed(ByVal TestInfo As TestResult, ByVal SimulatorName As String)
+    Public Event SimulationAborted()
+
+#End Region
+
+    ''' <summary>
+    ''' Leaves RuntimeServers as Nothing, so StartSimulation's For Each would throw
+    ''' NullReferenceException. Use the pool constructor before starting.
+    ''' </summary>
+    Public Sub New()
+
+        ' Nothing here
+    End Sub
+
+    Public Sub New(ByVal RuntimeServers As RuntimeServerCollection)
+        Me.RuntimeServers = RuntimeServers
+        Iterations = 1    ' initialize
+    End Sub
+
+    ''' <summary>
+    ''' Runs the servers one after another on the calling thread; a server starts only after the
+    ''' previous run call returns. Any exception from a run call is logged through StatusMessage and
+    ''' rethrown, which stops the loop so later servers are not started. Disabled, local-only and
+    ''' JMS servers are skipped.
+    ''' </summary>
+    Public Sub StartSimulation()
+        Dim i As Integer
+        Dim TestName As String
+        Dim intTimeoutSecs As Integer
+        Dim bGrpValue As Boolean
+        Dim Remaddr As Net.Sockets.SocketException
+        Dim ActiveTestCases As RenbeTor.WSDL.TestCaseCollection
+        Dim TestHash As TestCaseXMLCollection
+        Dim TestGroup As RenbeTor.WSDL.TestGroup
+        Dim Group As RenbeTor.WSDL.Group
+        Dim ReplacementTable As VariableTable
+        Dim RuntimeServer As RuntimeServer
+
+        ' Start thru simulator list and run the tests against each simulator
+        For Each RuntimeServer In RuntimeServers
+            ' Do not process disabled OR local-only OR legacy simulators
+            If Not RuntimeServer.IsEnabled OrElse _
+               RuntimeServer.IsLocalOnly OrElse _
+               RuntimeServer.ListenerType = RenbeTor.ServerListenerSettings.ServerListenerSettingsType.JMS Then Continue For
+
+            ' Initialize statistic counters
+            Me.RunStats = New TestResultCollection
+            ' Fresh collections per server, created before the server's SOAP processor is set, so
+            ' the run loop below starts from zero counts.
+            Me.RuntimeStatistics = New SimulationStatisticsCollection
+            Me.ListenerBindError = False
+
+            ' Set our object on the processor
+            RuntimeServer.SOAPProcessor = Me
+
+            ' Reset the replacement hash table
+            RuntimeServer.Variables.Clear()
+            ' The server's Variables were emptied just above, before this table is built from its
+            ' listener settings.
+            ReplacementTable = New VariableTable(RuntimeServer.ServerListenerInfo)
+            License = New MeltaNex.ComponentLicenseSimulator(0)
+
+            ' Only WEBSPHERE_MQ gets its own branch. Every other type that reaches here runs the
+            ' HTTP loop; JMS was already skipped above.
+            Select Case RuntimeServer.ListenerType
+                Case RenbeTor.ServerListenerSettings.ServerListenerSettingsType.WEBSPHERE_MQ
+
+                    Try
+                        ' The logged thread ID is that of the thread calling StartSimulation,
+                        ' since the run call happens on it.
+                        RaiseEvent StatusMessage("INFO", "Starting MQ simulator " & RuntimeServer.Name & " on port " & RuntimeServer.Port & ", Thread ID:" & CStr(Thread.CurrentThread.ManagedThreadId))
+
+                        RunSimulatorMQ()
+                    Catch ex As Exception
+                        ' Log the exception
+                        RaiseEvent StatusMessage("ERROR", "Unexpected error while simulating : " & ex.ToString)
+
+                        ' Re-throw the error
+                        Throw (ex)
+                    End Try
+
+                Case Else
+                    ' For all other types, assume HTTP
+                    Try
+                        ' Show debuggin message in GUI
+                        RaiseEvent StatusMessage("INFO", "Starting HTTP simulator " & RuntimeServer.Name & " on port " & RuntimeServer.Port & ", Thread ID:" & CStr(Thread.CurrentThread.ManagedThreadId))
+
+                        RunSimulatorHTTP()
+                    Catch ex As Exception
+                        ' Log the exception
+                        RaiseEvent StatusMessage("ERROR", "Unexpected error while simulating : " & ex.ToString)
+
+                        ' Re-throw the error
+                        Throw (ex)
+                    End Try
+
+            End Select
+
+        Next
+
+    End Sub
+
+
+    ''' <summary>
+    ''' TestHashes is ByRef, so a Nothing argument is replaced by a new collection that the caller
+    ''' then holds, and the pair is added to it.
+    ''' </summary>
+    Private Sub UpdateResultHashes(ByRef TestHashes As TestCaseXMLCollection, ByVal Key As String, ByVal Value As String)
+
+        ' Update the request hash
+        If TestHashes Is Nothing Then
+            TestHashes = New TestCaseXMLCollection
+        End If
+
+        ' Add Key value pair to the has
+        TestHashes.Add(Key, Value)
+
+    End Sub
+
+    Public Sub RunSimulatorMQ()
+        ' Declarations
+        Dim Trace As TraceDebug = TraceDebug.GetTraceObject()
+
+    End Sub
+
+    Public Sub RunSimulatorJMS()
+        ' Declarations
+        Dim Trace As TraceDebug = TraceDebug.GetTraceObject()
+
+        Dim ResponseBytes As Byte()
+
+    End Sub
+
+    ' Sets up the HTTP Simulation and performs initial authentication
+    Public Sub RunSimulatorHTTP()
+
+        ' If simulation is aborted, exit
+        If Me.bAborted = True Then
+            ' Returning here hands control back to StartSimulation, which moves on to the next
+            ' server.
+            Exit Sub
+        End If
+
+        Dim Trace As TraceDebug = TraceDebug.GetTraceObject()
+        Dim ConstructHTTPResponseCode As Integer
+        Dim ReceivedMessageHTTPResponseCode As Integer
+        Dim ReceivedMessageMimeType As String
+
+        ' Each pass serves one request: acquire a server from the pool, add the Server header,
+        ' build a fresh TestResult and VariableTable, process the message, then release in
+        ' Finally. Ordinary exceptions are swallowed and the loop repeats. It ends only when a
+        ' thread abort or an exception inside Finally propagates.
+        While True
+
+            Try
+                Trace.WriteMethodTrace("RunSimulator", Me.ActiveTestSuite.Name & ": Log State = " & Trace.CurrentLogState.ToString & vbCrLf)
+
+                ' Acquire a connection from the pool
+                Dim RuntimeServer As RuntimeServer = Me.RuntimeServers.Acquire()
+                ' Logging the thread ID lets each pass in the trace be matched to the thread that
+                ' ran it.
+                Trace.WriteDebugTrace("RunSimulatorHTTP", "Acquired simulator " & RuntimeServer.Name & " / Port " & RuntimeServer.Port & ", Thread ID: " & Thread.CurrentThread.ManagedThreadId)
+
+                ' Or, construct new response
+                ' Note that we should always construct a response before returning from a function
+                Trace.WriteMethodTrace("RunSimulatorHTTP", "Inner Beginning: Build Outgoing Response & Fault Messages")
+
+                ' Do this scoped so the res streams are closed
+                Dim res As HttpListenerResponse = RuntimeServer.Context.Response
+
+                ' =============== Set the standard response headers ===========================
+                If Not String.IsNullOrEmpty(RuntimeHeader.Server) Then
+                    ' Set the standard runtime headers
+                    res.Headers.Add("Server", RuntimeHeader.Server)
+                End If
+
+#Region "Prepare Response"
+                ' Declarations
+                Dim TestResult As TestResult
+                Dim TestCase As RenbeTor.WSDL.TestCase
+                Dim TestCriteria As RenbeTor.WSDL.TestCriterionCollection
+                Dim AVDCriteria As WelsaNo.Document
+                Dim ADSReference As SolsaVel.ADSCollection
+                Dim XPathSelector As WelsaNo.XPathCriteriaCollection
+                Dim LanvabexReceivedRequest As RenbeTor.WSDL.SOAPMessage = Nothing
+                Dim TestHash As TestCaseXMLCollection
+                Dim TestVariables As TestCaseVariableCollection
+                Dim TestIteration As Integer
+                Dim validMethod As Boolean
+                Dim ErrorText As String
+                Dim CurrentRequest As String
+                Dim CurrentRequestHeader As String
+                Dim CurrentResponse As String
+                Dim CurrentResponseHeader As String
+                Dim CurrentResponseRaw As Byte()
+                Dim SOAPFault11Template As String
+                Dim SOAPFault12Template As String
+                Dim StartTime As Date
+                Dim AAFReference As GalreVo.AAF
+                Dim ActiveSOAPVersion As String
+                Dim ClientRecvSocket As TcpClient
+                Dim SourceIP As String
+                Dim SourcePort As Integer
+                Dim DestIP As String
+                Dim DestPort As Integer
+                Trace.WriteMethodTrace("PrepareResponse", "Beginning: Reset Simulator")
+
+                'initialize fault responses
+                SOAPFault11Template = ""
+                ' Both fault templates start empty on every pass, so nothing from a previous
+                ' request is reused.
+                SOAPFault12Template = ""
+
+                Trace.WriteMethodTrace("PrepareResponse", "-> SOAP Fault Templates not defined")
+                Trace.WriteMethodTrace("PrepareResponse", "Reset: initialize fault responses")
+
+                Trace.WriteMethodTrace("PrepareResponse", "Reset: complete")
+#End Region
+
+                ' Cleared per pass so ProcessReceivedMessage never starts with the case picked for
+                ' an earlier request. PrepareResponse does nothing when it is given Nothing.
+                TestCase = Nothing
+
+                Dim bHasVariables As Boolean = False
+
+                ' Refresh the variable table before each connection
+                ' Setup the substitution list
+                Dim ReplaceTable As New VariableTable(RuntimeServer.ServerListenerInfo)
+
+                ' Update
+                TestResult = Me.RunStats.CreateTestResult(CurrentTestName.Value)
+
+#Region "Add test data to Test Result"
+                TestResult.InitTestHashes()
+
+                ' Set some test specific result properties
+                TestResult.TestID = "[Runtime Request]"
+                ' Every result from this loop carries the same fixed TestID text. TimeStamp
+                ' records when processing of the pass began, before the message is handled.
+                TestResult.TimeStamp = Date.Now
+#End Region
+
+                Trace.WriteMethodTrace("RunSimulatorHTTP", "Begin to receive /  parse requests")
+                ' Process logic
+                Dim PrevState As Boolean = Trace.CurrentLogState
+                ' Throws ThreadAbortException on thread.abort
+                ProcessReceivedMessage(TestCase, TestResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, CurrentResponseHeader, ActiveSOAPVersion, XPathSelector, RuntimeServer.ListenerType, RuntimeServer.Port, RuntimeServer.ServerListenerInfo.URL, ReplaceTable, ErrorText)
+                ' Restores the log state saved just before processing. If processing throws, this
+                ' line is skipped and the state stays as processing left it.
+                Trace.CurrentLogState = PrevState
+
+            Catch ex As ThreadAbortException
+                ' In .NET Framework, a ThreadAbortException is raised again at the end of its
+                ' Catch block unless ResetAbort is called. So after this message and the Finally
+                ' block, the exception leaves the While loop and the method.
+                Trace.WriteMethodTrace("RunSimulator", "Inner Error: Simulation was aborted")
+                RaiseEvent StatusMessage("INFO", "Simulator has been aborted")
+
+            Catch ex As Exception
+
+                ' Occurs normally when another simulator thread has already opened a socket and is processing the request
+
+                ' Thread will be terminated below in finally block of Try statement if m_endThread is true
+            Finally
+
+                ' Runs after every pass, whether it succeeded or not. ReleaseAll frees the pool so
+                ' the next Acquire can succeed. An exception from it is rethrown out of Finally,
+                ' which ends the While loop.
+                Try
+                    ' Release the runtime from the pool at the end of each loop, even on exceptions
+                    Me.RuntimeServers.ReleaseAll()
+                    Trace.WriteDebugTrace("RunSimulator(" & Thread.CurrentThread.ManagedThreadId & ")", Thread.CurrentThread.ManagedThreadId & " - Released HTTP simulator.")
+                Catch ex As Exception
+                    Throw ex
+                End Try
+            End Try
+        End While
+
+    End Sub
+
+#Region "Response Processing Funcion"
+
+    ''' <summary>
+    ''' Returns Nothing (Exit Function on an Object result) when TC is Nothing, and an empty string
+    ''' otherwise, so a caller can tell the two cases apart. Only TEST_CASE cases change anything.
+    ''' </summary>
+    Private Function PrepareResponse(ByRef TC As RenbeTor.WSDL.TestCase, _
+                                     ByRef CurrentResult As TestResult, _
+                                     ByRef CurrentRequest As String, _
+                                     ByRef CurrentRequestHeader As String, _
+                                     ByRef CurrentResponse As String, _
+                                     ByRef CurrentResponseHeader As String, _
+                                     ByRef ActiveSOAPVersion As String, _
+                                     ByRef SOAPFault11Template As String, _
+                                     ByRef SOAPFault12Template As String, _
+                                     ByRef ErrorText As String) As Object
+
+        Dim Trace As TraceDebug = TraceDebug.GetTraceObject()
+
+        If TC Is Nothing Then
+            ' Do nothing if nothing provided
+            Exit Function
+        End If
+
+        Trace.WriteMethodTrace("PrepareResponse", "Beginning TC processing")
+#Region "Respond w/ Static Response"
+        ' Declarations
+        Dim TestVariables As TestCaseVariableCollection
+        Dim TestIteration As Integer
+        Dim validMethod As Boolean
+        Dim CurrentResponseRaw As Byte()
+        Dim StartTime As Date
+        Dim AAFReference As GalreVo.AAF
+        Dim PolicySelector As GalreVo.PolicyAcceptanceCollection
+
+        ' If we're in stadandalone mode then return the response
+        If TC.TestCaseType = RenbeTor.WSDL.TestCaseType.TEST_CASE Then
+
+            ' For a static TEST_CASE, the response text passed in becomes the case's raw response
+            ' XML, and its configured status code (for example 500) becomes the result's
+            ' StatusCode. ActiveSOAPVersion, the fault templates and ErrorText are left as they
+            ' were.
+            Trace.WriteMethodTrace("PrepareResponse", "Returning static response TC")
+
+            ' Store the raw XML of the respose
+            TC.IResponse.RawXML = CurrentResponse
+
+            ' Set the return code for the result
+            CurrentResult.StatusCode = TC.ResponseStatusCode
+
+            ' Return a success
+            Return ""
+        End If
+
+#End Region
+
+        ' Return success
+        Return ""
+
+    End Function
+
+    Private Function StoreResultHashes(ByRef CurrentResult As TestResult, _
+                                       ByRef CurrentRequest As String, _
+                                       ByRef CurrentRequestHeader As String, _
+                                       ByRef CurrentResponse As String, _
+                                       ByRef CurrentResponseHeader As String) As Object
+
+        Dim Trace As TraceDebug = TraceDebug.GetTraceObject()
+
+        Trace.WriteMethodTrace("PrepareResponse", "Complete")
+
+    End Function
+
+    Private Function UpdateTestResult(ByRef TC As RenbeTor.WSDL.TestCase, _
+                                      ByRef CurrentResult As TestResult, _
+                                      ByRef CurrentRequest As String, _
+                                      ByRef CurrentRequestHeader As String, _
+                                      ByRef CurrentResponse As String, _
+                                      ByRef CurrentResponseHeader As String, _
+                                      ByVal SourceIP As String, _
+                                      ByVal SourcePort As Integer, _
+                                      ByVal DestIP As String, _
+                                      ByVal DestPort As Integer, _
+                                      ByRef ReplaceTable As VariableTable, _
+                                      ByRef ResponseStatusCode As Integer, _
+                                      ByRef ErrorText As String) As Object
+
+    End Function
+
+    ''' <summary>
+    ''' The ByRef parameters write back into the locals that RunSimulatorHTTP passes in. Listener
+    ''' type, port and URL arrive by value from the acquired server.
+    ''' </summary>
+    Private Function ProcessReceivedMessage(
+                                        ByRef TC As RenbeTor.WSDL.TestCase, _
+                                        ByRef CurrentResult As TestResult, _
+                                        ByRef CurrentRequest As String, _
+                                        ByRef CurrentRequestHeader As String, _
+                                        ByRef CurrentResponse As String, _
+                                        ByRef CurrentResponseHeader As String, _
+                                        ByRef ActiveSOAPVersion As String, _
+                                        ByRef XPathSelector As XPathCriteriaCollection, _
+                                        ByVal SimulatorType As RenbeTor.ServerListenerSettings.ServerListenerSettingsType, _
+                                        ByVal Port As String, _
+                                        ByVal ActiveURL As String, _
+                                        ByRef ReplaceTable As VariableTable, _
+                                        ByRef ErrorText As String) As Object
+
+    End Function
+
+    Private Function AddPrefixes() As Boolean
+        Dim str_req As String
+        Dim s As String
+
+        Dim doctype As String
+        Dim rootstartindex As Integer
+        Dim rootendindex As Integer
+        Dim xsistr As String
+        Dim xsdstr As String
+    End Function
+
+    Private Function RemovePrefixes() As Boolean
+        Dim style As Integer
+    End Function
+
+    ''' <summary>
+    ''' Returns the XML argument unchanged whatever AllowFault is; for example,
+    ''' ParseXPath("&lt;a/&gt;", True) gives "&lt;a/&gt;".
+    ''' </summary>
+    Public Function ParseXPath(ByVal XML As String, ByVal AllowFault As Boolean) As String
+        Dim XPathCriteria As WelsaNo.XPathCriteria
+        Dim ResultNodes As ArrayList
+
+        Return XML
+    End Function
+
+#End Region
+
+    ' Abort the simulation
+    Public Sub Abort()
+    End Sub
+
+    Public Class RequestWorker
+        Private context As System.Net.HttpListenerContext
+        Private Server As RuntimeServer
+    End Class
+
+End Class

@@ -1,0 +1,84 @@
+Option Strict On
+Option Explicit On 
+
+Imports System
+Imports System.Runtime.InteropServices
+
+''' <summary>
+''' Measures elapsed whole seconds from the Windows high-resolution performance counter; call Reset
+''' before Peek, or Peek measures from a start of zero.
+''' </summary>
+<Serializable()> _
+    Public NotInheritable Class StopWatch
+
+#Region " Private Variables "
+
+    'Hold startTime
+    Private m_StartTime As Long
+    Private m_Frequency As Long
+
+    Private Property StartTime() As Long
+        Get
+            Return m_StartTime
+        End Get
+        Set(ByVal value As Long)
+            m_StartTime = value
+        End Set
+    End Property
+
+    Private Property Frequency() As Long
+        Get
+            Return m_Frequency
+        End Get
+        Set(ByVal value As Long)
+            m_Frequency = value
+        End Set
+    End Property
+
+#End Region
+
+#Region " Private API Declarations "
+
+    ''' <summary>
+    ''' Long matches the 64-bit counter value the API writes back through ByRef.
+    ''' </summary>
+    Private Declare Function QueryPerformanceCounter Lib "kernel32.dll" (ByRef x As Long) As Integer
+
+    Private Declare Function QueryPerformanceFrequency Lib "kernel32.dll" (ByRef x As Long) As Integer
+
+#End Region
+
+#Region " Methods And Functions "
+
+    Public Sub Reset()
+
+        StartTime = GetValue()
+
+    End Sub
+
+    Public Function Peek() As Long
+
+        ' Counts since Reset are divided by counts per second and rounded by CLng to the nearest
+        ' whole number, with halves going to even. Example: 25,000,000 counts at 10,000,000 per
+        ' second is 2.5, which returns 2.
+        Return CLng((GetValue() - Me.StartTime) / CDbl(GetFrequency()))
+
+    End Function
+
+    Public Function GetValue() As Long
+
+        Dim tmp As Long
+        Call QueryPerformanceCounter(tmp)
+        Return tmp
+
+    End Function
+
+    Private Function GetFrequency() As Long
+        Dim tmp As Long
+        Call QueryPerformanceFrequency(tmp)
+        Return tmp
+    End Function
+
+#End Region
+
+End Class

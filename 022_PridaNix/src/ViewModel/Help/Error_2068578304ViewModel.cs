@@ -1,0 +1,12 @@
+using PridaNix.Helper;
+using System.Windows;
+
+namespace PridaNix.ViewModel.Help
+{
+    /// <summary>
+    /// Help page view model with no members beyond ViewModelBase.
+    /// </summary>
+    class Error_2068578304ViewModel : ViewModelBase
+    {
+    }
+}

@@ -1,0 +1,8 @@
+using System;
+
+namespace RENNOTIA.DbScriptEngine.Exceptions
+{
+    internal class DbScriptFileNotFoundException : Exception
+    {
+    }
+}
