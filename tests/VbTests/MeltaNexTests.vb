@@ -1,0 +1,39 @@
+Imports System.Xml
+Imports MeltaNex
+
+Public Class MeltaNexTests
+
+    <Fact>
+    Public Sub WriteDebugLogMessage_DropsLevelsBelowTheConfiguredOne()
+        Dim path As String = IO.Path.GetTempFileName()
+        IO.File.Delete(path)
+        Logging.WriteDebugLogMessage("kept", Logging.LoggingLevelEnum.Info, path)
+        Logging.WriteDebugLogMessage("dropped", Logging.LoggingLevelEnum.Warning, path)
+        Dim text As String = IO.File.ReadAllText(path)
+        Assert.Contains("Info: ", text)
+        Assert.Contains("kept", text)
+        Assert.DoesNotContain("dropped", text)
+    End Sub
+
+    <Fact>
+    Public Sub Transform_AppliesAStylesheetFile()
+        Dim xslPath As String = IO.Path.Combine(IO.Path.GetTempPath(), "meltanex_test.xsl")
+        IO.File.WriteAllText(xslPath, "<xsl:stylesheet version=""1.0"" xmlns:xsl=""http://www.w3.org/1999/XSL/Transform""><xsl:output method=""xml"" omit-xml-declaration=""yes""/><xsl:template match=""/a""><b><xsl:value-of select=""c""/></b></xsl:template></xsl:stylesheet>")
+        Dim xml As String = "<a><c>hello</c></a>"
+        Dim xsl As String = xslPath
+        Dim errorText As String = ""
+        Dim ok As Boolean = TransformDocument.Transform(xml, xsl, New XmlUrlResolver(), New XmlUrlResolver(), errorText)
+        Assert.True(ok, errorText)
+        Assert.Equal("<b>hello</b>", xml)
+    End Sub
+
+    <Fact>
+    Public Sub Transform_ReportsAMissingStylesheet()
+        Dim xml As String = "<a/>"
+        Dim xsl As String = IO.Path.Combine(IO.Path.GetTempPath(), "no_such_stylesheet.xsl")
+        Dim errorText As String = ""
+        Assert.False(TransformDocument.Transform(xml, xsl, New XmlUrlResolver(), New XmlUrlResolver(), errorText))
+        Assert.NotEmpty(errorText)
+    End Sub
+
+End Class
