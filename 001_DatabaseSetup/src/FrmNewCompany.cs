@@ -105,7 +105,7 @@ namespace DatabaseSetup
                     databaseUpdater.AppendText(msg, true);
                 else
                 {
-                    var scriptPath = UpdateInstallerHelper.ExtractScripts();
+                    var scriptPath = Helper.ExtractScripts();
                     databaseUpdater.Update(txtDBName.Text, false, "", scriptPath);
                     msg = Helper.SetDatabaseTitle(txtDBName.Text, txtCompanyName.Text);
                     // Unattended runs never show the done box, and their result goes only to the

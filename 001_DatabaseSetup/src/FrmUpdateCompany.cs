@@ -29,7 +29,7 @@ namespace DatabaseSetup
 
                 databaseUpdater.ClearLog();
                 // Extracted once and shared by every selected database.
-                var scriptDir = UpdateInstallerHelper.ExtractScripts();
+                var scriptDir = Helper.ExtractScripts();
 
                 foreach (SgDatabaseInfo item in clbDatabases.CheckedItems)
                 {

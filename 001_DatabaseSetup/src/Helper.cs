@@ -13,7 +13,7 @@ namespace DatabaseSetup
     {
         public static string ExtractScripts()
         {
-            string path = Path.GetDirectoryName(Assembly.GetExecutingAssembly().GetName().CodeBase).Replace(@"file:\", "");
+            string path = Path.GetDirectoryName(new Uri(Assembly.GetExecutingAssembly().GetName().CodeBase).LocalPath);
             DirectoryInfo dir = new DirectoryInfo(path);
             // Only the first .dat file found beside the executable is extracted. If there is none
             // at all, this throws.

@@ -121,7 +121,7 @@ Public Class MessageProviderMQ
     ''' set only on MQException; any other exception goes to the caller, which in Connect is the
     ''' outer Catch.
     ''' </summary>
-    Public Function OpenPutQueue(ByRef ErrorText As String) As Boolean
+    Public Function OpenPutQueue(ByRef ErrorText As String) As Boolean Implements GarroTro.IMessageProvider.OpenPutQueue
         Dim ok As Boolean = False
         Try
             ' Access the MQPutQueue
@@ -136,7 +136,7 @@ Public Class MessageProviderMQ
     ''' <summary>
     ''' Opens MqGetQueueName with the same option set as the put queue and the same error handling.
     ''' </summary>
-    Public Function OpenGetQueue(ByRef ErrorText As String) As Boolean
+    Public Function OpenGetQueue(ByRef ErrorText As String) As Boolean Implements GarroTro.IMessageProvider.OpenGetQueue
         Dim ok As Boolean = False
         Try
             ' Access the MQGetQueue
@@ -153,7 +153,7 @@ Public Class MessageProviderMQ
     ''' Builds six "Label: value" lines, each ending in CRLF. The send, get and publish methods
     ''' append further lines to this. The MqFactoryType label shows mqTransactionType.
     ''' </summary>
-    Public Function GetHeader() As String
+    Public Function GetHeader() As String Implements GarroTro.IMessageProvider.GetHeader
         GetHeader = "MqChannel: " & Props.mqChannelName & vbCrLf &
             "MqFactoryType: " & Props.mqTransactionType & vbCrLf &
             "mqHost: " & Props.mqHostName & vbCrLf &
@@ -421,7 +421,7 @@ Public Class MessageProviderMQ
     ''' Returns True only if Disconnect completes. Any exception, including one raised when Connect
     ''' never set mqQMgr, is caught and its message is placed in ErrorText.
     ''' </summary>
-    Public Function DisconnectQueueManager(ByRef ErrorText As String) As Boolean
+    Public Function DisconnectQueueManager(ByRef ErrorText As String) As Boolean Implements GarroTro.IMessageProvider.DisconnectQueueManager
         DisconnectQueueManager = False
         Try
             mqQMgr.Disconnect()

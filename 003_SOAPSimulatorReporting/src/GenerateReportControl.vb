@@ -85,7 +85,7 @@ Public Class GenerateReportControl
 
             If LoadTestResults Is Null Then Return
             ' The combo box's visible text is passed as the report name.
-            ReportObject.GenerateReport(M_AVD, cbReport.Text, LoadTestResults, LogFilePath, LogViewMode, IsTrial)
+            ReportObject.GenerateReport(M_AVD, cbReport.Text, LoadTestResults, LogFilePath, LogViewMode, IsTrial, "")
 
         Catch ex As Exception
             MeltaNex.Utils.ShowExceptionDialog(ex)

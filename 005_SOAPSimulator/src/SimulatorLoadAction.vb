@@ -9,7 +9,7 @@ Public Class SimulatorLoadAction
         Try
             ' The path is built from the folder this launcher started in, so the target must sit
             ' beside it; if it is missing, Process.Start throws and the empty Catch swallows it.
-            Dim executable As String = Application.StartupPath & "\SOAPSimulatorServer.exe"
+            Dim executable As String = IO.Path.Combine(Application.StartupPath, "SOAPSimulatorServer.exe")
             Dim argument As String = ""
 
             System.Diagnostics.Process.Start(executable, argument)
@@ -31,7 +31,7 @@ Public Class SimulatorLoadAction
 
         Try
 
-            Dim executable As String = Application.StartupPath & "\SOAPSimulatorEditor.exe"
+            Dim executable As String = IO.Path.Combine(Application.StartupPath, "SOAPSimulatorEditor.exe")
             Dim argument As String = ""
 
             System.Diagnostics.Process.Start(executable, argument)

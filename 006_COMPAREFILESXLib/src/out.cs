@@ -415,7 +415,7 @@ namespace COMPAREFILESXLib
 		/// </summary>
 		public void Dispose()
 		{
-			Finalize();
+			Cleanup();
 			GC.SuppressFinalize(this);
 		}
 	}
@@ -430,7 +430,7 @@ namespace COMPAREFILESXLib
 	[ClassInterface(ClassInterfaceType.None)]
 	[TypeLibType(38)]
 	[Guid("1094B088-D29F-11D4-9BC6-00008636AA81")]
-	public class CompareFilesXClass : _DCompareFilesX, CompareFilesX, _DCompareFilesXEvents_Event
+	public partial class CompareFilesXClass : _DCompareFilesX, CompareFilesX, _DCompareFilesXEvents_Event
 	{
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		[DispId(36)]
@@ -529,7 +529,7 @@ namespace COMPAREFILESXLib
 	[TypeLibType(4112)]
 	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[Guid("1094B086-D29F-11D4-9BC6-00008636AA81")]
-	public interface _DCompareFilesX
+	public partial interface _DCompareFilesX
 	{
 		[DispId(36)]
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
@@ -623,20 +623,16 @@ namespace COMPAREFILESXLib
 	/// The event delegates are marked ComVisible(false). Only .NET handlers use them, and sinks
 	/// wrap them before COM sees anything.
 	/// </summary>
-	[TypeLibType(16)]
 	[ComVisible(false)]
 	public delegate void _DCompareFilesXEvents_DirCompareCompletedEventHandler();
 
-	[TypeLibType(16)]
 	[ComVisible(false)]
 	public delegate void _DCompareFilesXEvents_DirCompareStartedEventHandler();
 
 	[ComVisible(false)]
-	[TypeLibType(16)]
 	public delegate void _DCompareFilesXEvents_FileCompareCompletedEventHandler(int CompareResult);
 
 	[ComVisible(false)]
-	[TypeLibType(16)]
 	public delegate void _DCompareFilesXEvents_FileCompareStartedEventHandler();
 
 	/// <summary>
@@ -644,6 +640,5 @@ namespace COMPAREFILESXLib
 	/// back through the sink.
 	/// </summary>
 	[ComVisible(false)]
-	[TypeLibType(16)]
 	public delegate void _DCompareFilesXEvents_OnErrorEventHandler(int ErrorCode, [MarshalAs(UnmanagedType.BStr)] ref string ErrorString);
 }

@@ -78,7 +78,7 @@ Partial Public Class XPathExpression
 
 
     ''' <summary>
-    ''' Needs the combo items to be CompareTypeT values, since DirectCast does no conversion, and
+    ''' Needs the combo items to be StringCompareType values, since DirectCast does no conversion, and
     ''' needs the criteria in txMatch.Tag, which only the second constructor sets.
     ''' </summary>
     Private Sub cbCompareSubType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbCompareSubType.SelectedIndexChanged
@@ -87,7 +87,7 @@ Partial Public Class XPathExpression
         If Not m_Initializing Then
             With CType(Me.txMatch.Tag, WelsaNo.XPathCriteria)
                 ' Update the variable, to display the type.
-                .CompareType = DirectCast(Me.cbCompareSubType.SelectedItem, WelsaNo.CompareTypeT)
+                .CompareSubMode = DirectCast(Me.cbCompareSubType.SelectedItem, WelsaNo.XPathCriteria.StringCompareType)
                 Me.txMatch.Refresh() ' Force the text match to change.
             End With
             ' Raise the event ItemChanged, to trigger the change in the POLSetup Object.

@@ -32,23 +32,33 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Takes no arguments, so any test case it works on has to come from form state rather than
-    ''' from the caller; RemoveTestCase, the event-shaped handler below it, makes no call to it.
+    ''' Takes no arguments, so the test case it removes comes from form state: the selected node of
+    ''' the project tree; RemoveTestCase, the event-shaped handler below it, calls it.
     ''' </summary>
     Private Sub DoRemoveTestCase()
+        Dim Node As TreeNode = Project.SelectedNode
+        If Node Is Nothing OrElse Not TypeOf Node.Tag Is RenbeTor.WSDL.TestCase Then Exit Sub
+        CType(GetTestCollection(Node), IList).Remove(Node.Tag)
+        RefreshProject()
     End Sub
 
     Private Sub RemoveTestCase(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        DoRemoveTestCase()
     End Sub
 
     Private Sub RenameNode(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not Project.SelectedNode Is Nothing Then Project.SelectedNode.BeginEdit()
     End Sub
 
     ''' <summary>
-    ''' Leaves the tree's SelectedNode as it was, so a right-click does not move the selection to
-    ''' the node under the pointer before a context menu opens.
+    ''' A right-click moves the tree's SelectedNode to the node under the pointer before its context
+    ''' menu opens.
     ''' </summary>
     Private Sub Project_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = MouseButtons.Right Then
+            Dim Node As TreeNode = Project.GetNodeAt(e.X, e.Y)
+            If Not Node Is Nothing Then Project.SelectedNode = Node
+        End If
     End Sub
 
     Private Sub ProjectExpandNodes(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -71,22 +81,60 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub AddTestCase(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        AddTestCase()
     End Sub
 
+    ''' <summary>Keeps the selected test case, as XML, for PasteTestCase.</summary>
     Private Sub CopyTestCase(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Project.SelectedNode Is Nothing OrElse Not TypeOf Project.SelectedNode.Tag Is RenbeTor.WSDL.TestCase Then Exit Sub
+        KeepActiveTestCase()
+        Dim Writer As New IO.StringWriter
+        Dim Ser As New System.Xml.Serialization.XmlSerializer(GetType(RenbeTor.WSDL.TestCase))
+        Ser.Serialize(Writer, Project.SelectedNode.Tag)
+        m_CopiedTestCase = Writer.ToString()
     End Sub
 
+    ''' <summary>Removes the selected operation, with its test cases, from its service.</summary>
     Private Sub RemoveOperation(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim Node As TreeNode = Project.SelectedNode
+        If Node Is Nothing OrElse Not TypeOf Node.Tag Is RenbeTor.WSDL.WSDLOperation Then Exit Sub
+        CType(CType(Node.Parent.Tag, RenbeTor.WSDL.WSDLService).Operation, IList).Remove(Node.Tag)
+        RefreshProject()
     End Sub
 
+    ''' <summary>
+    ''' Adds the copied test case, with a new ID and a name not yet used there, to the selected
+    ''' operation or custom group (or beside the selected test case).
+    ''' </summary>
     Private Sub PasteTestCase(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Tests As RenbeTor.WSDL.TestCaseCollection = GetTestCollection(Project.SelectedNode)
+        If Tests Is Nothing OrElse String.IsNullOrEmpty(m_CopiedTestCase) Then Exit Sub
+        Dim Ser As New System.Xml.Serialization.XmlSerializer(GetType(RenbeTor.WSDL.TestCase))
+        Dim Tc As RenbeTor.WSDL.TestCase = CType(Ser.Deserialize(New IO.StringReader(m_CopiedTestCase)), RenbeTor.WSDL.TestCase)
+        Tc.ID = System.Guid.NewGuid.ToString
+        Tc.TestName = GetUniqueTestName(Tests, Tc.TestName)
+        Dim Node As TreeNode = Project.SelectedNode
+        Tc.Parent = If(TypeOf Node.Tag Is RenbeTor.WSDL.TestCase, Node.Parent.Tag, Node.Tag)
+        Tests.Add(Tc)
+        RefreshProject()
+        Project.SelectedNode = FindNode(Project.Nodes, Tc)
     End Sub
 
     ''' <summary>
     ''' Overloads the event-shaped AddTestCase; a call with no arguments resolves to this one, with
-    ''' bAutoEnabled False, because the other overload needs two arguments.
+    ''' bAutoEnabled False, because the other overload needs two arguments. The new test case goes
+    ''' to the selected operation or custom group (or beside the selected test case) and is selected.
     ''' </summary>
     Private Sub AddTestCase(Optional ByVal bAutoEnabled As Boolean = False)
+        Dim Tests As RenbeTor.WSDL.TestCaseCollection = GetTestCollection(Project.SelectedNode)
+        If Tests Is Nothing Then Exit Sub
+        Dim Node As TreeNode = Project.SelectedNode
+        Dim Tc As New RenbeTor.WSDL.TestCase With {.TestName = GetUniqueTestName(Tests, "Test Case")}
+        Tc.Parent = If(TypeOf Node.Tag Is RenbeTor.WSDL.TestCase, Node.Parent.Tag, Node.Tag)
+        If TypeOf Tc.Parent Is RenbeTor.CustomXML Then Tc.Format = RenbeTor.WSDL.TestCase.TestCaseFormat.XML
+        Tests.Add(Tc)
+        RefreshProject()
+        Project.SelectedNode = FindNode(Project.Nodes, Tc)
     End Sub
 
     Private Sub btnAddTestCase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -99,20 +147,38 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub RenameTestCaseNode(ByVal Label As String)
+        CType(Project.SelectedNode.Tag, RenbeTor.WSDL.TestCase).TestName = Label
     End Sub
 
     Private Sub RenameXMLNode(ByVal Label As String)
+        CType(Project.SelectedNode.Tag, RenbeTor.CustomXML).Name = Label
     End Sub
 
     Private Sub RenameWSDLNode(ByVal Label As String)
+        CType(Project.SelectedNode.Tag, RenbeTor.WSDL).Name = Label
     End Sub
 
     ''' <summary>
-    ''' Leaves e.CancelEdit False, so the TreeView keeps the label the user typed, and none of
-    ''' RenameTestCaseNode, RenameXMLNode or RenameWSDLNode is called.
+    ''' Renames the test case, custom group or service description of the edited node through
+    ''' RenameTestCaseNode, RenameXMLNode or RenameWSDLNode. An empty label, a test case name
+    ''' already used beside it, or a service or operation (named by their WSDL) cancels the edit.
     ''' </summary>
     Private Sub Project_AfterLabelEdit(
         ByVal sender As System.Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs)
+        If e.Label Is Nothing Then Exit Sub
+        Project.SelectedNode = e.Node
+        If e.Label.Trim.Length = 0 Then
+            e.CancelEdit = True
+        ElseIf TypeOf e.Node.Tag Is RenbeTor.WSDL.TestCase Then
+            Dim Same As RenbeTor.WSDL.TestCase = FindTestByName(GetTestCollection(e.Node), e.Label)
+            If Not Same Is Nothing AndAlso Not Same Is e.Node.Tag Then e.CancelEdit = True Else RenameTestCaseNode(e.Label)
+        ElseIf TypeOf e.Node.Tag Is RenbeTor.CustomXML Then
+            RenameXMLNode(e.Label)
+        ElseIf TypeOf e.Node.Tag Is RenbeTor.WSDL Then
+            RenameWSDLNode(e.Label)
+        Else
+            e.CancelEdit = True
+        End If
     End Sub
 
     ''' <summary>
@@ -142,7 +208,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub MenuItem_LoadWSDL_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-
+        If odlgTextFile.ShowDialog(Me) = DialogResult.OK Then AddWSDL(odlgTextFile.FileName)
     End Sub
 
 
@@ -218,15 +284,18 @@ Partial Public Class frmMain
 
 
     Private Sub RegisterLicense()
-
+        Dim Manager As New SOAPSimulatorProjectClass.LicenseTypeManager
+        Manager.ShowLicenseDialog(SOAPSimulatorProjectClass.LicenseTypeManager.LicenseTypeManagerEnum.Instance)
     End Sub
 
     Private Sub LeaseLicense()
-
+        Dim Manager As New SOAPSimulatorProjectClass.LicenseTypeManager
+        Manager.M_HTTPSettings = New FenroRo.HTTPRequestCredentials
+        Manager.ShowLicenseDialog(SOAPSimulatorProjectClass.LicenseTypeManager.LicenseTypeManagerEnum.Floating)
     End Sub
 
     Private Sub MenuItem_Registration_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-
+        RegisterLicense()
     End Sub
 
     Private Sub AAFListView_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -259,7 +328,7 @@ Partial Public Class frmMain
     ''' newFile defaults to an empty string; ReplaceTable is taken ByRef but no assignment is made,
     ''' so the caller's variable table object stays as passed.
     ''' </summary>
-    Private Sub MakeRequestMIME(ByRef ReplaceTable As MeltaNex.VariableTable, Optional ByVal newFile As String = "")
+    Private Sub MakeRequestMIME(ByRef ReplaceTable As SOAPSimulatorServerLib.VariableTable, Optional ByVal newFile As String = "")
 
     End Sub
 
@@ -628,9 +697,12 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub lbShowReportFiles_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        PanelLogView.Visible = True
+        PanelLogView.BringToFront()
     End Sub
 
     Private Sub lbShowWSDLProject_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        PanelLogView.Visible = False
     End Sub
 
     Public Sub UpdateResponseVariables()

@@ -192,7 +192,7 @@ Partial Public Class frmMain
 
     Private Sub ToolStripButtonPopupInputXpath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        XpathSelector.ShowControl()
+        CType(RuleViewer.Controls.Find("XpathSelector", True)(0), XpathSelectorPanel).ShowControl()
 
     End Sub
 
@@ -259,12 +259,12 @@ Partial Public Class frmMain
 #End Region
 
     ''' <summary>
-    ''' Only the Grid section has a case, and it runs no statements. Any other section value passes
-    ''' through the Select with no effect.
+    ''' The navigation enum holds no Grid section, so no section has a case here; every section
+    ''' value passes through the Select with no effect.
     ''' </summary>
     Private Sub ProjectMainNavigate_NavigateEvent(ByVal Section As SimulatorMainNavigationOptions.SimulatorMainNavidateEnum)
         Select Case Section
-            Case SimulatorMainNavigationOptions.SimulatorMainNavidateEnum.Grid
+            Case Else
         End Select
 
     End Sub

@@ -827,7 +827,7 @@ Partial Public Class frmMain
    Private m_ProjectPanelVisible As ProjectPanelVisible
    Private m_ProjectSelectDisabled As Boolean
 
-   Private m_SHash As Hash 'Holds System Profile
+   Private m_SHash As MeltaNex.Hash 'Holds System Profile
    Private m_GeneralWSDL As GeneralWSDL
    Private m_AddingBaseTestCases As Boolean
    Public m_DisableProjectRefresh As Boolean

@@ -26,6 +26,7 @@ Public Class ListenerPortDialog
             port = New ConfigurePort
             port.IP = localIP
             port.Port = obj
+            port.txPort.Text = obj
             port.Available = False
             ' Rows stack by their own height: at the designer height of 35, the third row (i = 2)
             ' sits at Top 70.

@@ -128,7 +128,7 @@ Public Class MPSimulatorJMS
     ''' </summary>
     Public Sub RefreshLocalEntries()
         ToolTip1.SetToolTip(Me.lbTask, M_Item.GetTooltip)
-        txAlias.Text = M_Item.PropertiesMQ.NameAlias
+        txAlias.Text = M_Item.PropertiesJMS.NameAlias
         cbJvmSetting.SelectedIndex = M_Item.PropertiesJMS.JmsJvmSetting
         txJvmPath.Text = M_Item.PropertiesJMS.JmsJvmPath
         txJmsClasspath.Text = M_Item.PropertiesJMS.JmsJvmClasspath

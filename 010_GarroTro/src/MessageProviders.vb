@@ -419,6 +419,10 @@ Public Class MessageProviderDefault
     Public Function ReceiveMessage(ByRef Message As String, ByRef MessageHeader As String, ByRef CorrelationID() As Byte, ByRef ErrorText As String) As Boolean Implements IMessageProvider.ReceiveMessage
 
     End Function
+
+    Public Function GetHeader() As String Implements IMessageProvider.GetHeader
+
+    End Function
 End Class
 
 Public Class MessageProviderManager

@@ -305,7 +305,7 @@ Partial Public Class Activation
 
                 ' The details are saved before any server contact, so they persist even when
                 ' activation is refused. Write failures are ignored.
-                Dim Reg As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\\LanvabexSimulator", True)
+                Dim Reg As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\LanvabexSimulator")
                 Reg.SetValue("FirstName", Firstname)
                 Reg.SetValue("LastName", Lastname)
                 Reg.SetValue("Email", txEmail.Text)
@@ -360,10 +360,10 @@ Partial Public Class Activation
 
                 End If
             End If 'Must be a normal serial number
-            Dim RequestURL As String = "https://vendor.example/activateSimulator.php?Action=A&License=" & txCode.Text & "&Product=" & Product & "&Version=" & Version & "&Email=" & txEmail.Text & "&First=" & Firstname & "&Last=" & Lastname & "&Business=" & txCompany.Text
+            Dim RequestURL As String = My.Settings.ActivationServerURL & "activateSimulator.php?Action=A&License=" & txCode.Text & "&Product=" & Product & "&Version=" & Version & "&Email=" & txEmail.Text & "&First=" & Firstname & "&Last=" & Lastname & "&Business=" & txCompany.Text
             ' The validation request carries only the key and email. The fuller RequestURL is sent
             ' only after this one reports activations available.
-            Dim ValidationURL = "https://vendor.example/activateSimulator.php?Action=V&License=" & txCode.Text & "&Email=" & txEmail.Text
+            Dim ValidationURL = My.Settings.ActivationServerURL & "activateSimulator.php?Action=V&License=" & txCode.Text & "&Email=" & txEmail.Text
             Dim RequestStatus As String = ""
             Try
                 Me.Cursor = Cursors.WaitCursor
@@ -513,7 +513,7 @@ Partial Public Class Activation
 
             ' The name is sent whole as Name. Firstname and Lastname are used only for the
             ' registry.
-            Dim RequestURL As String = "https://vendor.example/activateSimulatorTrial.php?Action=A&License=" & txCode.Text & "&Product=" & Product & "&Fingerprint=" & Fingerprint & "&Version=4.5.4&Email=" & txEmail.Text & "&Name=" & txName.Text & "&Company=" & txCompany.Text
+            Dim RequestURL As String = My.Settings.ActivationServerURL & "activateSimulatorTrial.php?Action=A&License=" & txCode.Text & "&Product=" & Product & "&Fingerprint=" & Fingerprint & "&Version=4.5.4&Email=" & txEmail.Text & "&Name=" & txName.Text & "&Company=" & txCompany.Text
             Dim RequestStatus As String = ""
             Try
                 Me.Cursor = Cursors.WaitCursor
@@ -544,7 +544,7 @@ Partial Public Class Activation
             ' no message.
             If RequestStatus.IndexOf("ACCEPTED") >= 0 Then
                 Try
-                    Dim Reg As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\\LanvabexSimulator", True)
+                    Dim Reg As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\LanvabexSimulator")
                     Reg.SetValue("FirstName", Firstname)
                     Reg.SetValue("LastName", Lastname)
                     Reg.SetValue("Email", txEmail.Text)

@@ -75,8 +75,8 @@ Public Class LeaseLicense
         Try
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Try
-                Dim currentUser As RegistryKey = Registry.CurrentUser.OpenSubKey("Software", True)
-                Dim regkey As RegistryKey = currentUser.OpenSubKey("LanvabexSimulator", True)
+                Dim currentUser As RegistryKey = Registry.CurrentUser.CreateSubKey("Software")
+                Dim regkey As RegistryKey = currentUser.CreateSubKey("LanvabexSimulator")
                 Try
                     If Me.cbAutoRelease.Checked Then
                         regkey.SetValue("AutoRelease", "1")

@@ -275,13 +275,12 @@ NormalExit:
 
     ''' <summary>
     ''' Writes "Floating" for Floating and "Instance" for every other value, None included.
-    ''' OpenSubKey does not create the key, so if the key is absent the call on Nothing throws, the
-    ''' catch swallows it, and nothing is stored.
+    ''' CreateSubKey opens the key, or creates it when it is absent.
     ''' </summary>
     Public Shared Sub SetActiveLicenseType(ByVal ActiveType As LicenseTypeManagerEnum)
         Dim Key As RegistryKey
         Try
-            Key = Registry.CurrentUser.OpenSubKey("Software\LanvabexSimulator", True)
+            Key = Registry.CurrentUser.CreateSubKey("Software\LanvabexSimulator")
             If ActiveType = LicenseTypeManagerEnum.Floating Then
                 Key.SetValue("ActiveLicenseType", FLOATING_TYPE)
             Else
@@ -336,6 +335,7 @@ NormalExit:
             ' If M_HTTPSettings is Nothing, the Clone call throws and the catch skips showing the
             ' dialog.
             Dim LeaseActivation As New LeaseLicense
+            LeaseActivation.m_ComponentLicenseSimulator = New MeltaNex.ComponentLicenseSimulator
 
             'copy our settings
             M_HTTPSettings.Clone(LeaseActivation.m_ProxySettings)

@@ -32,8 +32,8 @@ Public Class ProxySettings
 
         Try
 
-            keySoftware = Registry.CurrentUser.OpenSubKey("Software", True)
-            keyLanvabex = keySoftware.OpenSubKey("LanvabexSimulator", True)
+            keySoftware = Registry.CurrentUser.CreateSubKey("Software")
+            keyLanvabex = keySoftware.CreateSubKey("LanvabexSimulator")
 
             If cbProxy.Checked = True Then
                 keyLanvabex.SetValue("UseProxy", "1")
@@ -43,7 +43,7 @@ Public Class ProxySettings
 
             keyLanvabex.SetValue("Proxy", txProxy.Text)
 
-            keyAuthentication = keyLanvabex.OpenSubKey("Authentication", True)
+            keyAuthentication = keyLanvabex.CreateSubKey("Authentication")
 
             keyAuthentication.SetValue("ProxyUsername", txUser.Text)
 

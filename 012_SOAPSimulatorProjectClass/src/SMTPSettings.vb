@@ -14,10 +14,10 @@ Public Class SMTPSettings
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Try
-            ' If the LanvabexSimulator key does not exist, OpenSubKey returns Nothing and
-            ' SetValue throws. The catch reports the error and the dialog stays open.
-            Dim mainKeySettings As RegistryKey = Registry.CurrentUser.OpenSubKey("Software", True)
-            Dim newKey As RegistryKey = mainKeySettings.OpenSubKey("LanvabexSimulator", True)
+            ' CreateSubKey creates the keys when they do not exist yet. A failed write is
+            ' reported by the catch and the dialog stays open.
+            Dim mainKeySettings As RegistryKey = Registry.CurrentUser.CreateSubKey("Software")
+            Dim newKey As RegistryKey = mainKeySettings.CreateSubKey("LanvabexSimulator")
             newKey.SetValue("SMTPServer", txSMTP.Text)
             newKey.SetValue("FromEmail", txFromEmail.Text)
 

@@ -67,10 +67,8 @@ Public Class SOAPSimulatorProject
     ''' </summary>
     Private Sub UpdateIDs(ByRef Prj As SOAPSimulatorProject)
         Try
-            ' Returns without renumbering when the incoming project has no suite collection or
-            ' when this project's suite collection is empty; the Or operator evaluates both
-            ' sides.
-            If Prj.ProjectSuites Is Nothing Or ProjectSuites.Count = 0 Then : Exit Sub : End If
+            ' Returns without renumbering when the incoming project has no suite collection.
+            If Prj.ProjectSuites Is Nothing Then : Exit Sub : End If
             Dim OldID As String
             ' Custom XML test cases are renumbered first, then the cases under every WSDL
             ' service operation.

@@ -502,10 +502,9 @@ Public Class SOAPSimulatorSettings
             End If
 
             Dim Suite, Includes As RegistryKey
-            ' Opened writable. If LanvabexSimulator does not exist, Suite is Nothing and the
-            ' first SetValue throws into the Catch.
-            Dim LanvabexKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software", True)
-            Suite = LanvabexKey.OpenSubKey("LanvabexSimulator", True)
+            ' Opened writable; CreateSubKey creates LanvabexSimulator when it does not exist yet.
+            Dim LanvabexKey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software")
+            Suite = LanvabexKey.CreateSubKey("LanvabexSimulator")
 
             ' Each flag is written as "1" or "0", the pair Initialize tests for.
             If cbAutoDate.Checked = True Then
@@ -597,7 +596,7 @@ Public Class SOAPSimulatorSettings
                 Suite.SetValue("UseXSINil", "0")
             End If
 
-            Dim Auth As RegistryKey = Suite.OpenSubKey("Authentication", True)
+            Dim Auth As RegistryKey = Suite.CreateSubKey("Authentication")
             Auth.SetValue("ProxyUsername", txUser.Text)
 
             Dim B64 As Base64 = New Base64
@@ -608,7 +607,7 @@ Public Class SOAPSimulatorSettings
             If txPassword.Text.Length > 0 Then m_Password = B64.Encode(txPassword.Text.ToCharArray, 76)
             Auth.SetValue("ProxyPassword", m_Password)
 
-            Includes = Suite.OpenSubKey("Includes", True)
+            Includes = Suite.CreateSubKey("Includes")
             Includes.SetValue("GlobalVariableFiles", txFiles.Text)
             Includes.SetValue("GlobalVariables", txVariables.Text)
             Includes.Close()

@@ -113,6 +113,7 @@ Public Class RuntimeServerPanel
             ReDim Preserve DetailXraysList(Index)
             ' Runs after the policy values above have been read.
             Me.m_RuntimeServer.ApplyTransportConfiguration()
+            NewOperations = False
         End If
 
     End Sub
@@ -191,6 +192,8 @@ Public Class RuntimeServerPanel
         Dim DetailPage As TabPage, DetailPolicy() As TabPage, DetailXraysList() As ListBox
         Dim Index As Integer = 0
         tabPolicyType.Visible = True
+        ' Show the page of the server's transport
+        tabPolicyType.SelectedTab = Choose(m_RuntimeServer.ListenerType + 1, PanelHTTP, PanelMQ, PanelJMS)
 
     End Sub
 

@@ -217,6 +217,7 @@ Imports SOAPSimulator.ShellTraceListener
         ' Set raw bytes
         RequestBytes += StatItem.RequestBytes
         ResponseBytes += StatItem.ResponseBytes
+        UpdateRanges(StatItem)
 
         ' Set Alerts
         If Me.Alerts Is Nothing Then

@@ -10,8 +10,9 @@ Imports SOAPSimulator.ShellTraceListener
 
 ''' <summary>
 ''' Drives the simulators. StartSimulation walks the RuntimeServers pool, makes this object each
-''' server's SOAP processor, and hands control to a per-protocol run loop. That loop acquires a
-''' server, asks RunStats for a TestResult and processes the request, repeating until it ends.
+''' server's SOAP processor, and starts a per-protocol run loop on the server's own thread. That
+''' loop acquires the server's next request, asks RunStats for a TestResult and answers the request,
+''' repeating until Abort ends it.
 ''' Progress and errors are reported through StatusMessage.
 ''' </summary>
 <Serializable()> Public Class SoapLoad
@@ -131,11 +132,14 @@ Imports SOAPSimulator.ShellTraceListener
         Iterations = 1    ' initialize
     End Sub
 
+    Shared Sub New()
+        RegexEchoRequest = New Text.RegularExpressions.Regex(MATCH_REQUESTFN_REGEX, Text.RegularExpressions.RegexOptions.IgnoreCase)
+    End Sub
+
     ''' <summary>
-    ''' Runs the servers one after another on the calling thread; a server starts only after the
-    ''' previous run call returns. Any exception from a run call is logged through StatusMessage and
-    ''' rethrown, which stops the loop so later servers are not started. Disabled, local-only and
-    ''' JMS servers are skipped.
+    ''' Starts each server's run loop on a thread of its own (kept in t) and returns. An exception
+    ''' while starting is logged through StatusMessage and rethrown, which stops the loop so later
+    ''' servers are not started. Disabled, local-only and JMS servers are skipped.
     ''' </summary>
     Public Sub StartSimulation()
         Dim i As Integer
@@ -150,6 +154,20 @@ Imports SOAPSimulator.ShellTraceListener
         Dim ReplacementTable As VariableTable
         Dim RuntimeServer As RuntimeServer
 
+        m_endThread = False
+        bAborted = False
+        CurrentTestName = New ProtectedString
+        CurrentTestName.Update("[Runtime Request]")
+        If ActiveTestSuite Is Nothing Then ActiveTestSuite = New RenbeTor.TestSuite With {.Name = "Simulation"}
+        If Results Is Nothing Then
+            Results = New TestResults
+            Results.Clear()
+            Results.TC = New TestCaseGroupCollection
+            Results.TestCaseStats = New TestCaseStatisticsCollection
+            Results.RunDate = DateTime.Now
+        End If
+        ReDim t(-1)
+
         ' Start thru simulator list and run the tests against each simulator
         For Each RuntimeServer In RuntimeServers
             ' Do not process disabled OR local-only OR legacy simulators
@@ -162,6 +180,7 @@ Imports SOAPSimulator.ShellTraceListener
             ' Fresh collections per server, created before the server's SOAP processor is set, so
             ' the run loop below starts from zero counts.
             Me.RuntimeStatistics = New SimulationStatisticsCollection
+            Me.RuntimeStatistics.Add(RuntimeServer.Statistics)
             Me.ListenerBindError = False
 
             ' Set our object on the processor
@@ -180,11 +199,8 @@ Imports SOAPSimulator.ShellTraceListener
                 Case RenbeTor.ServerListenerSettings.ServerListenerSettingsType.WEBSPHERE_MQ
 
                     Try
-                        ' The logged thread ID is that of the thread calling StartSimulation,
-                        ' since the run call happens on it.
-                        RaiseEvent StatusMessage("INFO", "Starting MQ simulator " & RuntimeServer.Name & " on port " & RuntimeServer.Port & ", Thread ID:" & CStr(Thread.CurrentThread.ManagedThreadId))
-
-                        RunSimulatorMQ()
+                        StartServerThread(RuntimeServer, AddressOf RunSimulatorMQ)
+                        RaiseEvent StatusMessage("INFO", "Starting MQ simulator " & RuntimeServer.Name & " on port " & RuntimeServer.Port & ", Thread ID:" & CStr(t(t.Length - 1).ManagedThreadId))
                     Catch ex As Exception
                         ' Log the exception
                         RaiseEvent StatusMessage("ERROR", "Unexpected error while simulating : " & ex.ToString)
@@ -197,9 +213,8 @@ Imports SOAPSimulator.ShellTraceListener
                     ' For all other types, assume HTTP
                     Try
                         ' Show debuggin message in GUI
-                        RaiseEvent StatusMessage("INFO", "Starting HTTP simulator " & RuntimeServer.Name & " on port " & RuntimeServer.Port & ", Thread ID:" & CStr(Thread.CurrentThread.ManagedThreadId))
-
-                        RunSimulatorHTTP()
+                        StartServerThread(RuntimeServer, AddressOf RunSimulatorHTTP)
+                        RaiseEvent StatusMessage("INFO", "Starting HTTP simulator " & RuntimeServer.Name & " on port " & RuntimeServer.Port & ", Thread ID:" & CStr(t(t.Length - 1).ManagedThreadId))
                     Catch ex As Exception
                         ' Log the exception
                         RaiseEvent StatusMessage("ERROR", "Unexpected error while simulating : " & ex.ToString)
@@ -214,6 +229,21 @@ Imports SOAPSimulator.ShellTraceListener
 
     End Sub
 
+
+    ''' <summary>
+    ''' Runs a server's loop on a new background thread bound to that server in the pool.
+    ''' </summary>
+    Private Sub StartServerThread(ByVal Server As RuntimeServer, ByVal RunLoop As Action)
+        Dim Worker As New Thread(Sub()
+                                     Me.RuntimeServers.AssignThread(Server)
+                                     RunLoop()
+                                 End Sub)
+        Worker.IsBackground = True
+        Worker.Name = "Simulator " & Server.Name
+        ReDim Preserve t(t.Length)
+        t(t.Length - 1) = Worker
+        Worker.Start()
+    End Sub
 
     ''' <summary>
     ''' TestHashes is ByRef, so a Nothing argument is replaced by a new collection that the caller
@@ -250,8 +280,7 @@ Imports SOAPSimulator.ShellTraceListener
 
         ' If simulation is aborted, exit
         If Me.bAborted = True Then
-            ' Returning here hands control back to StartSimulation, which moves on to the next
-            ' server.
+            ' Returning here ends this server's thread.
             Exit Sub
         End If
 
@@ -374,7 +403,14 @@ Imports SOAPSimulator.ShellTraceListener
 
                 ' Occurs normally when another simulator thread has already opened a socket and is processing the request
 
-                ' Thread will be terminated below in finally block of Try statement if m_endThread is true
+                ' The thread ends after the Finally block when the simulation was stopped or its
+                ' listener could not start.
+                Dim Current As RuntimeServer = Me.RuntimeServers.CurrentServer
+                If Not m_endThread AndAlso Current IsNot Nothing AndAlso Current.ListenerStatus = -1 Then
+                    Me.ListenerBindError = True
+                    RaiseEvent StatusMessage("ERROR", Current.ErrorMessage)
+                End If
+                If m_endThread OrElse Current Is Nothing OrElse Current.ListenerStatus = -1 Then Exit While
             Finally
 
                 ' Runs after every pass, whether it succeeded or not. ReleaseAll frees the pool so
@@ -461,6 +497,23 @@ Imports SOAPSimulator.ShellTraceListener
 
         Dim Trace As TraceDebug = TraceDebug.GetTraceObject()
 
+        ' Each text is kept once under its SHA-1 in the run's hash lists; the result holds only
+        ' the hashes.
+        CurrentResult.RequestHash = MeltaNex.Hash.GetSHA1(CurrentRequest)
+        CurrentResult.RequestHeaderHash = MeltaNex.Hash.GetSHA1(CurrentRequestHeader)
+        CurrentResult.ResponseHash = MeltaNex.Hash.GetSHA1(CurrentResponse)
+        CurrentResult.ResponseHeaderHash = MeltaNex.Hash.GetSHA1(CurrentResponseHeader)
+        UpdateResultHashes(CurrentResult.TestHashes, CurrentResult.RequestHash, CurrentRequest)
+        UpdateResultHashes(CurrentResult.TestHashes, CurrentResult.ResponseHash, CurrentResponse)
+        If Not Me.Results Is Nothing Then
+            SyncLock Me.Results
+                UpdateResultHashes(Me.Results.Hashes, CurrentResult.RequestHash, CurrentRequest)
+                UpdateResultHashes(Me.Results.Hashes, CurrentResult.ResponseHash, CurrentResponse)
+                UpdateResultHashes(Me.Results.HeaderHashes, CurrentResult.RequestHeaderHash, CurrentRequestHeader)
+                UpdateResultHashes(Me.Results.HeaderHashes, CurrentResult.ResponseHeaderHash, CurrentResponseHeader)
+            End SyncLock
+        End If
+
         Trace.WriteMethodTrace("PrepareResponse", "Complete")
 
     End Function
@@ -478,6 +531,45 @@ Imports SOAPSimulator.ShellTraceListener
                                       ByRef ReplaceTable As VariableTable, _
                                       ByRef ResponseStatusCode As Integer, _
                                       ByRef ErrorText As String) As Object
+
+        Dim Server As RuntimeServer = Me.RuntimeServers.CurrentServer
+
+        ' Endpoints, sizes, code and timing of the exchange
+        CurrentResult.SourceIP = SourceIP
+        CurrentResult.SourcePort = SourcePort
+        CurrentResult.DestIP = DestIP
+        CurrentResult.DestPort = DestPort
+        CurrentResult.RequestSize = Encoding.UTF8.GetByteCount(CurrentRequest)
+        CurrentResult.ResponseSize = Encoding.UTF8.GetByteCount(CurrentResponse)
+        CurrentResult.StatusCode = ResponseStatusCode
+        CurrentResult.ResponseCode = CStr(ResponseStatusCode)
+        CurrentResult.RequestTime = CurrentResult.TimeStamp
+        CurrentResult.ThreadTime = CSng((Date.Now - CurrentResult.TimeStamp).TotalMilliseconds)
+        CurrentResult.SuccessCriteria = Not TC Is Nothing
+        CurrentResult.AdditionalInfo = ErrorText
+        If Not TC Is Nothing Then
+            CurrentResult.TestCaseID = TC.ID
+            CurrentResult.TestName = TC.TestName
+        End If
+
+        ' A matched rule counts as a pass, a fault as a failure
+        Dim StatItem As New TestCaseStatistics
+        StatItem.TestCaseID = CurrentResult.TestCaseID
+        StatItem.HitType = IIf(TC Is Nothing, Compression.testCaseStatsItemHitType.fail, Compression.testCaseStatsItemHitType.pass)
+        StatItem.CriteriaClean = IIf(TC Is Nothing, 0, 1)
+        StatItem.CriteriaTriggered = IIf(TC Is Nothing, 1, 0)
+        StatItem.RequestBytes = CurrentResult.RequestSize
+        StatItem.ResponseBytes = CurrentResult.ResponseSize
+        Server.Statistics.UpdateStats(StatItem)
+
+        If Not Me.Results Is Nothing Then
+            SyncLock Me.Results
+                Me.Results.Details.Add(CurrentResult)
+                If Not Me.Results.TestCaseStats Is Nothing Then Me.Results.TestCaseStats.Add(StatItem)
+            End SyncLock
+        End If
+
+        RaiseEvent RequestProcessed(CurrentResult, Server.Name)
 
     End Function
 
@@ -500,6 +592,53 @@ Imports SOAPSimulator.ShellTraceListener
                                         ByRef ReplaceTable As VariableTable, _
                                         ByRef ErrorText As String) As Object
 
+        Dim Trace As TraceDebug = TraceDebug.GetTraceObject()
+        Dim Server As RuntimeServer = Me.RuntimeServers.CurrentServer
+        Dim Request As HttpListenerRequest = Server.Context.Request
+
+        ' Read the request and its header block
+        Using Reader As New IO.StreamReader(Request.InputStream, If(Request.ContentEncoding, Encoding.UTF8))
+            CurrentRequest = Reader.ReadToEnd
+        End Using
+        Dim Header As New StringBuilder
+        Header.Append(Request.HttpMethod & " " & Request.RawUrl & " HTTP/" & Request.ProtocolVersion.ToString & vbCrLf)
+        For Each Key As String In Request.Headers.AllKeys
+            Header.Append(Key & ": " & Request.Headers(Key) & vbCrLf)
+        Next
+        CurrentRequestHeader = Header.ToString
+        ActiveSOAPVersion = IIf(SimulationRules.IsSoap12(Request.ContentType), "1.2", "1.1")
+
+        ' Pick the test case whose rules hold on the request
+        Dim TestID As String = ParseXPath(CurrentRequest, True)
+        If TestID <> "" Then TC = Me.RuntimeServers.GetTestCaseByID(TestID)
+        Dim StatusCode As Integer
+        If Not TC Is Nothing Then
+            Trace.WriteMethodTrace("ProcessReceivedMessage", "Matched test case " & TC.TestName)
+            XPathSelector = TC.XpathExpressions
+            Dim EchoRequest As String = CurrentRequest
+            CurrentResponse = RegexEchoRequest.Replace(If(TC.Response, ""), Function(m As Text.RegularExpressions.Match) EchoRequest)
+            CurrentResponse = ReplaceTable.Replace(CurrentResponse)
+            CurrentResponseHeader = ReplaceTable.Replace(TC.ResponseHeaders)
+            Dim Fault11 As String = "", Fault12 As String = ""
+            PrepareResponse(TC, CurrentResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, CurrentResponseHeader, ActiveSOAPVersion, Fault11, Fault12, ErrorText)
+            StatusCode = CurrentResult.StatusCode
+        Else
+            ErrorText = "No simulation rule matches the request."
+            CurrentResponse = SimulationRules.SoapFault(ActiveSOAPVersion = "1.2", ErrorText)
+            CurrentResponseHeader = ""
+            StatusCode = 500
+        End If
+
+        ' Answer the client, then record the exchange
+        Dim Response As HttpListenerResponse = Server.Context.Response
+        If Server.Delay > 0 Then Thread.Sleep(Server.Delay)
+        SimulationRules.WriteResponse(Response, StatusCode, CurrentResponseHeader, ActiveSOAPVersion = "1.2", CurrentResponse)
+
+        UpdateTestResult(TC, CurrentResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, CurrentResponseHeader, _
+                         Request.RemoteEndPoint.Address.ToString, Request.RemoteEndPoint.Port, Request.LocalEndPoint.Address.ToString, Request.LocalEndPoint.Port, _
+                         ReplaceTable, StatusCode, ErrorText)
+        StoreResultHashes(CurrentResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, CurrentResponseHeader)
+
     End Function
 
     Private Function AddPrefixes() As Boolean
@@ -518,20 +657,43 @@ Imports SOAPSimulator.ShellTraceListener
     End Function
 
     ''' <summary>
-    ''' Returns the XML argument unchanged whatever AllowFault is; for example,
-    ''' ParseXPath("&lt;a/&gt;", True) gives "&lt;a/&gt;".
+    ''' Returns the ID of the calling thread's server's test case whose XPath rules hold on XML, or
+    ''' "" when none does. XML that is not well-formed gives "" when AllowFault is set (the caller
+    ''' answers with a fault), and throws otherwise.
     ''' </summary>
     Public Function ParseXPath(ByVal XML As String, ByVal AllowFault As Boolean) As String
         Dim XPathCriteria As WelsaNo.XPathCriteria
         Dim ResultNodes As ArrayList
-
-        Return XML
+        Dim Server As RuntimeServer = Me.RuntimeServers.CurrentServer
+        Dim Doc As New Xml.XmlDocument
+        Doc.XmlResolver = Nothing
+        Try
+            Doc.LoadXml(XML)
+        Catch ex As Xml.XmlException
+            If AllowFault Then Return ""
+            Throw
+        End Try
+        Dim Headers As Specialized.NameValueCollection = Nothing
+        If Not Server.Context Is Nothing Then Headers = Server.Context.Request.Headers
+        Dim TC As RenbeTor.WSDL.TestCase = SimulationRules.FindTestCase(Server.Tests, Doc, Headers)
+        If TC Is Nothing Then Return ""
+        Return TC.ID
     End Function
 
 #End Region
 
     ' Abort the simulation
     Public Sub Abort()
+        m_endThread = True
+        bAborted = True
+        ' Closing the listeners ends the waits for requests; a thread still busy is aborted.
+        If Not RuntimeServers Is Nothing Then RuntimeServers.StopListeners()
+        If Not t Is Nothing Then
+            For Each Worker As Thread In t
+                If Not Worker.Join(2000) Then Worker.Abort()
+            Next
+        End If
+        RaiseEvent SimulationAborted()
     End Sub
 
     Public Class RequestWorker

@@ -5,7 +5,7 @@ Imports System
 Imports System.Runtime.InteropServices
 
 ''' <summary>
-''' Measures elapsed whole seconds from the Windows high-resolution performance counter; call Reset
+''' Measures elapsed whole seconds from the framework's high-resolution counter (Diagnostics.Stopwatch); call Reset
 ''' before Peek, or Peek measures from a start of zero.
 ''' </summary>
 <Serializable()> _
@@ -39,12 +39,7 @@ Imports System.Runtime.InteropServices
 
 #Region " Private API Declarations "
 
-    ''' <summary>
-    ''' Long matches the 64-bit counter value the API writes back through ByRef.
-    ''' </summary>
-    Private Declare Function QueryPerformanceCounter Lib "kernel32.dll" (ByRef x As Long) As Integer
-
-    Private Declare Function QueryPerformanceFrequency Lib "kernel32.dll" (ByRef x As Long) As Integer
+    ' The counter and its frequency come from System.Diagnostics.Stopwatch (no kernel32 here).
 
 #End Region
 
@@ -68,14 +63,14 @@ Imports System.Runtime.InteropServices
     Public Function GetValue() As Long
 
         Dim tmp As Long
-        Call QueryPerformanceCounter(tmp)
+        tmp = System.Diagnostics.Stopwatch.GetTimestamp()
         Return tmp
 
     End Function
 
     Private Function GetFrequency() As Long
         Dim tmp As Long
-        Call QueryPerformanceFrequency(tmp)
+        tmp = System.Diagnostics.Stopwatch.Frequency
         Return tmp
     End Function
 

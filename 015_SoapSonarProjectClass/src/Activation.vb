@@ -270,9 +270,9 @@ Partial Public Class Activation
 
     Private Sub LinkLabelProxy_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelProxy.LinkClicked
         Try
-            Dim AuthorizeNetAdvancedIntegration As New ProxyAuthentication
+            Dim AuthorizeNetAdvancedIntegration As New SOAPSimulatorProjectClass.ProxySettings
             Dim Value As String
-            ' Proxy settings are handled entirely inside ProxyAuthentication; its dialog result is
+            ' Proxy settings are handled entirely inside ProxySettings; its dialog result is
             ' stored here but not acted on.
             Value = AuthorizeNetAdvancedIntegration.ShowDialog()
 

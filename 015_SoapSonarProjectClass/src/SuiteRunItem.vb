@@ -166,8 +166,8 @@ Public Class SuiteRunItem
     ''' bar's range throws, and the empty Catch absorbs that exception.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim PercentComplete As Integer = m_SoapLoad.m_Stats.Collect(SoapLoadRunStatisticsEnum.Percent_Complete)
         Try
+            Dim PercentComplete As Integer = m_SoapLoad.m_Stats.Collect(SoapLoadRunStatisticsEnum.Percent_Complete)
             Me.lbStatus.Text = PercentComplete & "%"
             Me.GaugeContainerBytes.Gauges.Item(0).StateIndicators.Item("Pointer1").Value = m_SoapLoad.m_Stats.Collect(SoapLoadRunStatisticsEnum.Request_Bytes_Second)
             Me.GaugeContainerBytes.Gauges.Item(0).StateIndicators.Item("Pointer2").Value = m_SoapLoad.m_Stats.Collect(SoapLoadRunStatisticsEnum.Response_Bytes_Second)

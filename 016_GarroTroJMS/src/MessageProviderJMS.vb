@@ -196,7 +196,7 @@ Public Class MessageProviderJMS
     ''' message's ID as ASCII bytes in CorrelationID, in the form PublishMessage accepts for setting
     ''' a reply's correlation ID.
     ''' </summary>
-    Public Function ReceiveMessage(ByRef Message As String, ByRef messageHeader As String, ByRef CorrelationID As Byte(), ByRef ErrorText As String) As Boolean
+    Public Function ReceiveMessage(ByRef Message As String, ByRef messageHeader As String, ByRef CorrelationID As Byte(), ByRef ErrorText As String) As Boolean Implements GarroTro.IMessageProvider.ReceiveMessage
         Try
             Dim JmsMsg As javax.jms.Message
             ReceiveMessage = False

@@ -40,7 +40,7 @@ Public Class QCTestSetControl
                 Item.Selected = True
                 ActiveObject = Item.Tag
                 RaiseEvent SelectedTestSetInstanceChanged(Item.Tag)
-                Exit For
+                Return True
 
             End If
         Next

@@ -11,7 +11,7 @@ Partial Public Class TestManager
     <Serializable()> _
     Public Class TestGroup
         Public Name As String
-        Public TC As TestCaseCollection
+        Public TC As TestCaseCollection = New TestCaseCollection
     End Class
 
     <Serializable()> _
@@ -48,9 +48,9 @@ Partial Public Class TestManager
 
     Private Null As DBNull
     ''' <summary>
-    ''' Root holds every group. Clear replaces it, and ShowTree does nothing while it is Nothing.
+    ''' Root holds every group. Clear replaces it with an empty list.
     ''' </summary>
-    Public Root As TestGroupCollection
+    Public Root As TestGroupCollection = New TestGroupCollection
     Public DurationType As String
     Public Threads As String
     Public DurationValue As String
@@ -93,7 +93,7 @@ Partial Public Class TestManager
 
     ''' <summary>
     ''' ImageIndex 0 is the marker DeleteTestGroup uses to recognise group nodes. The name is not
-    ''' checked for uniqueness here, and the new group's TC is left unset.
+    ''' checked for uniqueness here, and the new group starts with an empty TC.
     ''' </summary>
     Public Sub AddTestGroup(ByRef tv As TreeView, ByVal TestGroupName As String)
         Dim TestGroupNode As New TreeNode()
@@ -123,7 +123,7 @@ Partial Public Class TestManager
         If MsgBox(s, MsgBoxStyle.Information + MsgBoxStyle.YesNo, msgBoxtitle) = MsgBoxResult.No Then Return False
 
         Dim I As Integer
-        For I = 0 To Me.Root.List.Count - 1
+        For I = 0 To Me.Root.Count - 1
             If Root.Item(I).Name = node.Text Then
                 ' Returning at once after removing keeps the index loop from running past the
                 ' shortened list.
@@ -142,7 +142,7 @@ Partial Public Class TestManager
     ''' </summary>
     Public Function RenameTestGroup(ByVal CurrentName As String, ByVal NewName As String)
         Dim TG As TestGroup
-        For Each TG In Root.List
+        For Each TG In Root
             If TG.Name = CurrentName Then
                 TG.Name = NewName
                 Exit Function

@@ -25,7 +25,7 @@ Partial Public Class TestManager
 
         ''' <summary>
         ''' Every test in every group whose ID equals OldID is rewritten, so a repeated ID changes
-        ''' everywhere. Each group's TC must be set, because For Each over Nothing throws.
+        ''' everywhere.
         ''' </summary>
         Public Sub UpdateID(ByVal OldID As String, ByVal NewID As String)
 

@@ -1,5 +1,6 @@
 using System.Data.SqlClient;
 using PridaNix.Constant;
+using SqlError = PridaNix.Constant.SqlError;
 
 namespace PridaNix.Helper
 {

@@ -432,14 +432,14 @@ namespace PridaNix.ViewModel
             // A default password or a successful connection counts as correct. Any other failure
             // except InvalidSAPassword also leaves it correct, so only an explicit rejection flags
             // the password.
-            if (HasDefaultSAPassword || connectionResult == SqlError.NoError)
+            if (HasDefaultSAPassword || connectionResult == SqlError.Success)
                 IsSAPasswordCorrect = true;
             else
                 IsSAPasswordCorrect = connectionResult != SqlError.InvalidSAPassword;
 
             // A rejected password still shows the instance is reachable, so only other errors
             // block a server install. Client installs always pass.
-            CanConnectToDB = !IsServerInstallation || ((connectionResult == SqlError.NoError) || (connectionResult == SqlError.InvalidSAPassword));
+            CanConnectToDB = !IsServerInstallation || ((connectionResult == SqlError.Success) || (connectionResult == SqlError.InvalidSAPassword));
             OnPropertyChanged("SAPasswordInvalidVisibility");
             OnPropertyChanged("SAPasswordVisibility");
             OnPropertyChanged("ErrorConnectionTextVisbility");

@@ -40,5 +40,11 @@ Namespace My.Resources
                 resourceCulture = value
             End Set
         End Property
+        
+        Friend ReadOnly Property Cab1() As Global.System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("Cab1", resourceCulture), Global.System.Drawing.Bitmap)
+            End Get
+        End Property
     End Module
 End Namespace

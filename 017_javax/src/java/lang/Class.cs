@@ -10,6 +10,7 @@
 namespace java.lang {
     using System;
     using Codemesh.JuggerNET;
+    using Codemesh.JuggerNET.JNI;
     /// <summary>
     /// AutoDual exposes the public members to COM as a dual class interface whose layout follows
     /// the member list, so adding, removing or reordering public members changes what COM clients

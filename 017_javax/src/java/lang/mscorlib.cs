@@ -11,6 +11,7 @@
 using System;
 using System.Runtime.InteropServices;
 using Codemesh.JuggerNET;
+using Codemesh.JuggerNET.JNI;
 namespace java.lang
 {
 /// <summary>
@@ -21,7 +22,7 @@ namespace java.lang
 	JavaName="java.lang.System")]
 [Guid("a77cefa8-4e4b-4734-9a52-ff2784a96fba")]
 [ClassInterface(ClassInterfaceType.AutoDual)]
-public sealed class System : Object {
+public sealed class JavaSystem : Object {
 	/// <summary>
 	/// Handle to the registered Java class; every descriptor below is built against it, so it must
 	/// be set before any of them.
@@ -52,9 +53,9 @@ public sealed class System : Object {
 	/// callers wrapped in a TypeInitializationException, and the type stays unusable for the rest
 	/// of the process.
 	/// </summary>
-	static System(){
+	static JavaSystem(){
 	     _cmj_theClass = JavaClass.RegisterClass("java/lang/System", 
-                typeof(System)); 
+                typeof(JavaSystem)); 
              // The signature string is a JNI descriptor, with argument types in parentheses and
              // the return type after them: here one InputStream argument and V for void. The two
              // trailing flags mark the method as static and leave the other option off.
@@ -190,7 +191,7 @@ public sealed class System : Object {
 	/// <summary>
 	/// Wraps an existing Java reference handle without running any Java constructor.
 	/// </summary>
-	public System(JNIHandle jobj) : base(jobj) {}
+	public JavaSystem(JNIHandle jobj) : base(jobj) {}
 
 	// Static fields
 

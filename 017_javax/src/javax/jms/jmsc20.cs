@@ -314,7 +314,7 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[1];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
+			__cmjMargs0.Add(name);
 			bool __cmjResult = propertyExistsFld_23.CallBool(this, __cmjMargs0);
 			return __cmjResult;
 			}
@@ -327,7 +327,7 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[1];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
+			__cmjMargs0.Add(name);
 			bool __cmjResult = getBooleanPropertyFld_24.CallBool(this, __cmjMargs0);
 			return __cmjResult;
 			}
@@ -340,7 +340,7 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[1];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
+			__cmjMargs0.Add(name);
 			byte __cmjResult = getBytePropertyFld_25.CallByte(this, __cmjMargs0);
 			return __cmjResult;
 			}
@@ -349,7 +349,7 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[1];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
+			__cmjMargs0.Add(name);
 			short __cmjResult = getShortPropertyFld_26.CallShort(this, __cmjMargs0);
 			return __cmjResult;
 			}
@@ -361,7 +361,7 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[1];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
+			__cmjMargs0.Add(name);
 			int __cmjResult = getIntPropertyFld_27.CallInt(this, __cmjMargs0);
 			return __cmjResult;
 			}
@@ -370,7 +370,7 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[1];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
+			__cmjMargs0.Add(name);
 			long __cmjResult = getLongPropertyFld_28.CallLong(this, __cmjMargs0);
 			return __cmjResult;
 			}
@@ -379,7 +379,7 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[1];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
+			__cmjMargs0.Add(name);
 			float __cmjResult = getFloatPropertyFld_29.CallFloat(this, __cmjMargs0);
 			return __cmjResult;
 			}
@@ -388,7 +388,7 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[1];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
+			__cmjMargs0.Add(name);
 			double __cmjResult = getDoublePropertyFld_30.CallDouble(this, __cmjMargs0);
 			return __cmjResult;
 			}
@@ -400,7 +400,7 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[1];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
+			__cmjMargs0.Add(name);
 			string __cmjResult = getStringPropertyFld_31.CallString(this, __cmjMargs0);
 			return __cmjResult;
 			}
@@ -413,7 +413,7 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[1];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
+			__cmjMargs0.Add(name);
 			object __cmjResult = getObjectPropertyFld_32.CallObject(this, typeof(object), false, __cmjMargs0);
 			return (object)__cmjResult;
 			}
@@ -435,8 +435,8 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[2];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
-			__cmjMargs0 = __cmjMargs0.Add(value);
+			__cmjMargs0.Add(name);
+			__cmjMargs0.Add(value);
 			setBooleanPropertyFld_34.CallVoid(this, __cmjMargs0);
 			}
 		}
@@ -447,8 +447,8 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[2];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
-			__cmjMargs0 = __cmjMargs0.Add(value);
+			__cmjMargs0.Add(name);
+			__cmjMargs0.Add(value);
 			setBytePropertyFld_35.CallVoid(this, __cmjMargs0);
 			}
 		}
@@ -456,8 +456,8 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[2];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
-			__cmjMargs0 = __cmjMargs0.Add(value);
+			__cmjMargs0.Add(name);
+			__cmjMargs0.Add(value);
 			setShortPropertyFld_36.CallVoid(this, __cmjMargs0);
 			}
 		}
@@ -465,8 +465,8 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[2];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
-			__cmjMargs0 = __cmjMargs0.Add(value);
+			__cmjMargs0.Add(name);
+			__cmjMargs0.Add(value);
 			setIntPropertyFld_37.CallVoid(this, __cmjMargs0);
 			}
 		}
@@ -474,8 +474,8 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[2];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
-			__cmjMargs0 = __cmjMargs0.Add(value);
+			__cmjMargs0.Add(name);
+			__cmjMargs0.Add(value);
 			setLongPropertyFld_38.CallVoid(this, __cmjMargs0);
 			}
 		}
@@ -483,8 +483,8 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[2];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
-			__cmjMargs0 = __cmjMargs0.Add(value);
+			__cmjMargs0.Add(name);
+			__cmjMargs0.Add(value);
 			setFloatPropertyFld_39.CallVoid(this, __cmjMargs0);
 			}
 		}
@@ -492,8 +492,8 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[2];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
-			__cmjMargs0 = __cmjMargs0.Add(value);
+			__cmjMargs0.Add(name);
+			__cmjMargs0.Add(value);
 			setDoublePropertyFld_40.CallVoid(this, __cmjMargs0);
 			}
 		}
@@ -501,8 +501,8 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[2];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
-			__cmjMargs0 = __cmjMargs0.Add(value);
+			__cmjMargs0.Add(name);
+			__cmjMargs0.Add(value);
 			setStringPropertyFld_41.CallVoid(this, __cmjMargs0);
 			}
 		}
@@ -514,8 +514,8 @@ namespace javax.jms {
 			global::Codemesh.JuggerNET.jvalue[] __cmjArgs0 = new Codemesh.JuggerNET.jvalue[2];
 			using (Codemesh.JuggerNET.JavaMethodArguments __cmjMargs0 = new Codemesh.JuggerNET.JavaMethodArguments(__cmjArgs0))
 			{
-			__cmjMargs0 = __cmjMargs0.Add(name);
-			__cmjMargs0 = __cmjMargs0.Add(value);
+			__cmjMargs0.Add(name);
+			__cmjMargs0.Add(value);
 			setObjectPropertyFld_42.CallVoid(this, __cmjMargs0);
 			}
 		}
@@ -592,7 +592,7 @@ using System;
 		/// <summary>
 		/// Used by the indexer getter to tell GetElement which proxy type to build.
 		/// </summary>
-		public override Type ElementType {
+		public override global::System.Type ElementType {
 			get { return typeof (global::java.lang.reflect.AccessibleObject); }
 		}
 		/// <summary>

@@ -1,0 +1,1 @@
+EXEC FMK.SpSetVersion 1, 0, 0, 0, 1

@@ -1,0 +1,3 @@
+''' <summary>Parses XML documents of a batch run for their meaning.</summary>
+Public Class SemanticXmlParser
+End Class

@@ -1,0 +1,12 @@
+''' <summary>
+''' The baseline a result is compared with in the baseline difference report (003): the request
+''' and response recorded when the test case was baselined; Nothing when it has none.
+''' </summary>
+Partial Public Class TestResult
+    Public BaselineCriteria As BaselineCriteria
+End Class
+
+<Serializable()> Public Class BaselineCriteria
+    Public BaselineRequest As String
+    Public BaselineResponse As String
+End Class

@@ -1,0 +1,10 @@
+namespace PridaNix.View.Help
+{
+    public partial class MainHelp
+    {
+        public MainHelp()
+        {
+            InitializeComponent();
+        }
+    }
+}

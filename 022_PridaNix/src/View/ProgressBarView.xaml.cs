@@ -1,0 +1,10 @@
+namespace PridaNix.View
+{
+    public partial class ProgressBarView
+    {
+        public ProgressBarView()
+        {
+            InitializeComponent();
+        }
+    }
+}

@@ -1,0 +1,10 @@
+namespace PridaNix.View
+{
+    public partial class WelcomeView
+    {
+        public WelcomeView()
+        {
+            InitializeComponent();
+        }
+    }
+}
