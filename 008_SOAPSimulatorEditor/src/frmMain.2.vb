@@ -190,7 +190,9 @@ Partial Public Class frmMain
         ByVal nodeChecked As Boolean)
     End Sub
 
+    ''' <summary>Lists the results logs (*.xml) of the folder in cbLogDirectory.</summary>
     Private Sub SetReportFileViewerPath()
+        If IO.Directory.Exists(cbLogDirectory.Text) Then FileListPanel.UpdateSource(IO.Directory.GetFiles(cbLogDirectory.Text, "*.xml"))
     End Sub
 
     ''' <summary>
@@ -204,7 +206,40 @@ Partial Public Class frmMain
         ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
+    ''' <summary>
+    ''' Reads the results log in m_StatsFile, filters it with ApplyLogFilter, lists its results in
+    ''' the log grid and hands it to the report control.
+    ''' </summary>
     Private Sub LogViewUpdate()
+        If m_ResultSerializer Is Nothing Then m_ResultSerializer = New System.Xml.Serialization.XmlSerializer(GetType(SOAPSimulatorServerLib.TestResults))
+        Dim Results As SOAPSimulatorServerLib.TestResults
+        Using Reader As New IO.StreamReader(m_StatsFile)
+            Results = CType(m_ResultSerializer.Deserialize(Reader), SOAPSimulatorServerLib.TestResults)
+        End Using
+        ApplyLogFilter(Results)
+        GridLogViewQA.Cols = 5
+        GridLogViewQA.Rows = 1
+        For c As Integer = 0 To 4
+            GridLogViewQA.Cell(0, c).Text = CStr(Choose(c + 1, "#", "Test Case", "Time", "Status", "Passed"))
+        Next
+        Dim Count As Integer = If(Results.Details Is Nothing, 0, Results.Details.Count)
+        GridLogViewQA.Rows = Count + 1
+        For i As Integer = 0 To Count - 1
+            With Results.Details(i)
+                GridLogViewQA.Cell(i + 1, 0).Text = CStr(i + 1)
+                GridLogViewQA.Cell(i + 1, 1).Text = .TestName
+                GridLogViewQA.Cell(i + 1, 2).Text = .TimeStamp.ToString()
+                GridLogViewQA.Cell(i + 1, 3).Text = CStr(.StatusCode)
+                GridLogViewQA.Cell(i + 1, 4).Text = If(.SuccessCriteria, "Yes", "No")
+            End With
+        Next
+        lbActiveLogFile.Text = IO.Path.GetFileName(m_StatsFile)
+        lbTotalRecords.Text = Count & " records"
+        If GenerateReportControl1.ReportObject Is Nothing Then
+            GenerateReportControl1.Initialize()
+            GenerateReportControl1.UpdateReportOptions(False)
+        End If
+        GenerateReportControl1.UpdateResults(m_StatsFile, Results, SOAPSimulatorReporting.SOAPSimulatorReports.LogViewSettings.All, Nothing)
     End Sub
 
     Private Sub MenuItem_LoadWSDL_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -415,6 +450,8 @@ Partial Public Class frmMain
 
 
     Private Sub FileListPanel_LinkClicked(ByVal ItemValue As String)
+        m_StatsFile = ItemValue
+        LogViewUpdate()
     End Sub
 
     Private Sub GridGeneralWSDL_HyperLinkClick(ByVal Sender As Object, ByVal e As FlexCell.Grid.HyperLinkClickEventArgs)
@@ -443,14 +480,22 @@ Partial Public Class frmMain
 
 
     Private Sub cbLogFilter_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not String.IsNullOrEmpty(m_StatsFile) Then LogViewUpdate()
     End Sub
 
     ''' <summary>
-    ''' The Try block holds no statements and the Catch swallows any exception silently; Results is
-    ''' ByRef but no assignment is made, so the caller gets back the same, unfiltered object.
+    ''' Keeps in Results.Details only the results the log filter admits: all, the matching ones
+    ''' (Enabled) or the non-matching ones. Any exception is swallowed silently and leaves the
+    ''' results as they were.
     ''' </summary>
     Public Sub ApplyLogFilter(ByRef Results As SOAPSimulatorServerLib.TestResults)
         Try
+            If cbLogFilter.SelectedIndex <= 0 OrElse Results.Details Is Nothing Then Exit Sub
+            Dim Kept As New SOAPSimulatorServerLib.TestResultCollection
+            For i As Integer = 0 To Results.Details.Count - 1
+                If Results.Details(i).Enabled = (cbLogFilter.SelectedIndex = 1) Then Kept.Add(Results.Details(i))
+            Next
+            Results.Details = Kept
         Catch ex As Exception
         End Try
 

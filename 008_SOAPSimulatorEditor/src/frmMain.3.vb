@@ -368,7 +368,11 @@ Partial Public Class frmMain
 
 #End Region
 
+    ''' <summary>Lets the user pick the folder of the results logs, then lists its logs.</summary>
     Private Sub SetReportFolder()
+        If FolderBrowserDialog1.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+        cbLogDirectory.Text = FolderBrowserDialog1.SelectedPath
+        SetReportFileViewerPath()
     End Sub
 
 #Region "Rename Schema"
@@ -401,9 +405,26 @@ Partial Public Class frmMain
     End Sub
 #Region "View Logs Context Menu Launch Events"
 
+    ''' <summary>
+    ''' Saves the project, puts a copy among the simulations of the server beside this program
+    ''' (the "simulations" folder under its profilesdirectory setting) and starts the server.
+    ''' </summary>
     Private Sub LaunchSimulationServerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+        If String.IsNullOrEmpty(m_ProjectFilePath) AndAlso SaveFileDialog.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+        SaveProject(If(String.IsNullOrEmpty(m_ProjectFilePath), SaveFileDialog.FileName, m_ProjectFilePath))
+        Dim Server As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "SOAPSimulatorServer.exe")
+        IO.File.Copy(m_ProjectFilePath, GetServerSimulationFile(Server), True)
+        System.Diagnostics.Process.Start(Server)
     End Sub
+
+    ''' <summary>Where the server started from ServerExe lists this project among its simulations.</summary>
+    Private Function GetServerSimulationFile(ByVal ServerExe As String) As String
+        Dim Setting As System.Configuration.KeyValueConfigurationElement = System.Configuration.ConfigurationManager.OpenExeConfiguration(ServerExe).AppSettings.Settings("profilesdirectory")
+        Dim Profiles As String = If(Setting Is Nothing OrElse Setting.Value = "", "profiles", Setting.Value)
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(ServerExe), Profiles)), "simulations")
+        IO.Directory.CreateDirectory(Folder)
+        Return IO.Path.Combine(Folder, IO.Path.GetFileNameWithoutExtension(m_ProjectFilePath) & ".xml")
+    End Function
 #End Region
 
     Private Sub cbEchoRequest_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -507,7 +507,10 @@ Partial Public Class frmMain
         '
         'PanelDocumentProcessDock: the selected test case in the rule viewer
         '
+        Me.RuleViewer.TopLevel = False
+        Me.RuleViewer.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.RuleViewer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.RuleViewer.Visible = True
         Me.RuleViewer.Name = "RuleViewer"
         Me.PanelDocumentProcessDock.Controls.Add(Me.RuleViewer)
         Me.PanelDocumentProcessDock.Dock = System.Windows.Forms.DockStyle.Fill

@@ -219,11 +219,19 @@ Partial Public Class frmMain
         ShowTestCase(TryCast(e.Node.Tag, WSDL.TestCase))
     End Sub
 
-    ''' <summary>Shows a test case in the rule viewer, after keeping the edits of the one shown before.</summary>
+    ''' <summary>
+    ''' Shows a test case in the rule viewer, and its response as a tree on the Document View tab,
+    ''' after keeping the edits of the one shown before.
+    ''' </summary>
     Private Sub ShowTestCase(ByVal Tc As WSDL.TestCase)
         KeepActiveTestCase()
         m_ActiveTestCase = Tc
         If Not Tc Is Nothing Then RuleViewer.UpdateSource(Tc)
+        Try
+            Call New TreeViewFunctions().ShowTree(Tc.Response, WSDLAnalysisTree)
+        Catch
+            WSDLAnalysisTree.Nodes.Clear()
+        End Try
         PanelDocumentProcessDock.Visible = Not Tc Is Nothing
     End Sub
 

@@ -6,7 +6,8 @@ Imports SOAPSimulatorProjectClass
 ''' The server's main window: picks a simulation (SelectSimulationDialog), loads its project, builds
 ''' one RuntimeServer per listener of its service descriptions, runs them through SoapLoad and
 ''' shows a RuntimeServerPanel per server with the success charts and the address, alert and
-''' policy tables. Closing stops the simulation. Set ProjectFile before showing it to skip the
+''' policy tables; the port dialog and the report control open from the tool bar. Closing stops
+''' the simulation. Set ProjectFile before showing it to skip the
 ''' selection dialog.
 ''' </summary>
 Public Class SimulationControl
@@ -16,6 +17,7 @@ Public Class SimulationControl
     Public Project As SOAPSimulatorProject
     Public Servers As New RuntimeServerCollection
     Public WithEvents Simulation As SoapLoad
+    Public Results As TestResults
     Private m_Success As New Hashtable
     Private m_Policy As New Hashtable
 
@@ -25,6 +27,7 @@ Public Class SimulationControl
     Private WithEvents btnStop As New ToolStripButton("Stop")
     Private WithEvents btnPorts As New ToolStripButton("Listener ports...")
     Private WithEvents btnOptions As New ToolStripButton("Options...")
+    Private WithEvents btnReport As New ToolStripButton("Report...")
     Private WithEvents UpdateTimer As New Timer With {.Interval = 1000}
     Private WithEvents ListenerSettings As New ServerListenerSettingsContainer
     Private PanelServers As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
@@ -38,7 +41,7 @@ Public Class SimulationControl
     Public Sub New()
         Text = "Lanvabex Networks SOAPSimulator - Simulation Runtime Console"
         ClientSize = New Size(900, 700)
-        ToolStrip1.Items.AddRange(New ToolStripItem() {btnOpen, btnStart, btnStop, btnPorts, btnOptions})
+        ToolStrip1.Items.AddRange(New ToolStripItem() {btnOpen, btnStart, btnStop, btnPorts, btnReport, btnOptions})
         For Each Page As Control In New Control() {Charts, GraphIP, GraphAlerts, GraphPolicy, ListenerSettings, Log}
             Dim Tab As New TabPage(CStr(Choose(Tabs.TabPages.Count + 1, "Success", "Addresses", "Alerts", "Policies", "Listeners", "Log")))
             Page.Dock = DockStyle.Fill
@@ -125,6 +128,7 @@ Public Class SimulationControl
         m_Policy.Clear()
         Simulation = New SoapLoad(Servers)
         Simulation.StartSimulation()
+        Results = Simulation.Results
         PanelServers.Controls.Clear()
         For Each Server As RuntimeServer In Servers
             Dim Panel As New RuntimeServerPanel
@@ -220,6 +224,21 @@ Public Class SimulationControl
             For Each Server As RuntimeServer In Servers
                 Dialog.PortHash(Server.Port) = Server.Port
             Next
+            Dialog.ShowDialog(Me)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Opens the report control (003) on the results of the last run.
+    ''' </summary>
+    Private Sub btnReport_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnReport.Click
+        If Results Is Nothing Then Return
+        Using Dialog As New Form With {.Text = "Simulation Reports", .ClientSize = New Size(560, 180), .StartPosition = FormStartPosition.CenterParent}
+            Dim Report As New SOAPSimulatorReporting.GenerateReportControl With {.Dock = DockStyle.Fill}
+            Report.Initialize()
+            Report.UpdateReportOptions(False)
+            Report.UpdateResults(ProjectFile, Results, SOAPSimulatorReporting.SOAPSimulatorReports.LogViewSettings.All, New WelsaNo.AVD)
+            Dialog.Controls.Add(Report)
             Dialog.ShowDialog(Me)
         End Using
     End Sub

@@ -165,6 +165,7 @@ Imports SOAPSimulator.ShellTraceListener
             Results.TC = New TestCaseGroupCollection
             Results.TestCaseStats = New TestCaseStatisticsCollection
             Results.RunDate = DateTime.Now
+            Results.SuiteName = ActiveTestSuite.Name
         End If
         ReDim t(-1)
 
@@ -231,7 +232,8 @@ Imports SOAPSimulator.ShellTraceListener
 
 
     ''' <summary>
-    ''' Runs a server's loop on a new background thread bound to that server in the pool.
+    ''' Runs a server's loop on a new background thread bound to that server in the pool, and waits
+    ''' until its listener is up or has failed.
     ''' </summary>
     Private Sub StartServerThread(ByVal Server As RuntimeServer, ByVal RunLoop As Action)
         Dim Worker As New Thread(Sub()
@@ -242,7 +244,13 @@ Imports SOAPSimulator.ShellTraceListener
         Worker.Name = "Simulator " & Server.Name
         ReDim Preserve t(t.Length)
         t(t.Length - 1) = Worker
+        Server.ListenerStatus = 1
         Worker.Start()
+        ' Return once the server listens (or has failed), so clients can connect at once
+        Dim Until As Date = Date.Now.AddSeconds(10)
+        Do While Server.ListenerStatus = 1 AndAlso Worker.IsAlive AndAlso Date.Now < Until
+            Thread.Sleep(10)
+        Loop
     End Sub
 
     ''' <summary>
@@ -264,7 +272,10 @@ Imports SOAPSimulator.ShellTraceListener
     Public Sub RunSimulatorMQ()
         ' Declarations
         Dim Trace As TraceDebug = TraceDebug.GetTraceObject()
-
+        Dim Properties As New GarroTro.MessageProviderProperties
+        Properties.ProviderType = GarroTro.MessageProviderProperties.MessageProviderPropertyType.MQ
+        Me.RuntimeServers.CurrentServer.ServerListenerInfo.MqSeriesSettings.Clone(Properties.PropertiesMQ)
+        RunSimulatorProvider(GarroTro.MessageProviderManager.MessageProviderType.MQ, Properties)
     End Sub
 
     Public Sub RunSimulatorJMS()
@@ -272,7 +283,63 @@ Imports SOAPSimulator.ShellTraceListener
         Dim Trace As TraceDebug = TraceDebug.GetTraceObject()
 
         Dim ResponseBytes As Byte()
+        Dim Properties As New GarroTro.MessageProviderProperties
+        Properties.ProviderType = GarroTro.MessageProviderProperties.MessageProviderPropertyType.JMS
+        Me.RuntimeServers.CurrentServer.ServerListenerInfo.JmsSettings.Clone(Properties.PropertiesJMS)
+        RunSimulatorProvider(GarroTro.MessageProviderManager.MessageProviderType.JMS, Properties)
+    End Sub
 
+    ''' <summary>
+    ''' Receives requests from the provider's get queue and publishes each answer, correlated to
+    ''' its request, on the put queue, as the HTTP loop answers over HTTP, until Abort.
+    ''' </summary>
+    Private Sub RunSimulatorProvider(ByVal ProviderType As GarroTro.MessageProviderManager.MessageProviderType, ByVal Properties As GarroTro.MessageProviderProperties)
+        Dim Trace As TraceDebug = TraceDebug.GetTraceObject()
+        Dim Server As RuntimeServer = Me.RuntimeServers.CurrentServer
+        Dim ErrorText As String = ""
+        Server.ListenerStatus = 1
+        Properties.NameAlias = Server.Name
+        Dim Provider As GarroTro.IMessageProvider = GarroTro.MessageProviderManager.GetInterfaceClassInstance(AppDomain.CurrentDomain.BaseDirectory, ProviderType, ErrorText)
+        If Provider Is Nothing OrElse Not Provider.Connect(Properties, ErrorText) Then
+            Server.ListenerStatus = -1
+            Server.ErrorMessage = "Cannot connect " & Server.Name & ": " & ErrorText
+            Me.ListenerBindError = True
+            RaiseEvent StatusMessage("ERROR", Server.ErrorMessage)
+            Exit Sub
+        End If
+        Server.ListenerStatus = 2
+        Try
+            While Not m_endThread
+                Dim CurrentRequest As String = "", CurrentRequestHeader As String = ""
+                Dim CorrelationID As Byte() = Nothing
+                If Not Provider.ReceiveMessage(CurrentRequest, CurrentRequestHeader, CorrelationID, ErrorText) Then
+                    Thread.Sleep(100)
+                    Continue While
+                End If
+                Try
+                    Dim TestResult As TestResult = Me.RunStats.CreateTestResult(CurrentTestName.Value)
+                    TestResult.InitTestHashes()
+                    TestResult.TestID = "[Runtime Request]"
+                    TestResult.TimeStamp = Date.Now
+                    Dim TestCase As RenbeTor.WSDL.TestCase = Nothing
+                    Dim CurrentResponse As String = "", CurrentResponseHeader As String = ""
+                    Dim ActiveSOAPVersion As String = IIf(CurrentRequest.Contains("http://www.w3.org/2003/05/soap-envelope"), "1.2", "1.1")
+                    Dim XPathSelector As XPathCriteriaCollection = Nothing
+                    Dim ReplaceTable As New VariableTable(Server.ServerListenerInfo)
+                    ErrorText = ""
+                    Dim StatusCode As Integer = BuildResponse(TestCase, TestResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, CurrentResponseHeader, ActiveSOAPVersion, XPathSelector, ReplaceTable, ErrorText)
+                    Dim PublishHeader As String = CurrentRequestHeader
+                    If Not Provider.PublishMessage(CurrentResponse, PublishHeader, CorrelationID, ErrorText) Then RaiseEvent StatusMessage("ERROR", Server.Name & ": " & ErrorText)
+                    UpdateTestResult(TestCase, TestResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, PublishHeader, "", 0, "", 0, ReplaceTable, StatusCode, ErrorText)
+                    StoreResultHashes(TestResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, PublishHeader)
+                Catch ex As Exception When Not TypeOf ex Is ThreadAbortException
+                    RaiseEvent StatusMessage("ERROR", Server.Name & ": " & ex.Message)
+                End Try
+            End While
+        Finally
+            Provider.DisconnectQueueManager(ErrorText)
+            Server.ListenerStatus = 0
+        End Try
     End Sub
 
     ' Sets up the HTTP Simulation and performs initial authentication
@@ -291,8 +358,9 @@ Imports SOAPSimulator.ShellTraceListener
 
         ' Each pass serves one request: acquire a server from the pool, add the Server header,
         ' build a fresh TestResult and VariableTable, process the message, then release in
-        ' Finally. Ordinary exceptions are swallowed and the loop repeats. It ends only when a
-        ' thread abort or an exception inside Finally propagates.
+        ' Finally. Ordinary exceptions are swallowed and the loop repeats. It ends when Abort
+        ' stops the simulation, when the listener cannot start, or when a thread abort or an
+        ' exception inside Finally propagates.
         While True
 
             Try
@@ -547,6 +615,9 @@ Imports SOAPSimulator.ShellTraceListener
         CurrentResult.ThreadTime = CSng((Date.Now - CurrentResult.TimeStamp).TotalMilliseconds)
         CurrentResult.SuccessCriteria = Not TC Is Nothing
         CurrentResult.AdditionalInfo = ErrorText
+        CurrentResult.DependentTestInfo = ""
+        CurrentResult.Alerts = New WelsaNo.AVD.MatchResultCollection
+        CurrentResult.FunctionalAlerts = New WelsaNo.AVD.MatchResultCollection
         If Not TC Is Nothing Then
             CurrentResult.TestCaseID = TC.ID
             CurrentResult.TestName = TC.TestName
@@ -564,6 +635,9 @@ Imports SOAPSimulator.ShellTraceListener
 
         If Not Me.Results Is Nothing Then
             SyncLock Me.Results
+                ' The reports look the answered test case up in Results.TC by TCIndex
+                CurrentResult.TCIndex = Me.Results.TC.Count
+                Me.Results.AddTC(Server.WSDLAlias, Server.Name, "", CurrentResult.TestName, Server.ListenerPrefix, CurrentRequestHeader, CurrentRequest, Nothing, Nothing)
                 Me.Results.Details.Add(CurrentResult)
                 If Not Me.Results.TestCaseStats Is Nothing Then Me.Results.TestCaseStats.Add(StatItem)
             End SyncLock
@@ -608,7 +682,28 @@ Imports SOAPSimulator.ShellTraceListener
         CurrentRequestHeader = Header.ToString
         ActiveSOAPVersion = IIf(SimulationRules.IsSoap12(Request.ContentType), "1.2", "1.1")
 
-        ' Pick the test case whose rules hold on the request
+        Dim StatusCode As Integer = BuildResponse(TC, CurrentResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, CurrentResponseHeader, ActiveSOAPVersion, XPathSelector, ReplaceTable, ErrorText)
+
+        ' Answer the client, then record the exchange
+        Dim Response As HttpListenerResponse = Server.Context.Response
+        If Server.Delay > 0 Then Thread.Sleep(Server.Delay)
+        SimulationRules.WriteResponse(Response, StatusCode, CurrentResponseHeader, ActiveSOAPVersion = "1.2", CurrentResponse)
+
+        UpdateTestResult(TC, CurrentResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, CurrentResponseHeader, _
+                         Request.RemoteEndPoint.Address.ToString, Request.RemoteEndPoint.Port, Request.LocalEndPoint.Address.ToString, Request.LocalEndPoint.Port, _
+                         ReplaceTable, StatusCode, ErrorText)
+        StoreResultHashes(CurrentResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, CurrentResponseHeader)
+
+    End Function
+
+    ''' <summary>
+    ''' Picks the test case whose rules hold on the request and builds its response (variables
+    ''' substituted), or a SOAP fault when none fits; returns the status code to answer with.
+    ''' </summary>
+    Private Function BuildResponse(ByRef TC As RenbeTor.WSDL.TestCase, ByRef CurrentResult As TestResult, ByRef CurrentRequest As String, ByRef CurrentRequestHeader As String, _
+                                   ByRef CurrentResponse As String, ByRef CurrentResponseHeader As String, ByRef ActiveSOAPVersion As String, _
+                                   ByRef XPathSelector As XPathCriteriaCollection, ByRef ReplaceTable As VariableTable, ByRef ErrorText As String) As Integer
+        Dim Trace As TraceDebug = TraceDebug.GetTraceObject()
         Dim TestID As String = ParseXPath(CurrentRequest, True)
         If TestID <> "" Then TC = Me.RuntimeServers.GetTestCaseByID(TestID)
         Dim StatusCode As Integer
@@ -628,17 +723,7 @@ Imports SOAPSimulator.ShellTraceListener
             CurrentResponseHeader = ""
             StatusCode = 500
         End If
-
-        ' Answer the client, then record the exchange
-        Dim Response As HttpListenerResponse = Server.Context.Response
-        If Server.Delay > 0 Then Thread.Sleep(Server.Delay)
-        SimulationRules.WriteResponse(Response, StatusCode, CurrentResponseHeader, ActiveSOAPVersion = "1.2", CurrentResponse)
-
-        UpdateTestResult(TC, CurrentResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, CurrentResponseHeader, _
-                         Request.RemoteEndPoint.Address.ToString, Request.RemoteEndPoint.Port, Request.LocalEndPoint.Address.ToString, Request.LocalEndPoint.Port, _
-                         ReplaceTable, StatusCode, ErrorText)
-        StoreResultHashes(CurrentResult, CurrentRequest, CurrentRequestHeader, CurrentResponse, CurrentResponseHeader)
-
+        Return StatusCode
     End Function
 
     Private Function AddPrefixes() As Boolean

@@ -77,14 +77,24 @@ Imports System.Web.HttpUtility
     ''' Get Data From Hash - Used for reporting only
     ''' </summary>
     Public Function GetDataFromHash(ByVal Hash As String) As String
-        ' Always returns an empty string for any hash, and GetDataFromHeaderHash does the same.
-        Return ""
+        ' The text stored under the hash, or an empty string; GetDataFromHeaderHash does the same
+        ' for headers.
+        Return GetData(Hashes, Hash)
     End Function
 
     ''' <summary>
     ''' Get Data From Hash - Used for reporting only
     ''' </summary>
     Public Function GetDataFromHeaderHash(ByVal Hash As String) As String
+        Return GetData(HeaderHashes, Hash)
+    End Function
+
+    Private Shared Function GetData(ByVal List As TestCaseXMLCollection, ByVal Hash As String) As String
+        If Not List Is Nothing Then
+            For Each Item As TestCaseXML In List
+                If Item.Hash = Hash Then Return Item.Data
+            Next
+        End If
         Return ""
     End Function
 
@@ -97,9 +107,8 @@ Imports System.Web.HttpUtility
     ''' </summary>
     ''' <returns>Hash</returns>
     Public Function GetHashTable() As Hashtable
-        ' Always returns Nothing, as does GetHeaderHashTable; callers must handle that before
-        ' using the table.
-        Return Nothing
+        ' Hash to text, built from Hashes; GetHeaderHashTable does the same for HeaderHashes.
+        Return GetTable(Hashes)
     End Function
 
     ''' <summary>
@@ -107,7 +116,17 @@ Imports System.Web.HttpUtility
     ''' </summary>
     ''' <returns>Hash</returns>
     Public Function GetHeaderHashTable() As Hashtable
-        Return Nothing
+        Return GetTable(HeaderHashes)
+    End Function
+
+    Private Shared Function GetTable(ByVal List As TestCaseXMLCollection) As Hashtable
+        Dim Table As New Hashtable
+        If Not List Is Nothing Then
+            For Each Item As TestCaseXML In List
+                Table(Item.Hash) = Item.Data
+            Next
+        End If
+        Return Table
     End Function
 
 #End Region

@@ -7,10 +7,10 @@ Imports System.IO
 Partial Public Class HPQCScriptGenerator
 
     ''' <summary>
-    ''' The folder the program runs from, ending with a separator (its Scripts folder holds the templates).
+    ''' The folder the product is installed in, ending with a separator (its Scripts folder holds the templates).
     ''' </summary>
     Private Function GetInstallDir() As String
-        Return AppDomain.CurrentDomain.BaseDirectory
+        Return Path.GetDirectoryName(GetType(HPQCScriptGenerator).Assembly.Location) & Path.DirectorySeparatorChar
     End Function
 
     Private Sub CopyFile(ByVal Source As String, ByVal Target As String)

@@ -73,9 +73,36 @@ Module Program
 
     Private Sub LoadRunJob(ByVal form As Form, ByVal endpoint As String)
         If endpoint Is Nothing Then endpoint = StartEndpoint()
+        ' The project: one service description with one test case, one suite; saved and loaded as XML.
+        Dim prj As New SoapSonarProject
+        Dim w As New RenbeTor.WSDL With {.Name = "QuoteService"}
+        w.WSDLXML = New RenbeTor.WSDL.XMLClass With {.Name = "quote.wsdl", .XMLText = "<definitions/>", .TargetWebService = "QuoteService", .TargetPort = "QuotePort", .WSDLAddress = endpoint & "?wsdl"}
+        w.WSDLXSD = New RenbeTor.WSDL.XMLClass With {.Name = "quote.xsd", .XMLText = "<schema/>"}
+        Dim op As New RenbeTor.WSDL.WSDLOperation With {.Name = "GetQuote"}
+        Dim tc As New RenbeTor.WSDL.TestCase With {.TestName = "GetQuote", .Request = "<soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body><GetQuote/></soap:Body></soap:Envelope>"}
+        op.Test.Add(tc)
+        Dim svc As New RenbeTor.WSDL.WSDLService With {.Name = "QuoteService"}
+        svc.Operation.Add(op) : w.Service.Add(svc)
+        Dim suite As New RenbeTor.TestSuite With {.Name = "QuoteSuite", .ServerName = "QuoteService"}
+        suite.TestCases.Add(New RenbeTor.TestSuite.TestSuiteTestCase With {.ID = tc.ID, .Name = "GetQuote"})
+        tc.Suites.Add(suite)
+        prj.ProjectWSDL.Add(w) : prj.ProjectXML.Add(w.WSDLXML) : prj.ProjectSuites.Add(suite)
+        prj.ProjectADF.Add(New GalreVo.AAF.AAFWSDL With {.Name = "QuoteService"})
+        prj.ProjectTestManager.Add(New TestManager.TestList With {.Name = "Tests"})
+        prj.ProjectTestManager.TestCases.Add(tc)
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "soapsonar-example")
+        Dim ser As New Xml.Serialization.XmlSerializer(GetType(SoapSonarProject))
+        prj.BeforeSerialization()
+        Using f As New StreamWriter(Path.Combine(folder, "Quote.ssp"))
+            ser.Serialize(f, prj)
+        End Using
+        Using f As New StreamReader(Path.Combine(folder, "Quote.ssp"))
+            prj = CType(ser.Deserialize(f), SoapSonarProject)
+        End Using
+        Console.WriteLine("Project loaded: " & prj.GetAllTestCases().Count & " test(s), unique name for GetQuote: " & prj.GetUniqueName("GetQuote"))
         Dim profile As New LoadProfile With {.ConcurrentUsers = 2, .Iterations = 3}
-        profile.PrepareLoad(SoapLoad.LoadType.Performance, New RenbeTor.TestSuite With {.Name = "QuoteSuite"}, False, Path.Combine(Path.GetTempPath(), "soapsonar-example"), 0, Nothing, Nothing, Nothing, Nothing, Nothing)
-        profile.AddTestCase("GetQuote", New Hashtable From {{"Wsdladdress", endpoint & "?wsdl"}, {"SOAPMessage", "<soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body><GetQuote/></soap:Body></soap:Envelope>"}})
+        Dim err As String = ""
+        Console.WriteLine("PrepareSOAPLoad: " & prj.PrepareSOAPLoad(SoapLoad.LoadType.Performance, prj.ProjectSuites(0), False, folder, 0, prj.ProjectADF, Nothing, Nothing, Nothing, Nothing, err, profile) & " (licensed: " & profile.IsLicensed & ")")
         Dim load As New SoapLoad(profile)
         Dim item As New SuiteRunItem With {.Dock = DockStyle.Bottom}
         form.Controls.Add(item)

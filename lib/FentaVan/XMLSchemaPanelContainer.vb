@@ -4,8 +4,8 @@ Namespace XMLPanelControls
 
     ''' <summary>
     ''' Shows the public fields of an object as editable rows (text, check box or list for an
-    ''' enum) in a section of a host panel; each edit is written back to the object and raises
-    ''' ItemChanged.
+    ''' enum) in a section of a host panel; each edit is written back to the object (text when the
+    ''' field is left or validated) and raises ItemChanged.
     ''' </summary>
     Public Class XMLSchemaPanelContainer
         Inherits Panel
@@ -65,7 +65,7 @@ Namespace XMLPanelControls
             Dim Value As Object = Field.GetValue(m_Source)
             If Field.FieldType Is GetType(String) Then
                 Dim Box As New TextBox With {.Text = CStr(Value)}
-                AddHandler Box.TextChanged, Sub() Commit(Field, Box.Text)
+                AddHandler Box.Validated, Sub() Commit(Field, Box.Text)
                 Return Box
             End If
             If Not M_Detailed Then Return Nothing

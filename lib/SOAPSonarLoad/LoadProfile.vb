@@ -9,7 +9,8 @@ Public Class LoadProfile
     Public LogFilePath As String
     Public PrePopulateIndex As Integer
     Public LibAAF, LibAVD, LibWSI, LibVG, HTTPSettings As Object
-    Public IsLicensed As Boolean = True
+    ''' <summary>Set by the host from its licence state; unlicensed runs get only the endpoints of their tests.</summary>
+    Public IsLicensed As Boolean
     Public ConcurrentUsers As Integer = 1
     Public Iterations As Integer = 1
     Public TestCase As New TestCaseLoad

@@ -105,7 +105,7 @@ Public Class SoapLoad
         Dim sent, received As Long
         Try
             Dim endpoint As String = CStr(Member(Data, "Wsdladdress")).Split("?"c)(0)
-            Dim body As Byte() = Text.Encoding.UTF8.GetBytes(CStr(Member(Data, "SOAPMessage")))
+            Dim body As Byte() = Text.Encoding.UTF8.GetBytes(If(CStr(Member(Data, "SOAPMessage")), ""))
             Dim request As HttpWebRequest = CType(WebRequest.Create(endpoint), HttpWebRequest)
             request.Method = "POST"
             request.ContentType = "text/xml; charset=utf-8"

@@ -13,7 +13,7 @@ namespace CrystalDecisions.Windows.Forms
     {
         private readonly ToolStrip toolbar = new ToolStrip();
         private readonly ToolStripButton exportButton = new ToolStripButton("Export"), printButton = new ToolStripButton("Print");
-        private readonly TextBox page = new TextBox { Multiline = true, ReadOnly = true, ScrollBars = ScrollBars.Both, WordWrap = false, Dock = DockStyle.Fill, Font = new Font(FontFamily.GenericMonospace, 9) };
+        private readonly TextBox page = new TextBox { Multiline = true, ReadOnly = true, ScrollBars = ScrollBars.Both, WordWrap = false, Dock = DockStyle.Fill, TabStop = false, BackColor = Color.White, Font = new Font(FontFamily.GenericMonospace, 9) };
 
         public CrystalReportViewer()
         {

@@ -22,7 +22,7 @@ namespace CrystalDecisions.CrystalReports.Engine
         private readonly List<KeyValuePair<string, string[]>> tables = new List<KeyValuePair<string, string[]>>();
         private DataSet data;
 
-        public string FileName { get; private set; }
+        private string FileName;
 
         public void Load(string filename)
         {

@@ -42,12 +42,16 @@ Public Class ReportTests
     End Function
 
     ''' <summary>The layouts and templates are read beside the program (Application.StartupPath): put them there.</summary>
-    Friend Shared Function NewReports() As SOAPSimulatorReports
+    Friend Shared Sub InstallReportFiles()
         Dim Bin As String = Path.GetDirectoryName(GetType(SOAPSimulatorReports).Assembly.Location)
         If Application.StartupPath <> Bin Then
             MeltaNex.Utils.CopyDirectory(Path.Combine(Bin, "Reports"), Path.Combine(Application.StartupPath, "Reports"))
             MeltaNex.Utils.CopyDirectory(Path.Combine(Bin, "html"), Path.Combine(Application.StartupPath, "html"))
         End If
+    End Sub
+
+    Friend Shared Function NewReports() As SOAPSimulatorReports
+        InstallReportFiles()
         Dim Reports As New SOAPSimulatorReports
         Reports.Initialize()
         Return Reports
@@ -83,12 +87,52 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub ReportsAreMadeFromTheSimulationServersResults()
+        Dim Probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Probe.Start()
+        Dim Port As Integer = CType(Probe.LocalEndpoint, Net.IPEndPoint).Port
+        Probe.Stop()
+        Dim Servers As New RuntimeServerCollection
+        Servers.Add(New RuntimeServer(New RenbeTor.ServerListenerSettings With {.Name = "Quotes", .IP = "127.0.0.1", .Port = CStr(Port), .URL = "/quotes/"}, ServerTests.QuoteTests()))
+        Dim Load As New SoapLoad(Servers)
+        Load.StartSimulation()
+        Try
+            For Each Symbol As String In New String() {"ABC", "MSFT"}
+                ServerTests.Post("http://127.0.0.1:" & Port & "/quotes/", "<soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body><m:GetQuote xmlns:m=""urn:q""><symbol>" & Symbol & "</symbol></m:GetQuote></soap:Body></soap:Envelope>", "text/xml", 0, "")
+            Next
+        Finally
+            Load.Abort()
+        End Try
+        Dim Reports As SOAPSimulatorReports = NewReports()
+        Reports.GenerateReport(New AVD, SOAPSimulatorReports.SIMULATION_FUNCTIONAL_SUMMARY, Load.Results, "", SOAPSimulatorReports.LogViewSettings.All, False, "")
+        Try
+            Assert.Contains("| Quotes |  | ABC quote | Pass |", Shown(OpenViewers().Single))
+        Finally
+            CloseViewers()
+        End Try
+        Dim Dir As String = Path.Combine(Path.GetTempPath(), "server-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Dir)
+        Try
+            Assert.Equal("", Reports.GenerateBaselineDiffReport(Load.Results, Dir, "run.htm", SOAPSimulatorReports.LogViewSettings.All))
+            Assert.Contains("&lt;q&gt;Quotes 42&lt;/q&gt;", File.ReadAllText(Path.Combine(Dir, "run", "diffresponse.1.htm")))
+            Using s As New FileStream(Path.Combine(Dir, "run.xml"), FileMode.Create)
+                Call New XmlSerializer(GetType(TestResults)).Serialize(s, Load.Results)
+            End Using
+            Reports.GenerateHPQualityCenterReport(Path.Combine(Dir, "run.xml"), Path.Combine(Dir, "qc.txt"))
+            Assert.Contains("Simulation_DefaultGroup_ABC quote (0)", File.ReadAllText(Path.Combine(Dir, "qc.txt")))
+        Finally
+            Directory.Delete(Dir, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GenerateButtonShowsTheChosenReport()
         Dim Control As New GenerateReportControl
         Dim Host As New Form
         Host.Controls.Add(Control)
         Host.Show()
         Try
+            InstallReportFiles()
             Control.Initialize()
             Control.UpdateReportOptions(False)
             Control.UpdateResults("", SampleResults(), SOAPSimulatorReports.LogViewSettings.All, SampleAVD())

@@ -265,13 +265,11 @@ Public Class ServerTests
                 If TypeOf c Is TextBox AndAlso c.Text = "9001" Then PortBox = CType(c, TextBox)
             Next
             PortBox.Text = "9002"
-            Assert.Equal("9002", Listeners(0).Port)
-            Assert.Same(Listeners, Committed)
-            Committed = Nothing
             Container.CommitValues()
             Dim Until As Date = Date.Now.AddSeconds(5)
             Do While Committed Is Nothing AndAlso Date.Now < Until : Application.DoEvents() : Threading.Thread.Sleep(20) : Loop
             Assert.Same(Listeners, Committed)
+            Assert.Equal("9002", Listeners(0).Port)
         End Using
     End Sub
 
@@ -332,11 +330,8 @@ Public Class ServerTests
         Assert.Equal(200, Back.Details(0).StatusCode)
         Assert.Equal("ABC quote", Back.Details(0).TestName)
         Assert.True(Back.Details(0).SuccessCriteria)
-        Dim Stored As Boolean
-        For Each h As TestCaseXML In Back.Hashes
-            If h.Hash = Back.Details(0).ResponseHash Then Stored = (h.Data = "<q>R 42</q>")
-        Next
-        Assert.True(Stored)
+        Assert.Equal("<q>R 42</q>", Back.GetDataFromHash(Back.Details(0).ResponseHash))
+        Assert.StartsWith("POST / HTTP/1.1", Back.GetDataFromHeaderHash(Back.Details(0).RequestHeaderHash))
     End Sub
 
     <Fact>
@@ -460,6 +455,101 @@ Public Class ServerTests
             For Each f As String In Made
                 Try : File.Delete(f) : Catch : End Try
             Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MqListenerAnswersRequestsFromItsQueue()
+        Dim QM As String = "QM1"
+        Dim Data As String = Path.Combine(Path.GetTempPath(), "simmq" & Guid.NewGuid.ToString("N"))
+        Environment.SetEnvironmentVariable("WMQ_DATA_FOLDER", Data)
+        For Each q As String In {"REQUEST", "REPLY"}
+            Directory.CreateDirectory(Path.Combine(Data, QM, q))
+        Next
+        Dim Settings As New ServerListenerSettings With {.Name = "Queue", .ListenerType = ServerListenerSettings.ServerListenerSettingsType.MQSeries}
+        With Settings.MqSeriesSettings
+            .MqHostName = "127.0.0.1" : .MqQueueManagerName = QM : .MqGetQueueName = "REQUEST" : .MqPutQueueName = "REPLY" : .MqReadTimeout = 200
+        End With
+        Dim Servers As New RuntimeServerCollection
+        Servers.Add(New RuntimeServer(Settings, QuoteTests()))
+        Dim Load As New SoapLoad(Servers)
+        Load.StartSimulation()
+        Try
+            Dim Err As String = ""
+            Dim Client As GarroTro.IMessageProvider = GarroTro.MessageProviderManager.GetInterfaceClassInstance(AppDomain.CurrentDomain.BaseDirectory, GarroTro.MessageProviderManager.MessageProviderType.MQ, Err)
+            Dim Props As New GarroTro.MessageProviderProperties
+            With Props.PropertiesMQ
+                .MqHostName = "127.0.0.1" : .MqQueueManagerName = QM : .MqPutQueueName = "REQUEST" : .MqGetQueueName = "REPLY" : .MqReadTimeout = 10000
+            End With
+            Assert.True(Client.Connect(Props, Err), Err)
+            Dim Reply As String = "", Header As String = "", Correlation As Byte() = Nothing
+            Assert.True(Client.SendMessage(String.Format(QuoteRequest, "ABC"), Header, Correlation, Err), Err)
+            Assert.True(Client.GetMessage(Reply, Header, Correlation, Err), Err)
+            Assert.Equal("<q>Queue 42</q>", Reply)
+            Client.DisconnectQueueManager(Err)
+            Assert.Equal(1, Servers(0).Statistics.NbrOfSucceedMessages)
+        Finally
+            Load.Abort()
+            Environment.SetEnvironmentVariable("WMQ_DATA_FOLDER", Nothing)
+            Directory.Delete(Data, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RuntimeServerPanelsShowTheServersAddressAndCounts()
+        Dim Server As New RuntimeServer(New ServerListenerSettings With {.Name = "Quotes", .IP = "127.0.0.1", .Port = "8123", .URL = "/q/"}, QuoteTests())
+        Server.Statistics.UpdateStats(New TestCaseStatistics With {.HitType = Compression.testCaseStatsItemHitType.pass, .RequestBytes = 120, .ResponseBytes = 40})
+        Using Panel As New RuntimeServerPanel, Panel2 As New RuntimeServerPanelv2
+            Panel.Initialize("Quotes", Server.ListenerPrefix, Server, New TestResults, True)
+            Invoke(Panel, "Timer1_Tick")
+            Assert.Equal("Pass: 1", CType(Member(Panel, "lbPass"), ToolStripItem).Text)
+            Assert.Equal("Req: 120/120/120/120", CType(Member(Panel, "lbRequestBytes"), ToolStripItem).Text)
+            Panel2.Initialize("Quotes", "/q/", Server, New TestResults, True)
+            Assert.Equal("HTTP://127.0.0.1:8123/q/", CType(Member(Panel2, "linkWSDL"), LinkLabel).Text)
+            Assert.Contains("127.0.0.1:8123", CType(Member(Panel2, "PanelActiveListeners"), Control).Controls(0).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JmsLoopAnswersRequestsFromItsQueue()
+        Dim Data As String = Path.Combine(Path.GetTempPath(), "simjms" & Guid.NewGuid.ToString("N"))
+        For Each q As String In {"REQ", "REP"}
+            Directory.CreateDirectory(Path.Combine(Data, q))
+        Next
+        Dim SetJms = Sub(p As GarroTro.MessageProviderPropertiesJMS, PutQueue As String, GetQueue As String)
+                         p.JmsJvmSetting = GarroTro.MessageProviderPropertiesJMS.MPPropertiesJmsJvmSetting.Specify : p.JmsJvmPath = "/usr/lib/jvm/default/lib/server/libjvm.so"
+                         p.JmsNamingFactoryInitial = "com.sun.jndi.fscontext.RefFSContextFactory" : p.JmsNamingProviderUrl = New Uri(Data).AbsoluteUri
+                         p.JmsConnectionFactory = "ConnectionFactory" : p.JmsPutQueueName = PutQueue : p.JmsGetQueueName = GetQueue : p.JmsReadTimeout = 500
+                     End Sub
+        Dim Settings As New ServerListenerSettings With {.Name = "Topic", .ListenerType = ServerListenerSettings.ServerListenerSettingsType.JMS}
+        SetJms(Settings.JmsSettings, "REP", "REQ")
+        Dim Servers As New RuntimeServerCollection
+        Servers.Add(New RuntimeServer(Settings, QuoteTests()))
+        Dim Load As New SoapLoad(Servers)
+        Load.StartSimulation()
+        Load.RunStats = New TestResultCollection
+        ' StartSimulation leaves JMS listeners to the caller: run the JMS loop on a thread of its own
+        Dim Worker As New Threading.Thread(Sub()
+                                               Servers.AssignThread(Servers(0))
+                                               Load.RunSimulatorJMS()
+                                           End Sub)
+        Worker.Start()
+        Try
+            Dim Err As String = ""
+            Dim Client As GarroTro.IMessageProvider = GarroTro.MessageProviderManager.GetInterfaceClassInstance(AppDomain.CurrentDomain.BaseDirectory, GarroTro.MessageProviderManager.MessageProviderType.JMS, Err)
+            Dim Props As New GarroTro.MessageProviderProperties With {.ProviderType = GarroTro.MessageProviderProperties.MessageProviderPropertyType.JMS}
+            SetJms(Props.PropertiesJMS, "REQ", "REP")
+            Props.PropertiesJMS.JmsReadTimeout = 10000
+            Assert.True(Client.Connect(Props, Err), Err)
+            Dim Reply As String = "", Header As String = "", Correlation As Byte() = Nothing
+            Assert.True(Client.SendMessage(String.Format(QuoteRequest, "ABC"), Header, Correlation, Err), Err)
+            Assert.True(Client.GetMessage(Reply, Header, Correlation, Err), Err)
+            Assert.Equal("<q>Topic 42</q>", Reply)
+            Client.DisconnectQueueManager(Err)
+        Finally
+            Load.Abort()
+            Worker.Join(5000)
+            Directory.Delete(Data, True)
         End Try
     End Sub
 

@@ -222,3 +222,144 @@ Public Class SoapSonarTests
     End Sub
 
 End Class
+
+' C1: the test client's project model, saved and loaded as XML.
+Public Class SoapSonarProjectTests
+
+    ' A project with one service description (documents, one test case) and one suite running that test.
+    Friend Shared Function Sample(ByVal Endpoint As String) As SoapSonarProject
+        Dim prj As New SoapSonarProject
+        Dim w As New RenbeTor.WSDL With {.Name = "QuoteService"}
+        w.WSDLXML = New RenbeTor.WSDL.XMLClass With {.Name = "quote.wsdl", .XMLText = "<definitions/>", .TargetWebService = "QuoteService", .TargetPort = "QuotePort", .WSDLAddress = Endpoint & "?wsdl"}
+        w.WSDLXSD = New RenbeTor.WSDL.XMLClass With {.Name = "quote.xsd", .XMLText = "<schema/>"}
+        Dim op As New RenbeTor.WSDL.WSDLOperation With {.Name = "GetQuote"}
+        Dim tc As New RenbeTor.WSDL.TestCase With {.TestName = "GetQuote", .Request = "<Envelope/>"}
+        op.Test.Add(tc)
+        Dim svc As New RenbeTor.WSDL.WSDLService With {.Name = "QuoteService"}
+        svc.Operation.Add(op)
+        w.Service.Add(svc)
+        Dim suite As New RenbeTor.TestSuite With {.Name = "QuoteSuite", .ServerName = "QuoteService"}
+        suite.TestCases.Add(New RenbeTor.TestSuite.TestSuiteTestCase With {.ID = tc.ID, .Name = "GetQuote"})
+        tc.Suites.Add(suite)
+        prj.ProjectWSDL.Add(w)
+        prj.ProjectXML.Add(w.WSDLXML)
+        prj.ProjectSuites.Add(suite)
+        prj.ProjectADF.Add(New GalreVo.AAF.AAFWSDL With {.Name = "QuoteService", .WSDLText = "<definitions/>"})
+        prj.ProjectTestManager.Add(New TestManager.TestList With {.Name = "Tests"})
+        prj.ProjectTestManager.TestCases.Add(tc)
+        Return prj
+    End Function
+
+    <Fact>
+    Public Sub Project_IsSavedAndLoadedAsXmlWithItsTestsAndCleared()
+        Dim prj = Sample("http://127.0.0.1:1/q/")
+        prj.ProjectXML.Add(New RenbeTor.WSDL.XMLClass With {.Name = "bad", .XMLText = "a" & ChrW(1) & "b"})
+        prj.BeforeSerialization()
+        prj.CleanInvalidXML()
+        Dim s As New Xml.Serialization.XmlSerializer(GetType(SoapSonarProject))
+        Dim w As New StringWriter()
+        s.Serialize(w, prj)
+        Dim back = CType(s.Deserialize(New StringReader(w.ToString())), SoapSonarProject)
+        Assert.False(back.IsEmpty())
+        Assert.Equal({"GetQuote"}, back.GetAllTestCases().Cast(Of RenbeTor.WSDL.TestCase).Select(Function(t) t.TestName).ToArray())
+        Assert.Equal("QuoteService", back.GetWSDLProject("QuoteService").WSDLXML.TargetWebService)
+        Assert.Equal("ab", CType(back.ProjectXML(1), RenbeTor.WSDL.XMLClass).XMLText)
+        back.Clear()
+        Assert.True(back.IsEmpty())
+    End Sub
+
+    <Fact>
+    Public Sub Project_GivesUniqueNamesAgainstTestAndSuiteIDs()
+        Dim prj = Sample("http://127.0.0.1:1/q/")
+        Dim tc = prj.GetAllTestCases()(0)
+        Assert.False(prj.isUnique(tc.ID))
+        Assert.False(prj.isUnique(tc.Suites(0).ID))
+        Assert.Equal("free", prj.GetUniqueName("free"))
+        Assert.Equal(tc.ID & "_", prj.GetUniqueName(tc.ID))
+    End Sub
+
+    <Fact>
+    Public Sub Project_AddTakesTheOtherProjectsContentsUnderNewSuiteIDs()
+        Dim prj = Sample("http://127.0.0.1:1/q/")
+        Dim other = Sample("http://127.0.0.1:1/q/")
+        Dim oldSuite As String = other.ProjectSuites(0).ID
+        prj.Add(other)
+        Assert.Equal(2, prj.ProjectSuites.Count)
+        Assert.Equal(2, prj.GetAllTestCases().Count)
+        Assert.NotEqual(oldSuite, prj.ProjectSuites(1).ID)
+        Assert.Equal(prj.ProjectSuites(1).ID, other.GetAllTestCases()(0).Suites(0).ID)
+    End Sub
+
+    <Fact>
+    Public Sub Project_ExportsASuiteAndRemovesADescription()
+        Dim prj = Sample("http://127.0.0.1:1/q/")
+        Dim export = CType(prj.ExportSuite(prj.GetAllTestCases()), SoapSonarProject)
+        Assert.Equal(1, export.GetAllTestCases().Count)
+        Assert.Equal("QuoteSuite", export.ProjectSuites(0).Name)
+        Assert.Equal(1, export.ProjectADF.Count)
+        Assert.Equal(2, export.ProjectXML.Count)
+        Dim w As RenbeTor.WSDL = prj.ProjectWSDL(0)
+        prj.RemoveWSDL(w)
+        Assert.Equal(0, prj.ProjectWSDL.Count)
+        Assert.Equal(0, prj.ProjectXML.Count)
+        Assert.Equal(0, prj.ProjectADF.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Project_AliasMapsFollowTheFlagAndReachTheADF()
+        Dim prj As New SoapSonarProject
+        Dim aliases As New GarvaZa.KeyMapCollection, recent As New GarvaZa.KeyMapCollection
+        prj.SetAliasMembers(aliases, recent)
+        Dim got As GarvaZa.KeyMapCollection = Nothing
+        prj.GetAliasMap(got, RenbeTor.WSDL.TestCase.TestCaseCertAliasResolveType.RecentCert)
+        Assert.Same(recent, got)
+        prj.GetAliasMap(got, RenbeTor.WSDL.TestCase.TestCaseCertAliasResolveType.AliasMap)
+        Assert.Same(aliases, got)
+        Assert.Same(aliases, prj.ProjectADF.AliasMap)
+    End Sub
+
+    <Fact>
+    Public Sub PrepareSOAPLoad_FillsTheTestDataByLicenceAndDropsMissingTests()
+        Dim prj = Sample("http://127.0.0.1:1/q/")
+        Dim suite = prj.ProjectSuites(0)
+        suite.TestCases.Add(New RenbeTor.TestSuite.TestSuiteTestCase With {.ID = "gone", .Name = "Gone"})
+        Dim err As String = ""
+        Dim profile As New LoadProfile
+        Assert.True(prj.PrepareSOAPLoad(SoapLoad.LoadType.Performance, suite, False, "", 0, prj.ProjectADF, Nothing, Nothing, Nothing, Nothing, err, profile))
+        Assert.Equal({"GetQuote"}, profile.TestNames.ToArray())
+        Dim data = CType(profile.TestData(0), RenbeTor.WSDL.TestCaseData)
+        Assert.Equal("http://127.0.0.1:1/q/?wsdl", data.GetMember("Wsdladdress"))
+        Assert.Null(data.GetMember("SOAPMessage"))
+        profile.IsLicensed = True
+        prj.GetAllTestCases()(0).XSDDataSource = RenbeTor.WSDL.TestCase.DataSourcePriority.Suite
+        Assert.True(prj.PrepareSOAPLoad(SoapLoad.LoadType.Performance, suite, False, "", 0, prj.ProjectADF, Nothing, Nothing, Nothing, Nothing, err, profile))
+        Assert.Equal("<Envelope/>", data.GetMember("SOAPMessage"))
+        Assert.Equal("<schema/>", data.GetMember("xsd1"))
+        Assert.Contains("QuoteService", CStr(data.GetMember("AAF")))
+        Assert.False(prj.SetTestCaseDataSources(New RenbeTor.WSDL.TestCase, err, True))
+    End Sub
+
+    <Fact>
+    Public Sub Project_UpgradeLinksGroupTestsAndDropsDanglingSuiteEntries()
+        Dim prj = Sample("http://127.0.0.1:1/q/")
+        prj.ProjectSuites(0).TestCases.Add(New RenbeTor.TestSuite.TestSuiteTestCase With {.ID = "gone", .Name = "Gone"})
+        Dim tv As New TreeView
+        prj.ProjectTestManager.AddTestGroup(tv, "G")
+        prj.ProjectTestManager.Root(0).TC.Add(New TestManager.TestManager.Test With {.Name = "GetQuote"})
+        prj.Upgrade(New FenroRo.XMLControls.XMLControlViewSettings)
+        Assert.Equal(prj.GetAllTestCases()(0).ID, prj.ProjectTestManager.Root(0).TC(0).ID)
+        Assert.Equal(1, prj.ProjectSuites(0).TestCases.Count)
+        Assert.Equal(Application.ProductVersion, prj.Version)
+        prj.Initialize()
+        Assert.Equal(0, prj.ProjectTestManager.Root.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Project_MergeTakesTheOtherProjectsTestsAndADFEntries()
+        Dim prj = Sample("http://127.0.0.1:1/q/")
+        prj.Merge(Sample("http://127.0.0.1:1/q/"))
+        Assert.Equal(2, prj.GetAllTestCases().Count)
+        Assert.Equal(2, prj.ProjectADF.Count)
+        Assert.Equal(2, prj.ProjectSuites.Count)
+    End Sub
+End Class

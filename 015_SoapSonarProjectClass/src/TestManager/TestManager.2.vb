@@ -61,13 +61,14 @@ Partial Public Class TestManager
 
     ''' <summary>
     ''' Resets the run settings to one thread, a duration value of 1 and "Loop" mode, and starts an
-    ''' empty group list. The throttle fields keep their values.
+    ''' empty group list and no test lists. The throttle fields keep their values.
     ''' </summary>
     Public Sub Clear()
         Threads = "1"
         DurationValue = "1"
         DurationType = "Loop"
         Root = New TestGroupCollection
+        SubComponents.Clear()
     End Sub
 
     Public Sub UpdateID(ByVal OldID As String, ByVal NewID As String)

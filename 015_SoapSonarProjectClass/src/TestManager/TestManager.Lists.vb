@@ -1,16 +1,16 @@
 Namespace TestManager
 
+''' <summary>
+''' One child of the test manager: a named list of the project's test cases.
+''' </summary>
+<Serializable()> _
+Public Class TestList
+    Public Name As String
+    Public TestCases As New RenbeTor.WSDL.TestCaseCollection
+End Class
+
 Partial Public Class TestManager
     Private Const msgBoxtitle As String = "Test Manager"
-
-    ''' <summary>
-    ''' One child of the test manager: a named list of the project's test cases.
-    ''' </summary>
-    <Serializable()> _
-    Public Class TestList
-        Public Name As String
-        Public TestCases As New RenbeTor.WSDL.TestCaseCollection
-    End Class
 
     ''' <summary>
     ''' The test lists in order, and the HTTP settings of tests that take the project's.
@@ -28,7 +28,7 @@ Partial Public Class TestManager
     ''' <summary>
     ''' The test cases of the last list (a first list is made when there is none).
     ''' </summary>
-    Public ReadOnly Property TestCases() As RenbeTor.WSDL.TestCaseCollection
+    <Xml.Serialization.XmlIgnore()> Public ReadOnly Property TestCases() As RenbeTor.WSDL.TestCaseCollection
         Get
             If SubComponents.Count = 0 Then SubComponents.Add(New TestList With {.Name = "Tests"})
             Return SubComponents(SubComponents.Count - 1).TestCases
