@@ -1,7 +1,7 @@
 Option Strict On
 Option Explicit On 
 
-Partial Public Class XPathExpression
+Partial Public Class XPathExpressionv2
     Inherits System.Windows.Forms.UserControl
 
     'UserControl overrides dispose to clean up the component list.

@@ -9,7 +9,7 @@ Imports System.Runtime.InteropServices
 ''' The Xpath control
 ''' </summary>
 ''' <remarks></remarks>
-Partial Public Class XPathExpression
+Partial Public Class XPathExpressionv2
     Inherits System.Windows.Forms.UserControl
 
     Dim Null As System.DBNull
@@ -36,7 +36,7 @@ Partial Public Class XPathExpression
 
     ''' <summary>
     ''' Stores the criteria in txMatch.Tag, where every change handler reads it back, and fills the
-    ''' XPath box from its Name.
+    ''' XPath box from its Name, then icon, compare type and value (ShowCriteria).
     ''' </summary>
     Public Sub New(ByRef Variable As WelsaNo.XPathCriteria, ByRef VariableCollection As WelsaNo.XPathCriteriaCollection, ByRef IL As System.Windows.Forms.ImageList, ByRef TipCtl As System.Windows.Forms.ToolTip, ByVal ImageIndex As Integer, ByVal ShowDynamicSelector As Boolean)
 
@@ -51,6 +51,7 @@ Partial Public Class XPathExpression
         ' assignment and cleared after it.
         m_Initializing = True
         txXPath.Text = Variable.Name
+        ShowCriteria(Variable, IL, ImageIndex)
         m_Initializing = False
     End Sub
 
@@ -59,7 +60,7 @@ Partial Public Class XPathExpression
     ''' <summary>
     ''' Raised with this control when Remove is chosen; the control does not remove itself.
     ''' </summary>
-    Public Event DeleteRequest(ByVal Sender As XPathExpression)
+    Public Event DeleteRequest(ByVal Sender As XPathExpressionv2)
     ''' <summary>
     ''' Raised after an edit has been copied into the criteria held in txMatch.Tag.
     ''' </summary>
@@ -73,7 +74,7 @@ Partial Public Class XPathExpression
     ''' Raised on mouse-down over the "..." button, leaving the menu to the host.
     ''' </summary>
     Public Event RequestDynamicContextMenu(ByVal Sender As Object)
-    Public Event ShowNode()
+    Public Event ShowNode(ByVal Sender As WelsaNo.XPathCriteria)
     Public Event ItemResized()
 
 
@@ -142,7 +143,7 @@ Partial Public Class XPathExpression
     End Sub
 
     Private Sub MenuItemShowNode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemShowNode.Click
-        RaiseEvent ShowNode()
+        RaiseEvent ShowNode(CType(Me.txMatch.Tag, WelsaNo.XPathCriteria))
     End Sub
 
     Private Sub btnDynamic_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnDynamic.MouseDown
@@ -151,7 +152,7 @@ Partial Public Class XPathExpression
 
     ' Resize function the same as in the policy setup.
 
-    Private Sub XPathExpression_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub XPathExpressionv2_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Dim NewPosition As Integer
 
         ' Centres the button using MinimumSize rather than the current height, so with 25 and a
@@ -161,6 +162,7 @@ Partial Public Class XPathExpression
 
         Me.btnDynamic.Top = NewPosition
         NewPosition = (MinimumSize.Height - Me.IconOptions.Size.Height) \ 2
+        RaiseEvent ItemResized()
     End Sub
 
 End Class

@@ -237,7 +237,7 @@ Partial Public Class frmMain
         lbTotalRecords.Text = Count & " records"
         If GenerateReportControl1.ReportObject Is Nothing Then
             GenerateReportControl1.Initialize()
-            GenerateReportControl1.UpdateReportOptions(False)
+            GenerateReportControl1.UpdateReportOptions(My.Application.ActiveLicense Is Nothing OrElse My.Application.ActiveLicense.Trial)
         End If
         GenerateReportControl1.UpdateResults(m_StatsFile, Results, SOAPSimulatorReporting.SOAPSimulatorReports.LogViewSettings.All, Nothing)
     End Sub

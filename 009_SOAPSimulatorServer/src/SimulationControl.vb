@@ -236,7 +236,7 @@ Public Class SimulationControl
         Using Dialog As New Form With {.Text = "Simulation Reports", .ClientSize = New Size(560, 180), .StartPosition = FormStartPosition.CenterParent}
             Dim Report As New SOAPSimulatorReporting.GenerateReportControl With {.Dock = DockStyle.Fill}
             Report.Initialize()
-            Report.UpdateReportOptions(False)
+            Report.UpdateReportOptions(My.Application.ActiveLicense Is Nothing OrElse My.Application.ActiveLicense.Trial)
             Report.UpdateResults(ProjectFile, Results, SOAPSimulatorReporting.SOAPSimulatorReports.LogViewSettings.All, New WelsaNo.AVD)
             Dialog.Controls.Add(Report)
             Dialog.ShowDialog(Me)

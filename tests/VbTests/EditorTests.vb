@@ -11,6 +11,9 @@ Public Class EditorTests
     Private ReadOnly Editor As New frmMain
 
     Public Sub New()
+        ' Reading a WSDL loads System.Web, which under mono swaps the process's configuration system
+        ' for the web one (no appSettings): let Logging read its level from the test config first.
+        Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(GetType(MeltaNex.Logging).TypeHandle)
         Directory.CreateDirectory(Dir)
         Editor.Show()
     End Sub

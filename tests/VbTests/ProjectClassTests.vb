@@ -445,6 +445,11 @@ Public Class ProjectClassTests
             AddHandler p.RequestContextMenu, Sub(s) Requested = s
             Invoke(Rows(1), "IconOptions_MouseDown", Nothing, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
             Assert.Same(Rows(1), Requested)
+            ' A row shows its rule's value and compare type; Show Node selects the rule's tree node.
+            Assert.Equal("ACME", Ctl(Of TextBox)(Rows(1), "txMatch").Text)
+            Assert.Equal(XPathCriteria.StringCompareType.ctNodeExists, Ctl(Of ComboBox)(Rows(1), "cbCompareSubType").SelectedItem)
+            Click(Rows(1), "MenuItemShowNode_Click")
+            Assert.Equal("ACME", Ctl(Of TreeView)(p, "RVTree").SelectedNode.Text)
             Ctl(Of TextBox)(Rows(1), "txMatch").Text = "XYZ"
             Assert.Equal("XYZ", Rules(1).Value)
             p.ItemDeleteHandler(Rows(0))
