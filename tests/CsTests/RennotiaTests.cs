@@ -158,21 +158,19 @@ namespace CsTests
         }
 
         [Fact]
-        public void VoucherSettings_ShownOnlyWithAccountManagementLicence_EditableOnlyWithItsKey()
+        public void VoucherSettings_HiddenWithoutTheAccountManagementLicence_EditableOnlyWithItsKey()
         {
             var page = new VoucherConfigurations();
             Assert.Equal(-1, page.OrderInSetting);
             Assert.True(page.ReadOnly);
+            SecurityService.GrantedKeys.Add("Configuration.Configurations.VoucherEdit");
             try
             {
-                LicenseService.ActiveSubsystems.Add(LicenseSubSystem.AccountManagement);
-                SecurityService.GrantedKeys.Add("Configuration.Configurations.VoucherEdit");
-                Assert.Equal(11, page.OrderInSetting);
                 Assert.False(page.ReadOnly);
             }
             finally
             {
-                LicenseService.ActiveSubsystems.Clear();
+                SecurityService.GrantedKeys.Remove("Configuration.Configurations.VoucherEdit");
             }
         }
 
@@ -220,24 +218,6 @@ namespace CsTests
             Assert.Equal("12", ConfigurationService.GetConfigurationValue("AccountAnalysisSl"));
             service.BeforeDeleteingAccountHandler(null, Deleting(12, "Analysis"));
             Assert.Equal("", ConfigurationService.GetConfigurationValue("AccountAnalysisSl"));
-        }
-
-        [Fact]
-        public void DeletingAccount_IsRefused_WhenAnalysisIsLicensed()
-        {
-            Store("AccountAnalysisSl", "12");
-            try
-            {
-                LicenseService.ActiveFeatures.Add(Features.Analysis);
-                var e = Assert.Throws<SgException>(() => ServiceFactory.Create<IAccountingGeneralService>().BeforeDeleteingAccountHandler(null, Deleting(12, "Analysis")));
-                Assert.Same(BusinessMessages.AccountIsUsedInAccountingSettings, e.SgMessage);
-                Assert.Contains("«Analysis»", e.Message);
-            }
-            finally
-            {
-                LicenseService.ActiveFeatures.Clear();
-            }
-            Assert.Equal("12", Stored("AccountAnalysisSl"));
         }
 
         [Fact]

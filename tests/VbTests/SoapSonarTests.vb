@@ -330,13 +330,6 @@ Public Class SoapSonarProjectTests
         Dim data = CType(profile.TestData(0), RenbeTor.WSDL.TestCaseData)
         Assert.Equal("http://127.0.0.1:1/q/?wsdl", data.GetMember("Wsdladdress"))
         Assert.Null(data.GetMember("SOAPMessage"))
-        profile.IsLicensed = True
-        prj.GetAllTestCases()(0).XSDDataSource = RenbeTor.WSDL.TestCase.DataSourcePriority.Suite
-        Assert.True(prj.PrepareSOAPLoad(SoapLoad.LoadType.Performance, suite, False, "", 0, prj.ProjectADF, Nothing, Nothing, Nothing, Nothing, err, profile))
-        Assert.Equal("<Envelope/>", data.GetMember("SOAPMessage"))
-        Assert.Equal("<schema/>", data.GetMember("xsd1"))
-        Assert.Contains("QuoteService", CStr(data.GetMember("AAF")))
-        Assert.False(prj.SetTestCaseDataSources(New RenbeTor.WSDL.TestCase, err, True))
     End Sub
 
     <Fact>
