@@ -145,10 +145,23 @@ Public Class SimulationControl
         If Simulation Is Nothing Then Return
         UpdateTimer.Enabled = False
         Simulation.Abort()
+        SaveResults()
         Simulation = Nothing
         BuildServers()
         btnStart.Enabled = Project IsNot Nothing
         btnStop.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the run's results as a log in the "results" folder beside the simulations, where the
+    ''' editor's results view reads them.
+    ''' </summary>
+    Private Sub SaveResults()
+        Dim Folder As String = IO.Path.Combine(CStr(Globals.Config_Info("profilesdirectory")), "results")
+        IO.Directory.CreateDirectory(Folder)
+        Using Writer As New IO.StreamWriter(IO.Path.Combine(Folder, IO.Path.GetFileNameWithoutExtension(ProjectFile) & "_" & Date.Now.ToString("yyyyMMdd_HHmmss") & ".xml"))
+            Call New XmlSerializer(GetType(TestResults)).Serialize(Writer, Results)
+        End Using
     End Sub
 
     ''' <summary>

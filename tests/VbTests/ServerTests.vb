@@ -110,6 +110,8 @@ Public Class ServerTests
 
     <Fact>
     Public Sub SimulationControlLoadsTheSampleAndAnswersThroughItsServers()
+        Dim Profiles As String = Path.Combine(Path.GetTempPath(), "simrun" & Guid.NewGuid.ToString("N"))
+        SOAPSimulatorServer.Globals.Config_Info("profilesdirectory") = Profiles
         Using Window As New SOAPSimulatorServer.SimulationControl
             Window.LoadProject(SampleProject())
             Assert.Equal(1, Window.Servers.Count)
@@ -129,8 +131,13 @@ Public Class ServerTests
             Finally
                 Window.StopSimulation()
             End Try
-            ' the listener is closed again
+            ' the listener is closed again, and the run's results are kept as a log
             Assert.ThrowsAny(Of WebException)(Sub() Post(Server.ListenerPrefix, "<x/>", "text/xml", 0, ""))
+            Dim Log As String = Directory.GetFiles(Path.Combine(Profiles, "results"), "StockQuote_*.xml").Single
+            Using Reader As New StreamReader(Log)
+                Assert.Equal(1, CType(New Xml.Serialization.XmlSerializer(GetType(TestResults)).Deserialize(Reader), TestResults).Details.Count)
+            End Using
+            Directory.Delete(Profiles, True)
         End Using
     End Sub
 
