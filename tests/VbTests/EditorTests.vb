@@ -186,6 +186,12 @@ Public Class EditorTests
         Run("LaunchSimulationServerToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Dim Copy As String = CStr(Run("GetServerSimulationFile", Path.Combine(Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "SOAPSimulatorServer.exe")))
         Dim Servers As List(Of Process) = StartedServers()
+        ' the child shows up under its name only once it has exec'd mono on the server
+        For Wait As Integer = 1 To 50
+            If Servers.Count > 0 Then Exit For
+            Threading.Thread.Sleep(200)
+            Servers = StartedServers()
+        Next
         Try
             Assert.Equal(File.ReadAllText(FileName), File.ReadAllText(Copy))
             Assert.Equal(1, Servers.Count)
