@@ -29,7 +29,15 @@ namespace SgSQLFileBrowser
                 c.Open();
                 using (var cmd = c.CreateCommand())
                 {
-                    cmd.CommandText = "EXEC master.sys.xp_dirtree N'" + folder.Replace("'", "''") + "', 1, " + (BrowseMode == BrowseMode.Files ? "1" : "0");
+                    cmd.CommandText = "EXEC master.sys.xp_dirtree @path, 1, @file";
+                    var path = cmd.CreateParameter();
+                    path.ParameterName = "@path";
+                    path.Value = folder;
+                    cmd.Parameters.Add(path);
+                    var file = cmd.CreateParameter();
+                    file.ParameterName = "@file";
+                    file.Value = BrowseMode == BrowseMode.Files ? 1 : 0;
+                    cmd.Parameters.Add(file);
                     var t = new DataTable();
                     using (var r = cmd.ExecuteReader()) t.Load(r);
                     return t;
