@@ -88,12 +88,7 @@ Partial Public Class WSDLCollection
     Public Function UpdateSuiteXMLReferance(ByVal OldID As String, ByVal NewID As String, ByVal Tests As WSDL.TestCaseCollection) As String
         Dim Changed As String = ""
         For Each W As WSDL In Me
-            For Each Tc As WSDL.TestCase In W.GetTestCases()
-                If Tests.GetByID(Tc.ID) Is Nothing Then Continue For
-                For Each S As TestSuite In Tc.Suites
-                    If S.ID = OldID Then S.ID = NewID : Changed = NewID
-                Next
-            Next
+            If SuiteReferences.Repoint(W.GetTestCases(), OldID, NewID, Tests) Then Changed = NewID
         Next
         Return Changed
     End Function
@@ -130,12 +125,7 @@ Partial Public Class CustomXMLCollection
     Public Function UpdateSuiteXMLReferance(ByVal OldID As String, ByVal NewID As String, ByVal Tests As WSDL.TestCaseCollection) As String
         Dim Changed As String = ""
         For Each X As CustomXML In Me
-            For Each Tc As WSDL.TestCase In X.Tests
-                If Tests.GetByID(Tc.ID) Is Nothing Then Continue For
-                For Each S As TestSuite In Tc.Suites
-                    If S.ID = OldID Then S.ID = NewID : Changed = NewID
-                Next
-            Next
+            If SuiteReferences.Repoint(X.Tests, OldID, NewID, Tests) Then Changed = NewID
         Next
         Return Changed
     End Function
@@ -144,3 +134,17 @@ End Class
 <System.Xml.Serialization.XmlInclude(GetType(WSDL.XMLClass))> _
 Partial Public Class CustomXML
 End Class
+
+Friend Module SuiteReferences
+    ''' <summary>Points the suite references of those of Cases that are among Tests from OldID to NewID; True when one changed.</summary>
+    Function Repoint(ByVal Cases As WSDL.TestCaseCollection, ByVal OldID As String, ByVal NewID As String, ByVal Tests As WSDL.TestCaseCollection) As Boolean
+        Dim Changed As Boolean = False
+        For Each Tc As WSDL.TestCase In Cases
+            If Tests.GetByID(Tc.ID) Is Nothing Then Continue For
+            For Each S As TestSuite In Tc.Suites
+                If S.ID = OldID Then S.ID = NewID : Changed = True
+            Next
+        Next
+        Return Changed
+    End Function
+End Module
