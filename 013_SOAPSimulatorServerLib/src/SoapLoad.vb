@@ -139,7 +139,7 @@ Imports SOAPSimulator.ShellTraceListener
     ''' <summary>
     ''' Starts each server's run loop on a thread of its own (kept in t) and returns. An exception
     ''' while starting is logged through StatusMessage and rethrown, which stops the loop so later
-    ''' servers are not started. Disabled, local-only and JMS servers are skipped.
+    ''' servers are not started. Disabled and local-only servers are skipped.
     ''' </summary>
     Public Sub StartSimulation()
         Dim i As Integer
@@ -171,10 +171,9 @@ Imports SOAPSimulator.ShellTraceListener
 
         ' Start thru simulator list and run the tests against each simulator
         For Each RuntimeServer In RuntimeServers
-            ' Do not process disabled OR local-only OR legacy simulators
+            ' Do not process disabled OR local-only simulators
             If Not RuntimeServer.IsEnabled OrElse _
-               RuntimeServer.IsLocalOnly OrElse _
-               RuntimeServer.ListenerType = RenbeTor.ServerListenerSettings.ServerListenerSettingsType.JMS Then Continue For
+               RuntimeServer.IsLocalOnly Then Continue For
 
             ' Initialize statistic counters
             Me.RunStats = New TestResultCollection
@@ -194,8 +193,7 @@ Imports SOAPSimulator.ShellTraceListener
             ReplacementTable = New VariableTable(RuntimeServer.ServerListenerInfo)
             License = New MeltaNex.ComponentLicenseSimulator(0)
 
-            ' Only WEBSPHERE_MQ gets its own branch. Every other type that reaches here runs the
-            ' HTTP loop; JMS was already skipped above.
+            ' WEBSPHERE_MQ and JMS get their own branches. Every other type runs the HTTP loop.
             Select Case RuntimeServer.ListenerType
                 Case RenbeTor.ServerListenerSettings.ServerListenerSettingsType.WEBSPHERE_MQ
 
@@ -207,6 +205,16 @@ Imports SOAPSimulator.ShellTraceListener
                         RaiseEvent StatusMessage("ERROR", "Unexpected error while simulating : " & ex.ToString)
 
                         ' Re-throw the error
+                        Throw (ex)
+                    End Try
+
+                Case RenbeTor.ServerListenerSettings.ServerListenerSettingsType.JMS
+
+                    Try
+                        StartServerThread(RuntimeServer, AddressOf RunSimulatorJMS)
+                        RaiseEvent StatusMessage("INFO", "Starting JMS simulator " & RuntimeServer.Name & ", Thread ID:" & CStr(t(t.Length - 1).ManagedThreadId))
+                    Catch ex As Exception
+                        RaiseEvent StatusMessage("ERROR", "Unexpected error while simulating : " & ex.ToString)
                         Throw (ex)
                     End Try
 

@@ -534,13 +534,6 @@ Public Class ServerTests
         Servers.Add(New RuntimeServer(Settings, QuoteTests()))
         Dim Load As New SoapLoad(Servers)
         Load.StartSimulation()
-        Load.RunStats = New TestResultCollection
-        ' StartSimulation leaves JMS listeners to the caller: run the JMS loop on a thread of its own
-        Dim Worker As New Threading.Thread(Sub()
-                                               Servers.AssignThread(Servers(0))
-                                               Load.RunSimulatorJMS()
-                                           End Sub)
-        Worker.Start()
         Try
             Dim Err As String = ""
             Dim Client As GarroTro.IMessageProvider = GarroTro.MessageProviderManager.GetInterfaceClassInstance(AppDomain.CurrentDomain.BaseDirectory, GarroTro.MessageProviderManager.MessageProviderType.JMS, Err)
@@ -553,9 +546,9 @@ Public Class ServerTests
             Assert.True(Client.GetMessage(Reply, Header, Correlation, Err), Err)
             Assert.Equal("<q>Topic 42</q>", Reply)
             Client.DisconnectQueueManager(Err)
+            Assert.Equal(1, Servers(0).Statistics.NbrOfSucceedMessages)
         Finally
             Load.Abort()
-            Worker.Join(5000)
             Directory.Delete(Data, True)
         End Try
     End Sub
