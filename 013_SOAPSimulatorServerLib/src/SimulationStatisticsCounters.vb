@@ -115,33 +115,31 @@ End Class
 Partial Public Class SimulationStatisticsCollection
     Public ReadOnly Property TotalMessages() As Integer
         Get
-            Dim n As Integer
-            For Each s As SimulationStatistics In Me.InnerList : n += s.TotalMessages : Next
-            Return n
+            Return Total(Function(s) s.TotalMessages)
         End Get
     End Property
 
     Public ReadOnly Property TotalPolicyPassKeys() As Integer
         Get
-            Dim n As Integer
-            For Each s As SimulationStatistics In Me.InnerList : n += s.TotalPolicyPassKeys : Next
-            Return n
+            Return Total(Function(s) s.TotalPolicyPassKeys)
         End Get
     End Property
 
     Public ReadOnly Property TotalPolicyFailKeys() As Integer
         Get
-            Dim n As Integer
-            For Each s As SimulationStatistics In Me.InnerList : n += s.TotalPolicyFailKeys : Next
-            Return n
+            Return Total(Function(s) s.TotalPolicyFailKeys)
         End Get
     End Property
 
     Public ReadOnly Property TotalPolicyMessageKey() As Integer
         Get
-            Dim n As Integer
-            For Each s As SimulationStatistics In Me.InnerList : n += s.TotalPolicyMessageKey : Next
-            Return n
+            Return Total(Function(s) s.TotalPolicyMessageKey)
         End Get
     End Property
+
+    Private Function Total(ByVal Count As Func(Of SimulationStatistics, Integer)) As Integer
+        Dim n As Integer
+        For Each s As SimulationStatistics In Me.InnerList : n += Count(s) : Next
+        Return n
+    End Function
 End Class
