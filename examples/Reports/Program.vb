@@ -23,13 +23,15 @@ Module Program
         Rules.Groups.Name = "Quote rules"
         Rules.Groups.Add(New AVD.AVDGroup With {.Name = "Known symbol", .Root = "Functional", .ID = "QUOTE1", .Severity = AVD.AVDGroup.AVDSeverity.Medium})
 
+        ' The trial state the programs pass (ActiveLicense Is Nothing OrElse .Trial): no licence here, so a trial
+        Const IsTrial As Boolean = True
         If Array.IndexOf(Args, "show") >= 0 Then
             ' G1 on screen: the report control as a host window holds it
             Dim Window As New Form With {.Text = "Reports", .Width = 560, .Height = 80}
             Dim Control As New GenerateReportControl With {.Dock = DockStyle.Fill}
             Window.Controls.Add(Control)
             Control.Initialize()
-            Control.UpdateReportOptions(False)
+            Control.UpdateReportOptions(IsTrial)
             Control.UpdateResults("", Results, SOAPSimulatorReports.LogViewSettings.All, Rules)
             Application.Run(Window)
             Return
@@ -40,7 +42,7 @@ Module Program
         ' G1: each report type exported as PDF
         For Each Name As String In SOAPSimulatorReports.GetReportTypes()
             Dim Pdf As String = Path.Combine(OutDir, Name & ".pdf")
-            Reports.GenerateReport(Rules, SOAPSimulatorReports.ConvertShortReportName(Name), Results, "", SOAPSimulatorReports.LogViewSettings.All, False, Pdf)
+            Reports.GenerateReport(Rules, SOAPSimulatorReports.ConvertShortReportName(Name), Results, "", SOAPSimulatorReports.LogViewSettings.All, IsTrial, Pdf)
             Console.WriteLine("G1 " & Pdf & If(File.Exists(Pdf), "", " (not written)"))
         Next
         ' G2: baseline against response of each transaction

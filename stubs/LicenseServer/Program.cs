@@ -9,7 +9,8 @@ namespace LicenseServer
     {
         /// <summary>
         /// LicenseServer.exe [activation port] [lease port] (defaults 9551 and 9550, on 127.0.0.1).
-        /// Activation requests get "INVALID"; lease requests get "1:" and the encoded refusal text.
+        /// Activation requests get "INVALID", trial requests "FINGERPRINTBLOCKED" (the refusal the trial dialog shows);
+        /// lease requests get "1:" and the encoded refusal text.
         /// </summary>
         public static void Main(string[] args)
         {
@@ -24,7 +25,7 @@ namespace LicenseServer
                 var c = l.GetContext();
                 string answer = c.Request.Url.Port.ToString() == lease
                     ? "1:" + Uri.EscapeDataString(Convert.ToBase64String(Encoding.UTF8.GetBytes("The license server has no license available for this request.")))
-                    : "INVALID";
+                    : c.Request.Url.AbsolutePath.EndsWith("activateSimulatorTrial.php") ? "FINGERPRINTBLOCKED" : "INVALID";
                 Console.WriteLine(c.Request.Url.PathAndQuery + " -> refused");
                 byte[] b = Encoding.UTF8.GetBytes(answer);
                 c.Response.OutputStream.Write(b, 0, b.Length);

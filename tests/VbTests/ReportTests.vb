@@ -104,10 +104,12 @@ Public Class ReportTests
             Load.Abort()
         End Try
         Dim Reports As SOAPSimulatorReports = NewReports()
-        Reports.GenerateReport(New AVD, SOAPSimulatorReports.SIMULATION_FUNCTIONAL_SUMMARY, Load.Results, "", SOAPSimulatorReports.LogViewSettings.All, False, "")
+        Dim Closer As Windows.Forms.Timer = CloseMessageBoxes(New List(Of String))
+        Reports.GenerateReport(New AVD, SOAPSimulatorReports.SIMULATION_FUNCTIONAL_SUMMARY, Load.Results, "", SOAPSimulatorReports.LogViewSettings.All, True, "")
         Try
             Assert.Contains("| Quotes |  | ABC quote | Pass |", Shown(OpenViewers().Single))
         Finally
+            Closer.Stop()
             CloseViewers()
         End Try
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "server-" & Guid.NewGuid.ToString("N"))
@@ -131,18 +133,23 @@ Public Class ReportTests
         Dim Host As New Form
         Host.Controls.Add(Control)
         Host.Show()
+        Dim Messages As New List(Of String)
+        Dim Closer As Windows.Forms.Timer = CloseMessageBoxes(Messages)
         Try
             InstallReportFiles()
             Control.Initialize()
-            Control.UpdateReportOptions(False)
+            ' The programs pass the active licence's trial state: with no licence, a trial
+            Control.UpdateReportOptions(True)
             Control.UpdateResults("", SampleResults(), SOAPSimulatorReports.LogViewSettings.All, SampleAVD())
             Control.Controls.OfType(Of Button).First.PerformClick()
             Dim Viewer As CrystalReportViewer = OpenViewers().Single
             Assert.Contains("Simulation Functional Analysis", Shown(Viewer))
             Assert.Contains("ABCquote", Shown(Viewer))
             Assert.Contains("Unknown", Shown(Viewer))
-            Assert.True(Viewer.ShowExportButton And Viewer.ShowPrintButton)
+            Assert.False(Viewer.ShowExportButton Or Viewer.ShowPrintButton)
+            Assert.Contains("disabled with the trial license", Messages.Single)
         Finally
+            Closer.Stop()
             CloseViewers()
             Host.Close()
         End Try
@@ -152,9 +159,10 @@ Public Class ReportTests
     Public Sub EachReportTypeShowsItsDataAndExportsItAsPdf()
         Dim Reports As SOAPSimulatorReports = NewReports()
         Dim Pdf As String = Path.Combine(Path.GetTempPath(), "governance-" & Guid.NewGuid.ToString("N") & ".pdf")
+        Dim Closer As Windows.Forms.Timer = CloseMessageBoxes(New List(Of String))
         Try
             For Each Name As String In SOAPSimulatorReports.GetReportTypes()
-                Reports.GenerateReport(SampleAVD(), SOAPSimulatorReports.ConvertShortReportName(Name), SampleResults(), "", SOAPSimulatorReports.LogViewSettings.All, False, "")
+                Reports.GenerateReport(SampleAVD(), SOAPSimulatorReports.ConvertShortReportName(Name), SampleResults(), "", SOAPSimulatorReports.LogViewSettings.All, True, "")
             Next
             Dim Texts As List(Of String) = OpenViewers().Select(Function(v) Shown(v)).ToList()
             Assert.Equal(3, Texts.Count)
@@ -169,12 +177,13 @@ Public Class ReportTests
             Assert.Contains("Security | SEC1 | 1 | Not signed |  | 2 | 127.0.0.1 | Unknown", Texts(2))
             CloseViewers()
 
-            Reports.GenerateReport(SampleAVD(), SOAPSimulatorReports.SIMULATION_GOVERNANCE, SampleResults(), "", SOAPSimulatorReports.LogViewSettings.All, False, Pdf)
+            Reports.GenerateReport(SampleAVD(), SOAPSimulatorReports.SIMULATION_GOVERNANCE, SampleResults(), "", SOAPSimulatorReports.LogViewSettings.All, True, Pdf)
             Assert.Empty(OpenViewers())
             Dim Text As String = File.ReadAllText(Pdf)
             Assert.StartsWith("%PDF", Text)
             Assert.Contains("(Security | D | 67 | 1 | 1 | 2 | 1) Tj", Text)
         Finally
+            Closer.Stop()
             CloseViewers()
             File.Delete(Pdf)
         End Try
