@@ -7,7 +7,6 @@ using System.Linq;
 using System.Net;
 using System.Text;
 using System.Windows.Forms;
-using COMPAREFILESXLib;
 using DiffPlex;
 using DiffPlex.DiffBuilder;
 using DiffPlex.DiffBuilder.Model;
@@ -28,11 +27,8 @@ namespace AxCOMPAREFILESXLib
         }
     }
 
-    public class AxCompareFilesX : Control, ISupportInitialize, _DCompareFilesX
+    public class AxCompareFilesX : Control, ISupportInitialize
     {
-        // Change types of FileCompareResultsGet: lines changed, only in the master, only in the source.
-        public const int ChangeChanged = 1, ChangeDeleted = 2, ChangeInserted = 3;
-
         private string masterText, sourceText;
         private DiffResult result;
 
@@ -86,25 +82,6 @@ namespace AxCOMPAREFILESXLib
             }
         }
 
-        public bool FileCompareBegin() { return FileCompareBeginSynchronous(); }
-        public void FileCompareAbort() { }
-
-        public int FileCompareResultsCount() { return result == null ? 0 : result.DiffBlocks.Count; }
-
-        // Lines are 1-based; an empty side has its end one line before its start.
-        public bool FileCompareResultsGet(int ResultIndex, ref int ChangeType, ref int MasterStart, ref int MasterEnd, ref int SourceStart, ref int SourceEnd)
-        {
-            if (result == null || ResultIndex < 0 || ResultIndex >= result.DiffBlocks.Count)
-                return false;
-            DiffBlock b = result.DiffBlocks[ResultIndex];
-            ChangeType = b.DeleteCountA == 0 ? ChangeInserted : b.InsertCountB == 0 ? ChangeDeleted : ChangeChanged;
-            MasterStart = b.DeleteStartA + 1;
-            MasterEnd = b.DeleteStartA + b.DeleteCountA;
-            SourceStart = b.InsertStartB + 1;
-            SourceEnd = b.InsertStartB + b.InsertCountB;
-            return true;
-        }
-
         // Writes the last compare's report as HTML (Format 1): both files side by side, changed rows coloured.
         public int FileCompareCreateReport(string TargetFile, int Format, int Style)
         {
@@ -131,14 +108,5 @@ namespace AxCOMPAREFILESXLib
             File.WriteAllText(TargetFile, sb.ToString());
             return count;
         }
-
-        public bool DirCompareBegin() { throw new NotSupportedException("Directory compare"); }
-        public void DirCompareAbort() { }
-        public bool DirCompareResultsGet(int ResultIndex, ref string FileName, ref string DirMaster, ref string DirSource, ref int IsFile, ref int OnlyInSource, ref int OnlyInMaster, ref int SizeDifferent, ref int DateDifferent, ref int ContentDifferent) { return false; }
-        public bool DirSaveDataToTabFile(string FileName) { return false; }
-        public bool AlignmentChangeAdd(int ChangeType, int LineStart, int LineEnd, int NumLines) { return false; }
-        public bool AlignmentChangeClear() { return false; }
-        public bool AlignmentChangeUndo() { return false; }
-        public void AboutBox() { }
     }
 }
