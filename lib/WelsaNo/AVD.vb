@@ -7,7 +7,6 @@
 
     <Serializable()> Public Class MatchResult
         Public Name As String
-        Public GroupName As String
         Public Value As String
     End Class
 

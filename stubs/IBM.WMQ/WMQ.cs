@@ -11,7 +11,6 @@ namespace IBM.WMQ
         public const int MQOO_INPUT_AS_Q_DEF = 1, MQOO_INPUT_SHARED = 2, MQOO_INPUT_EXCLUSIVE = 4, MQOO_OUTPUT = 16, MQOO_INQUIRE = 32;
         public const int MQGMO_WAIT = 1, MQGMO_FAIL_IF_QUIESCING = 0x2000;
         public const string MQFMT_NONE = "        ", MQFMT_STRING = "MQSTR   ";
-        public const int MQCC_FAILED = 2;
         public const int MQRC_CONNECTION_BROKEN = 2009, MQRC_HCONN_ERROR = 2018, MQRC_NO_MSG_AVAILABLE = 2033,
             MQRC_NOT_OPEN_FOR_INPUT = 2037, MQRC_NOT_OPEN_FOR_OUTPUT = 2039, MQRC_Q_MGR_NAME_ERROR = 2058,
             MQRC_UNKNOWN_OBJECT_NAME = 2085;
@@ -43,17 +42,13 @@ namespace IBM.WMQ
     /// <summary>Message is the reason name, e.g. MQRC_NO_MSG_AVAILABLE.</summary>
     public class MQException : Exception
     {
-        public int CompletionCode, ReasonCode;
-        public MQException(int completionCode, int reasonCode) : base(ReasonName(reasonCode))
-        {
-            CompletionCode = completionCode; ReasonCode = reasonCode;
-        }
+        public MQException(int reasonCode) : base(ReasonName(reasonCode)) { }
         static string ReasonName(int rc)
         {
             foreach (var f in typeof(MQC).GetFields())
                 if (f.Name.StartsWith("MQRC_") && (int)f.GetValue(null) == rc) return f.Name;
             return "MQRC " + rc;
         }
-        internal static MQException Failed(int rc) { return new MQException(MQC.MQCC_FAILED, rc); }
+        internal static MQException Failed(int rc) { return new MQException(rc); }
     }
 }
