@@ -589,6 +589,8 @@ Public Class SOAPSimulatorSettings
             ' The combo text is saved verbatim, so a hand-typed value is restored exactly as
             ' typed.
             Suite.SetValue("WSDLSOAPVersion", cbSOAPVersion.Text)
+            Suite.SetValue("OptimizedOptionalElementDepth", txOptimizedOptionalElementDepth.Text)
+            Suite.SetValue("OptimizedRecursiveElementDepth", txOptimizedRecursiveElementDepth.Text)
 
             If cbUseNill.Checked = True Then
                 Suite.SetValue("UseXSINil", "1")

@@ -307,6 +307,26 @@ Public Class ProjectClassTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Settings_OptimizationDepthsSetInTheAdvancedDialog_AreThereInTheNextDialog()
+        Using s As New SOAPSimulatorSettings
+            s.Initialize(New FenroRo.XMLControls.XMLControlViewSettings)
+            Using w As New ModalWatcher(Sub(f)
+                                            Ctl(Of TextBox)(f, "txOptionalElementDepth").Text = "7"
+                                            Ctl(Of TextBox)(f, "txElementRecursion").Text = "3"
+                                            f.DialogResult = DialogResult.OK
+                                        End Sub)
+                Click(s, "btnAdvancedOptimization_Click")
+            End Using
+            Click(s, "btnOK_Click")
+        End Using
+        Using s As New SOAPSimulatorSettings
+            s.Initialize(New FenroRo.XMLControls.XMLControlViewSettings)
+            Assert.Equal("7", Ctl(Of TextBox)(s, "txOptimizedOptionalElementDepth").Text)
+            Assert.Equal("3", Ctl(Of TextBox)(s, "txOptimizedRecursiveElementDepth").Text)
+        End Using
+    End Sub
+
     ''' <summary>Answers an input box (a form holding a text box) with Text and OK; closes other forms.</summary>
     Private Shared Function AnswerInput(ByVal Text As String) As Action(Of Form)
         Return Sub(f)
