@@ -195,6 +195,7 @@ Partial Public Class Activation
         '
         'LinkLabelProxy
         '
+        Me.LinkLabelProxy.AutoSize = True
         Me.LinkLabelProxy.Location = New System.Drawing.Point(274, 359)
         Me.LinkLabelProxy.Name = "LinkLabelProxy"
         Me.LinkLabelProxy.Size = New System.Drawing.Size(80, 13)
