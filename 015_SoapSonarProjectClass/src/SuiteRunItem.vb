@@ -192,6 +192,20 @@ Public Class SuiteRunItem
     End Sub
 
     ''' <summary>
+    ''' Shows or hides the run's figures in PanelDetailed; the button's text tells which a click does.
+    ''' </summary>
+    Private Sub btnDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDetails.Click
+        PanelDetailed.Visible = Not PanelDetailed.Visible
+        If PanelDetailed.Visible Then
+            ' View results and this button sit over the panel's top edge; they stay on top to be clicked.
+            PanelDetailed.SendToBack()
+            btnDetails.Text = "<< Details"
+        Else
+            btnDetails.Text = "Details >>"
+        End If
+    End Sub
+
+    ''' <summary>
     ''' The host handles this event to open the results. A test group named "Group1" yields
     ''' "Group1.xml".
     ''' </summary>

@@ -212,6 +212,27 @@ Public Class SoapSonarTests
     End Sub
 
     <Fact>
+    Public Sub SuiteRunItem_DetailsShowsAndHidesTheRunsFigures()
+        Dim item As SuiteRunItem = Nothing
+        Run("http://127.0.0.1:1/none/", item)
+        Using f As New Form
+            f.Controls.Add(item)
+            f.Show()
+            Dim details = item.Controls.Find("PanelDetailed", True)(0), btn = item.Controls.Find("btnDetails", True)(0)
+            Assert.False(details.Visible)
+            Click(item, "btnDetails")
+            Assert.True(item.Controls.Find("lbNetworkErrors", True)(0).Visible)
+            Assert.Equal("4 / 100%", item.Controls.Find("lbNetworkErrors", True)(0).Text)
+            Assert.Equal("<< Details", btn.Text)
+            ' The button stays within reach, over the panel, to hide it again.
+            Assert.Same(btn, btn.Parent.GetChildAtPoint(New Drawing.Point(btn.Left + 5, btn.Top + 5)))
+            Click(item, "btnDetails")
+            Assert.False(details.Visible)
+            Assert.Equal("Details >>", btn.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SuiteRunItem_CountsNetworkErrorsAndTicksSafelyBeforeInitialize()
         Dim idle As New SuiteRunItem
         idle.GetType().GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(idle, {Nothing, EventArgs.Empty})
