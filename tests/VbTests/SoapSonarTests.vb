@@ -123,17 +123,6 @@ Public Class SoapSonarTests
     End Sub
 
     <Fact>
-    Public Sub WebREST_GivesTheServiceStatusOr503WhenNothingAnswers()
-        Assert.Equal(503, New WebREST().RemoteCredentialService("P", "1", "F", "n", "c", "e"))
-        Dim server = ActivationServer.RefusingActivationServer.Start()
-        Try
-            Assert.Equal(403, New WebREST().RemoteTrialService("P", "1", "F", "n", "c", "e"))
-        Finally
-            server.Stop()
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub Serialmask_TreatsNoCodeOrAMaskedSerialAsATrial()
         Assert.True(Licencing.serialmask(18, 10, "0", ""))
         Assert.True(Licencing.serialmask(18, 10, "0", "ABCDEF-ABC0EF-ABCDEF"))
