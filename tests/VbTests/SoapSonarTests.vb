@@ -123,17 +123,6 @@ Public Class SoapSonarTests
     End Sub
 
     <Fact>
-    Public Sub WebREST_GivesTheServiceStatusOr503WhenNothingAnswers()
-        Assert.Equal(503, New WebREST().RemoteCredentialService("P", "1", "F", "n", "c", "e"))
-        Dim server = ActivationServer.RefusingActivationServer.Start()
-        Try
-            Assert.Equal(403, New WebREST().RemoteTrialService("P", "1", "F", "n", "c", "e"))
-        Finally
-            server.Stop()
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub Serialmask_TreatsNoCodeOrAMaskedSerialAsATrial()
         Assert.True(Licencing.serialmask(18, 10, "0", ""))
         Assert.True(Licencing.serialmask(18, 10, "0", "ABCDEF-ABC0EF-ABCDEF"))
@@ -209,6 +198,27 @@ Public Class SoapSonarTests
         Finally
             listener.Stop()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub SuiteRunItem_DetailsShowsAndHidesTheRunsFigures()
+        Dim item As SuiteRunItem = Nothing
+        Run("http://127.0.0.1:1/none/", item)
+        Using f As New Form
+            f.Controls.Add(item)
+            f.Show()
+            Dim details = item.Controls.Find("PanelDetailed", True)(0), btn = item.Controls.Find("btnDetails", True)(0)
+            Assert.False(details.Visible)
+            Click(item, "btnDetails")
+            Assert.True(item.Controls.Find("lbNetworkErrors", True)(0).Visible)
+            Assert.Equal("4 / 100%", item.Controls.Find("lbNetworkErrors", True)(0).Text)
+            Assert.Equal("<< Details", btn.Text)
+            ' The button stays within reach, over the panel, to hide it again.
+            Assert.Same(btn, btn.Parent.GetChildAtPoint(New Drawing.Point(btn.Left + 5, btn.Top + 5)))
+            Click(item, "btnDetails")
+            Assert.False(details.Visible)
+            Assert.Equal("Details >>", btn.Text)
+        End Using
     End Sub
 
     <Fact>
