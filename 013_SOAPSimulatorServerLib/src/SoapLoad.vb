@@ -646,7 +646,7 @@ Imports SOAPSimulator.ShellTraceListener
             SyncLock Me.Results
                 ' The reports look the answered test case up in Results.TC by TCIndex
                 CurrentResult.TCIndex = Me.Results.TC.Count
-                Me.Results.AddTC(Server.WSDLAlias, Server.Name, "", CurrentResult.TestName, Server.ListenerPrefix, CurrentRequestHeader, CurrentRequest, Nothing, Nothing)
+                Me.Results.AddTC(Server.WSDLAlias, Server.Name, If(TypeOf TC?.Parent Is RenbeTor.WSDL.WSDLOperation, CType(TC.Parent, RenbeTor.WSDL.WSDLOperation).Name, ""), CurrentResult.TestName, Server.ListenerPrefix, CurrentRequestHeader, CurrentRequest, Nothing, Nothing)
                 Me.Results.Details.Add(CurrentResult)
                 If Not Me.Results.TestCaseStats Is Nothing Then Me.Results.TestCaseStats.Add(StatItem)
             End SyncLock
