@@ -630,6 +630,7 @@ Imports SOAPSimulator.ShellTraceListener
         If Not TC Is Nothing Then
             CurrentResult.TestCaseID = TC.ID
             CurrentResult.TestName = TC.TestName
+            CurrentResult.BaselineCriteria = New BaselineCriteria With {.BaselineRequest = TC.Request, .BaselineResponse = TC.Response}
         End If
 
         ' A matched rule counts as a pass, a fault as a failure

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The baseline a result is compared with in the baseline difference report (003): the request
-''' and response recorded when the test case was baselined; Nothing when it has none.
+''' and response of the test case that answered it; Nothing when no test case matched.
 ''' </summary>
 Partial Public Class TestResult
     Public BaselineCriteria As BaselineCriteria
