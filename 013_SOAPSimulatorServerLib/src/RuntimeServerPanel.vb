@@ -92,7 +92,7 @@ Public Class RuntimeServerPanel
             Me.ListenerTree.BackColor = Color.Yellow
 
             linkWSDL.Links.Clear()
-            ' The link covers the whole current text (length 3 for "...") and carries the server
+            ' The link covers the whole current text (the URI from BuildURI) and carries the server
             ' object as its data.
             linkWSDL.Links.Add(0, linkWSDL.Text.Length, ServerID)
             linkWSDL.Visible = True
@@ -200,7 +200,15 @@ Public Class RuntimeServerPanel
 
     Private Sub BuildURI()
         Dim MessageProvider_Name As String
-
+        linkWSDL.Text = m_RuntimeServer.GetURIList(ListenerPath)(0)
+        With m_RuntimeServer.ServerListenerInfo.MqSeriesSettings
+            lbMqServer.Text = .MqHostName & ":" & .MqPort : lbMqQueueManager.Text = .MqQueueManagerName : lbMqChannel.Text = .MqChannelName
+            lbMqPutQueue.Text = .MqPutQueueName : lbMqGetQueue.Text = .MqGetQueueName
+        End With
+        With m_RuntimeServer.ServerListenerInfo.JmsSettings
+            lbJmsJvm.Text = .JmsJvmPath : lbJmsNaming.Text = .JmsNamingFactoryInitial : lbJmsProviderUri.Text = .JmsNamingProviderUrl
+            lbJMSPutQueue.Text = .JmsPutQueueName : lbJmsGetQueue.Text = .JmsGetQueueName
+        End With
     End Sub
 
     Private Sub cbListeners_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
