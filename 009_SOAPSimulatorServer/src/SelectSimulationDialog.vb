@@ -6,8 +6,8 @@ Imports FentaVan.WSDL.API
 Public Class SelectSimulationDialog
 
     ''' <summary>
-    ''' Set only by lbFiles_ItemSelectionChanged to the full path of the chosen row, and Nothing
-    ''' until a row is selected.
+    ''' Set by lbFiles_ItemSelectionChanged to the full path of the chosen row, or by Browse to the
+    ''' chosen file, and Nothing until either happens.
     ''' </summary>
     Public SelectedProjectFile As String
 
@@ -74,6 +74,7 @@ Public Class SelectSimulationDialog
         wsdl_location = BrowseForProjectFile()
         If wsdl_location <> "" Then
             WSDLDoc.Text = wsdl_location
+            SelectedProjectFile = wsdl_location
         End If
 
     End Sub
@@ -81,7 +82,7 @@ Public Class SelectSimulationDialog
     Private Function BrowseForProjectFile() As String
 
         ' When that option is checked, an empty string comes back and btnBrowse_Click leaves
-        ' WSDLDoc's text as it was.
+        ' WSDLDoc's text and SelectedProjectFile as they were.
         If Globals.Options_Dialog.ProjectPathCheckBox.Checked Then
 
             Return ""
