@@ -39,15 +39,21 @@ namespace Dundas.Charting.WinControl
         public LabelStyleSettings LabelStyle { get; } = new LabelStyleSettings();
     }
 
-    public class SeriesCollection : List<Series> { }
+    /// <summary>The chart's series; adding or clearing repaints the chart.</summary>
+    public class SeriesCollection : List<Series>
+    {
+        internal Control Owner;
+        public new void Add(Series s) { base.Add(s); Owner.Invalidate(); }
+        public new void Clear() { base.Clear(); Owner.Invalidate(); }
+    }
 
     public class Chart : Control, ISupportInitialize
     {
         static readonly Color[] Palette = { Color.SteelBlue, Color.Orange, Color.SeaGreen, Color.IndianRed, Color.MediumPurple };
-        public SeriesCollection Series { get; } = new SeriesCollection();
+        public SeriesCollection Series { get; }
         public bool SuppressExceptions { get; set; }
 
-        public Chart() { SetStyle(ControlStyles.SupportsTransparentBackColor | ControlStyles.OptimizedDoubleBuffer | ControlStyles.ResizeRedraw, true); }
+        public Chart() { Series = new SeriesCollection { Owner = this }; SetStyle(ControlStyles.SupportsTransparentBackColor | ControlStyles.OptimizedDoubleBuffer | ControlStyles.ResizeRedraw, true); }
         public void BeginInit() { }
         public void EndInit() { Invalidate(); }
 
