@@ -214,21 +214,11 @@ Public Class ServerTests
     End Sub
 
     <Fact>
-    Public Sub SuccessChartsDrawTheirCounts()
+    Public Sub SuccessChartsCountSuccessesAndFailures()
         Using Charts As New StatusPanelSuccessCharts
-            Dim Results As New Hashtable From {{"a", True}, {"b", False}, {"c", True}}
-            Charts.UpdateData(Results, Nothing, Nothing)
-            Dim Bmp As Bitmap = Charts.GetSuccessChartBitmap()
-            Dim Green As Integer, Red As Integer
-            For x As Integer = 0 To Bmp.Width - 1 Step 2
-                For y As Integer = 0 To Bmp.Height - 1 Step 2
-                    Dim c As Color = Bmp.GetPixel(x, y)
-                    If c.ToArgb = UIConstants.GreenColor.ToArgb Then Green += 1
-                    If c.ToArgb = UIConstants.RedColor.ToArgb Then Red += 1
-                Next
-            Next
-            ' two successes to one failure: about twice as much green as red
-            Assert.InRange(Green / Math.Max(Red, 1), 1.6, 2.4)
+            Charts.UpdateData(New Hashtable From {{"a", True}, {"b", False}, {"c", True}}, Nothing, Nothing)
+            Dim Chart As Dundas.Charting.WinControl.Chart = CType(Member(Charts, "ChartFunctionalAnalysis"), Dundas.Charting.WinControl.Chart)
+            Assert.Equal({"Successful:2", "Failed:1"}, Chart.Series.Single.Points.Select(Function(p) p.AxisLabel & ":" & p.YValues(0)).ToArray)
         End Using
     End Sub
 
