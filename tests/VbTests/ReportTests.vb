@@ -113,8 +113,12 @@ Public Class ReportTests
         Dim Dir As String = Path.Combine(Path.GetTempPath(), "server-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Dir)
         Try
-            Assert.Equal("", Reports.GenerateBaselineDiffReport(Load.Results, Dir, "run.htm", SOAPSimulatorReports.LogViewSettings.All))
-            Assert.Contains("&lt;q&gt;Quotes 42&lt;/q&gt;", File.ReadAllText(Path.Combine(Dir, "run", "diffresponse.1.htm")))
+            ' the matched request only, its response against the answering test case's
+            Assert.Equal("", Reports.GenerateBaselineDiffReport(Load.Results, Dir, "run.htm", SOAPSimulatorReports.LogViewSettings.Matching))
+            Dim Diff As String = File.ReadAllText(Path.Combine(Dir, "run", "diffresponse.1.htm"))
+            Assert.Contains("<td>1</td><td>&lt;q&gt;$fn:name$ 42&lt;/q&gt;</td><td>1</td><td>&lt;q&gt;Quotes 42&lt;/q&gt;</td>", Diff)
+            Assert.False(File.Exists(Path.Combine(Dir, "run", "diffresponse.2.htm")))
+            Assert.DoesNotContain("$CRITERIAVIEW$", File.ReadAllText(Path.Combine(Dir, "run.htm")))
             Using s As New FileStream(Path.Combine(Dir, "run.xml"), FileMode.Create)
                 Call New XmlSerializer(GetType(TestResults)).Serialize(s, Load.Results)
             End Using

@@ -124,8 +124,11 @@ Public Class ServerTests
                 Assert.Equal(200, Status)
                 Assert.Contains("<price>42.50</price><served-by>StockQuote listener</served-by>", Body)
                 Assert.DoesNotContain("$fn:", Body)
+                ' then one request no rule matches, and a matched one again
+                Post(Server.ListenerPrefix, String.Format(QuoteRequest, "MSFT").Replace("urn:q", "urn:stockquote"), "text/xml", Status, ContentType)
+                Post(Server.ListenerPrefix, String.Format(QuoteRequest, "ABC").Replace("urn:q", "urn:stockquote"), "text/xml", Status, ContentType)
                 Window.UpdateStatistics()
-                Assert.Equal(1, Server.Statistics.NbrOfSucceedMessages)
+                Assert.Equal(2, Server.Statistics.NbrOfSucceedMessages)
                 Dim Panels As Control = CType(Member(Window, "PanelServers"), Control)
                 Assert.IsType(Of RuntimeServerPanel)(Panels.Controls(0))
             Finally
@@ -135,7 +138,11 @@ Public Class ServerTests
             Assert.ThrowsAny(Of WebException)(Sub() Post(Server.ListenerPrefix, "<x/>", "text/xml", 0, ""))
             Dim Log As String = Directory.GetFiles(Path.Combine(Profiles, "results"), "StockQuote_*.xml").Single
             Using Reader As New StreamReader(Log)
-                Assert.Equal(1, CType(New Xml.Serialization.XmlSerializer(GetType(TestResults)).Deserialize(Reader), TestResults).Details.Count)
+                ' each result says whether a rule matched, carries only its own error, and names its operation
+                Dim Results As TestResults = CType(New Xml.Serialization.XmlSerializer(GetType(TestResults)).Deserialize(Reader), TestResults)
+                Assert.Equal({True, False, True}, Results.Details.Cast(Of TestResult).Select(Function(r) r.Enabled).ToArray)
+                Assert.Equal({"", "No simulation rule matches the request.", ""}, Results.Details.Cast(Of TestResult).Select(Function(r) r.AdditionalInfo).ToArray)
+                Assert.Equal("GetQuote", Results.TC(Results.Details(2).TCIndex).Operation)
             End Using
             Directory.Delete(Profiles, True)
         End Using
@@ -373,6 +380,23 @@ Public Class ServerTests
                 Files.Items(1).Selected = True
                 Application.DoEvents()
                 Assert.Equal(Files.Items(1).Text, Dialog.SelectedProjectFile)
+                ' Browse picks a file outside the list (the file dialog is answered), then OK takes it
+                Dim Other As String = Path.Combine(Profiles, "other.xml")
+                File.Copy(SampleProject(), Other)
+                Dim Picker As New Timer With {.Interval = 100}
+                AddHandler Picker.Tick, Sub()
+                                            For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                                Picker.Stop()
+                                                Dim Open As Button = F.Controls.OfType(Of Button).First(Function(b) b.Text = "Open")
+                                                F.Controls.OfType(Of ComboBox).First(Function(c) c.Top = Open.Top).Text = Other
+                                                Open.PerformClick()
+                                            Next
+                                        End Sub
+                Picker.Start()
+                Invoke(Dialog, "btnBrowse_Click")
+                Invoke(Dialog, "btnOK_Click")
+                Assert.Equal(DialogResult.OK, Dialog.DialogResult)
+                Assert.Equal(Other, Dialog.SelectedProjectFile)
             End Using
         Finally
             Directory.Delete(Profiles, True)
@@ -501,6 +525,7 @@ Public Class ServerTests
             Invoke(Panel, "Timer1_Tick")
             Assert.Equal("Pass: 1", CType(Member(Panel, "lbPass"), ToolStripItem).Text)
             Assert.Equal("Req: 120/120/120/120", CType(Member(Panel, "lbRequestBytes"), ToolStripItem).Text)
+            Assert.Equal("HTTP://127.0.0.1:8123/q/", CType(Member(Panel, "linkWSDL"), LinkLabel).Text)
             Panel2.Initialize("Quotes", "/q/", Server, New TestResults, True)
             Assert.Equal("HTTP://127.0.0.1:8123/q/", CType(Member(Panel2, "linkWSDL"), LinkLabel).Text)
             Assert.Contains("127.0.0.1:8123", CType(Member(Panel2, "PanelActiveListeners"), Control).Controls(0).Text)
