@@ -622,6 +622,7 @@ Imports SOAPSimulator.ShellTraceListener
         CurrentResult.RequestTime = CurrentResult.TimeStamp
         CurrentResult.ThreadTime = CSng((Date.Now - CurrentResult.TimeStamp).TotalMilliseconds)
         CurrentResult.SuccessCriteria = Not TC Is Nothing
+        CurrentResult.Enabled = Not TC Is Nothing
         CurrentResult.AdditionalInfo = ErrorText
         CurrentResult.DependentTestInfo = ""
         CurrentResult.Alerts = New WelsaNo.AVD.MatchResultCollection
@@ -629,6 +630,7 @@ Imports SOAPSimulator.ShellTraceListener
         If Not TC Is Nothing Then
             CurrentResult.TestCaseID = TC.ID
             CurrentResult.TestName = TC.TestName
+            CurrentResult.BaselineCriteria = New BaselineCriteria With {.BaselineRequest = TC.Request, .BaselineResponse = TC.Response}
         End If
 
         ' A matched rule counts as a pass, a fault as a failure
@@ -645,7 +647,7 @@ Imports SOAPSimulator.ShellTraceListener
             SyncLock Me.Results
                 ' The reports look the answered test case up in Results.TC by TCIndex
                 CurrentResult.TCIndex = Me.Results.TC.Count
-                Me.Results.AddTC(Server.WSDLAlias, Server.Name, "", CurrentResult.TestName, Server.ListenerPrefix, CurrentRequestHeader, CurrentRequest, Nothing, Nothing)
+                Me.Results.AddTC(Server.WSDLAlias, Server.Name, If(TypeOf TC?.Parent Is RenbeTor.WSDL.WSDLOperation, CType(TC.Parent, RenbeTor.WSDL.WSDLOperation).Name, ""), CurrentResult.TestName, Server.ListenerPrefix, CurrentRequestHeader, CurrentRequest, Nothing, Nothing)
                 Me.Results.Details.Add(CurrentResult)
                 If Not Me.Results.TestCaseStats Is Nothing Then Me.Results.TestCaseStats.Add(StatItem)
             End SyncLock
@@ -718,6 +720,7 @@ Imports SOAPSimulator.ShellTraceListener
         If Not TC Is Nothing Then
             Trace.WriteMethodTrace("ProcessReceivedMessage", "Matched test case " & TC.TestName)
             XPathSelector = TC.XpathExpressions
+            ErrorText = ""
             Dim EchoRequest As String = CurrentRequest
             CurrentResponse = RegexEchoRequest.Replace(If(TC.Response, ""), Function(m As Text.RegularExpressions.Match) EchoRequest)
             CurrentResponse = ReplaceTable.Replace(CurrentResponse)
