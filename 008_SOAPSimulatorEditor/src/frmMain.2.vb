@@ -239,7 +239,7 @@ Partial Public Class frmMain
             GenerateReportControl1.Initialize()
             GenerateReportControl1.UpdateReportOptions(My.Application.ActiveLicense Is Nothing OrElse My.Application.ActiveLicense.Trial)
         End If
-        GenerateReportControl1.UpdateResults(m_StatsFile, Results, SOAPSimulatorReporting.SOAPSimulatorReports.LogViewSettings.All, Nothing)
+        GenerateReportControl1.UpdateResults(m_StatsFile, Results, SOAPSimulatorReporting.SOAPSimulatorReports.LogViewSettings.All, New WelsaNo.AVD)
     End Sub
 
     Private Sub MenuItem_LoadWSDL_Click(ByVal sender As Object, ByVal e As System.EventArgs)
