@@ -243,7 +243,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub MenuItem_LoadWSDL_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If odlgTextFile.ShowDialog(Me) = DialogResult.OK Then AddWSDL(odlgTextFile.FileName)
+        Try
+            If odlgTextFile.ShowDialog(Me) = DialogResult.OK Then AddWSDL(odlgTextFile.FileName)
+        Catch ex As Exception
+            MeltaNex.Utils.ShowExceptionDialog(ex)
+        End Try
     End Sub
 
 

@@ -68,7 +68,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub LoadProject_Click(ByVal sender As Object, ByVal e As EventArgs)
-        If odlgFileNames.ShowDialog(Me) = DialogResult.OK Then LoadProject(odlgFileNames.FileName)
+        Try
+            If odlgFileNames.ShowDialog(Me) = DialogResult.OK Then LoadProject(odlgFileNames.FileName)
+        Catch ex As Exception
+            MeltaNex.Utils.ShowExceptionDialog(ex)
+        End Try
     End Sub
 
     Private Sub SaveProject_Click(ByVal sender As Object, ByVal e As EventArgs)
@@ -154,11 +158,19 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub RecentProject_Click(ByVal sender As Object, ByVal e As EventArgs)
-        LoadProject(CType(sender, ToolStripItem).Text)
+        Try
+            LoadProject(CType(sender, ToolStripItem).Text)
+        Catch ex As Exception
+            MeltaNex.Utils.ShowExceptionDialog(ex)
+        End Try
     End Sub
 
     Private Sub RecentWSDL_Click(ByVal sender As Object, ByVal e As EventArgs)
-        AddWSDL(CType(sender, ToolStripItem).Text)
+        Try
+            AddWSDL(CType(sender, ToolStripItem).Text)
+        Catch ex As Exception
+            MeltaNex.Utils.ShowExceptionDialog(ex)
+        End Try
     End Sub
 
 #End Region
