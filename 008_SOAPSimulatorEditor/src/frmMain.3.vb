@@ -238,11 +238,26 @@ Partial Public Class frmMain
 
 #End Region
 
+    ''' <summary>
+    ''' Opens the listeners of the selected WSDL or custom group in the container, for the user to
+    ''' set; a group that has none gets its first one here.
+    ''' </summary>
     Private Sub lbLinkNetworkListener_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        Dim Listeners As RenbeTor.ServerListenerSettingsCollection = Project.SelectedNode.Tag.ServerListeners
+        If Listeners.Count = 0 Then Listeners.Add(New RenbeTor.ServerListenerSettings With {.Name = Project.SelectedNode.Text})
+        ServerListenerContainer.Controls.Find("PanelControls", True)(0).Controls.Clear()
+        ServerListenerContainer.UpdateData(Listeners)
+        UpdateNetworkListenerLink()
     End Sub
 
+    ''' <summary>
+    ''' Shows the Network Listener panel while a WSDL or custom group is selected, with its
+    ''' listeners' summary as the link.
+    ''' </summary>
     Private Sub UpdateNetworkListenerLink()
-
+        Dim Node As TreeNode = Project.SelectedNode
+        PanelNetworkListenerLink.Visible = Node IsNot Nothing AndAlso (TypeOf Node.Tag Is RenbeTor.WSDL OrElse TypeOf Node.Tag Is RenbeTor.CustomXML)
+        If PanelNetworkListenerLink.Visible Then lbLinkNetworkListener.Text = "Network Listeners: " & Node.Tag.ServerListeners.GetTooltipText().Replace(vbCrLf, ", ")
     End Sub
 
 

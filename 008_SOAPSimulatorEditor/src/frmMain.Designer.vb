@@ -6,6 +6,9 @@ Partial Public Class frmMain
     ''' <summary>The rules of the selected test case, shown and edited by the project class's rule viewer.</summary>
     Friend WithEvents RuleViewer As SOAPSimulatorProjectClass.SOAPSimulatorRuleViewer
 
+    ''' <summary>The network listeners of the selected WSDL or custom group, on the Network Listener panel.</summary>
+    Friend WithEvents ServerListenerContainer As SOAPSimulatorServerLib.ServerListenerSettingsContainer
+
     Public Sub New()
         MyBase.New()
         InitializeComponent()
@@ -424,6 +427,7 @@ Partial Public Class frmMain
         Me.LaunchSimulationServerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.cbEchoRequest = New System.Windows.Forms.CheckBox
         Me.RuleViewer = New SOAPSimulatorProjectClass.SOAPSimulatorRuleViewer
+        Me.ServerListenerContainer = New SOAPSimulatorServerLib.ServerListenerSettingsContainer
         Me.SuspendLayout()
         '
         'MenuStrip1
@@ -553,9 +557,17 @@ Partial Public Class frmMain
         Me.PanelLogView.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelLogView.Visible = False
         '
+        'PanelNetworkListenerLink: the Network Listener panel of the selected group, its listeners' summary as the link
+        '
+        Me.lbLinkNetworkListener.Dock = System.Windows.Forms.DockStyle.Top
+        Me.ServerListenerContainer.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelNetworkListenerLink.Controls.AddRange(New System.Windows.Forms.Control() {Me.ServerListenerContainer, Me.lbLinkNetworkListener})
+        Me.PanelNetworkListenerLink.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelNetworkListenerLink.Visible = False
+        '
         'PanelRight
         '
-        Me.PanelRight.Controls.AddRange(New System.Windows.Forms.Control() {Me.PanelDocumentProcessDock, Me.PanelLogView})
+        Me.PanelRight.Controls.AddRange(New System.Windows.Forms.Control() {Me.PanelDocumentProcessDock, Me.PanelNetworkListenerLink, Me.PanelLogView})
         Me.PanelRight.Dock = System.Windows.Forms.DockStyle.Fill
         '
         'Dialogs
@@ -631,6 +643,7 @@ Partial Public Class frmMain
         AddHandler Me.TSMInputEdit.Click, AddressOf TSMInputEdit_Click
         AddHandler Me.TSMEditHeaders.Click, AddressOf TSMEditHeaders_Click
         AddHandler Me.lbLinkNetworkListener.LinkClicked, AddressOf lbLinkNetworkListener_LinkClicked
+        AddHandler Me.ServerListenerContainer.ItemChanged, AddressOf ServerListenerContainer_ItemChanged
         AddHandler Me.ProjectMainNavigatePanel.Navigate, AddressOf ProjectMainNavigate_NavigateEvent
         AddHandler Me.lbSuccessCriteriaLink.Click, AddressOf lbSuccessCriteriaLink_Click
         AddHandler Me.lbSuccessCriteriaLink.MouseEnter, AddressOf lbSuccessCriteriaLink_MouseEnter

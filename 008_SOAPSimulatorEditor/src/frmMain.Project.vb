@@ -205,6 +205,7 @@ Partial Public Class frmMain
             XNode.Expand()
         Next
         Project.EndUpdate()
+        UpdateNetworkListenerLink()
         If Not m_ActiveTestCase Is Nothing Then
             Dim Node As TreeNode = FindNode(Project.Nodes, m_ActiveTestCase)
             If Node Is Nothing Then ShowTestCase(Nothing) Else Project.SelectedNode = Node
@@ -229,6 +230,8 @@ Partial Public Class frmMain
 
     Private Sub Project_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs)
         ShowTestCase(TryCast(e.Node.Tag, WSDL.TestCase))
+        ServerListenerContainer.Controls.Find("PanelControls", True)(0).Controls.Clear()
+        UpdateNetworkListenerLink()
     End Sub
 
     ''' <summary>

@@ -3,7 +3,7 @@ Imports System.Xml.Serialization
 Imports RenbeTor
 Imports SOAPSimulatorEditor
 
-''' <summary>The jobs of the simulation editor (008): project file, WSDL, project tree, test case rules, server launch, results, licence menus, XML tree.</summary>
+''' <summary>The jobs of the simulation editor (008): project file, WSDL, project tree, test case rules, server launch, results, licence menus, XML tree, network listener.</summary>
 Public Class EditorTests
     Implements IDisposable
 
@@ -124,6 +124,13 @@ Public Class EditorTests
         Assert.Equal(FileName, Field("RecentWSDLsToolStripMenuItem").DropDownItems(0).Text)
         Editor.AddWSDL(FileName)
         Assert.Equal("Quote.wsdl [1]", Editor.M_Project.ProjectWSDL(1).Filename)
+        ' a file that is no WSDL gives a message, and the editor goes on
+        File.WriteAllText(Path.Combine(Dir, "notes.txt"), "not a service description")
+        Using W As New ModalWatcher
+            Run("RecentWSDL_Click", New ToolStripMenuItem(Path.Combine(Dir, "notes.txt")), EventArgs.Empty)
+            Assert.Equal({"Msg"}, W.Seen.ToArray())
+        End Using
+        Assert.Equal(2, Editor.M_Project.ProjectWSDL.Count)
     End Sub
 
     ' ---- E3 project tree ----
@@ -254,6 +261,38 @@ Public Class EditorTests
         Call New TreeViewFunctions().ShowTree("<a><b>5</b><c/></a>", Tv)
         Assert.Equal("a", Tv.Nodes(0).Text)
         Assert.Equal({"b = 5", "c"}, Tv.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+    End Sub
+
+    ' ---- E9 network listener ----
+
+    <Fact>
+    Public Sub ListenerSetOnTheNetworkListenerPanelServesTheSavedProject()
+        Editor.AddWSDL(WriteWsdl())
+        Field("Project").SelectedNode = Node("QuoteService", "QuoteService", "GetQuote", "GetQuote Test Case")
+        Viewer(Of TextBox)("ResponseSyntax").Text = "<price>42</price>"
+        CType(Field("Project").SelectedNode.Tag, WSDL.TestCase).XpathExpressions.Add(New WelsaNo.XPathCriteria With {.ElementPath = "soap:Envelope[0]\soap:Body[0]\m:GetQuote[0]\symbol[0]\"})
+        Field("Project").SelectedNode = Node("QuoteService")
+        Assert.True(Field("PanelNetworkListenerLink").Visible)
+        Run("lbLinkNetworkListener_LinkClicked", Nothing, Nothing)
+        Dim Port As String = CStr(ServerTests.FreePort())
+        Dim Section As Control = Field("ServerListenerContainer").Controls.Find("PanelControls", True)(0).Controls(0)
+        Section.Controls(0).Controls.OfType(Of TextBox).First(Function(t) t.Text = "8080").Text = Port
+        Field("ServerListenerContainer").CommitValues()
+        Dim Until As Date = Date.Now.AddSeconds(5)
+        Do Until Field("lbLinkNetworkListener").Text.Contains(Port) OrElse Date.Now > Until : Application.DoEvents() : Loop
+        Assert.Equal("Network Listeners: QuoteService (HTTP 127.0.0.1:" & Port & "/)", Field("lbLinkNetworkListener").Text)
+        Dim FileName As String = Path.Combine(Dir, "listener.ssp")
+        Editor.SaveProject(FileName)
+        SOAPSimulatorServer.Globals.Config_Info("profilesdirectory") = Dir
+        Using Window As New SOAPSimulatorServer.SimulationControl
+            Window.LoadProject(FileName)
+            Window.StartSimulation()
+            Try
+                Assert.Equal("<price>42</price>", ServerTests.Post("http://127.0.0.1:" & Port & "/", String.Format(ServerTests.QuoteRequest, "ABC"), "text/xml", 0, ""))
+            Finally
+                Window.StopSimulation()
+            End Try
+        End Using
     End Sub
 
 End Class

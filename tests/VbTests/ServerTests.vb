@@ -9,7 +9,7 @@ Imports WelsaNo
 ''' </summary>
 Public Class ServerTests
 
-    Private Shared Function FreePort() As Integer
+    Friend Shared Function FreePort() As Integer
         Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
         l.Start()
         Dim p As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
@@ -17,7 +17,7 @@ Public Class ServerTests
         Return p
     End Function
 
-    Private Const QuoteRequest As String = "<soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body><m:GetQuote xmlns:m=""urn:q""><symbol>{0}</symbol></m:GetQuote></soap:Body></soap:Envelope>"
+    Friend Const QuoteRequest As String = "<soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body><m:GetQuote xmlns:m=""urn:q""><symbol>{0}</symbol></m:GetQuote></soap:Body></soap:Envelope>"
 
     Friend Shared Function QuoteTests() As WSDL.TestCaseCollection
         Dim Tests As New WSDL.TestCaseCollection
