@@ -622,6 +622,7 @@ Imports SOAPSimulator.ShellTraceListener
         CurrentResult.RequestTime = CurrentResult.TimeStamp
         CurrentResult.ThreadTime = CSng((Date.Now - CurrentResult.TimeStamp).TotalMilliseconds)
         CurrentResult.SuccessCriteria = Not TC Is Nothing
+        CurrentResult.Enabled = Not TC Is Nothing
         CurrentResult.AdditionalInfo = ErrorText
         CurrentResult.DependentTestInfo = ""
         CurrentResult.Alerts = New WelsaNo.AVD.MatchResultCollection
@@ -718,6 +719,7 @@ Imports SOAPSimulator.ShellTraceListener
         If Not TC Is Nothing Then
             Trace.WriteMethodTrace("ProcessReceivedMessage", "Matched test case " & TC.TestName)
             XPathSelector = TC.XpathExpressions
+            ErrorText = ""
             Dim EchoRequest As String = CurrentRequest
             CurrentResponse = RegexEchoRequest.Replace(If(TC.Response, ""), Function(m As Text.RegularExpressions.Match) EchoRequest)
             CurrentResponse = ReplaceTable.Replace(CurrentResponse)

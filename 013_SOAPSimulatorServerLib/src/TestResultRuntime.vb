@@ -24,7 +24,6 @@ Partial Public Class TestResultCollection
     Public Function CreateTestResult(ByVal TestName As String) As TestResult
         Dim Result As New TestResult
         Result.TestName = TestName
-        Result.Enabled = True
         SyncLock Me.List.SyncRoot
             Result.Index = Me.Add(Result)
         End SyncLock
