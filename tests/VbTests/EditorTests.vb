@@ -25,7 +25,7 @@ Public Class EditorTests
 
     ' ---- helpers ----
 
-    ''' <summary>Answers the modal windows a job opens: records each form's type name (message boxes as "Msg") and cancels it.</summary>
+    ''' <summary>Answers the modal windows a job opens: records each form's type name (message boxes as "Msg: " and their text) and cancels it.</summary>
     Private Class ModalWatcher
         Implements IDisposable
         Public Seen As New List(Of String)
@@ -39,7 +39,7 @@ Public Class EditorTests
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                 If Before.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
                 Before.Add(f)
-                Seen.Add(If(f.GetType().Name = "MessageBoxForm", "Msg", f.GetType().Name))
+                Seen.Add(If(f.GetType().Name = "MessageBoxForm", "Msg: " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)), f.GetType().Name))
                 f.DialogResult = DialogResult.Cancel
             Next
         End Sub
@@ -128,7 +128,7 @@ Public Class EditorTests
         File.WriteAllText(Path.Combine(Dir, "notes.txt"), "not a service description")
         Using W As New ModalWatcher
             Run("RecentWSDL_Click", New ToolStripMenuItem(Path.Combine(Dir, "notes.txt")), EventArgs.Empty)
-            Assert.Equal({"Msg"}, W.Seen.ToArray())
+            Assert.StartsWith("Msg: ", W.Seen.Single())
         End Using
         Assert.Equal(2, Editor.M_Project.ProjectWSDL.Count)
     End Sub
@@ -213,27 +213,41 @@ Public Class EditorTests
     ' ---- E6 results ----
 
     <Fact>
-    Public Sub ResultsLogIsListedFilteredAndHandedToReports()
-        Dim Bin As String = Path.GetDirectoryName(GetType(frmMain).Assembly.Location)
-        If Application.StartupPath <> Bin Then MeltaNex.Utils.CopyDirectory(Path.Combine(Bin, "Reports"), Path.Combine(Application.StartupPath, "Reports"))
-        Dim Results As New SOAPSimulatorServerLib.TestResults
-        Results.Clear()
-        Results.Details.CreateTestResult("matched").Enabled = True
-        Results.Details.CreateTestResult("unmatched").Enabled = False
+    Public Sub ServersResultsLogIsListedFilteredAndReported()
+        ReportTests.InstallReportFiles()
+        Dim Servers As New SOAPSimulatorServerLib.RuntimeServerCollection
+        Servers.Add(New SOAPSimulatorServerLib.RuntimeServer(New ServerListenerSettings With {.Name = "Quotes", .Port = CStr(ServerTests.FreePort())}, ServerTests.QuoteTests()))
+        Dim Load As New SOAPSimulatorServerLib.SoapLoad(Servers)
+        Load.StartSimulation()
+        Try
+            For Each Symbol As String In {"ABC", "MSFT"}
+                ServerTests.Post(Servers(0).ListenerPrefix, String.Format(ServerTests.QuoteRequest, Symbol), "text/xml", 0, "")
+            Next
+        Finally
+            Load.Abort()
+        End Try
         Dim LogFile As String = Path.Combine(Dir, "run1.xml")
         Using W As New StreamWriter(LogFile)
-            Call New XmlSerializer(GetType(SOAPSimulatorServerLib.TestResults)).Serialize(W, Results)
+            Call New XmlSerializer(GetType(SOAPSimulatorServerLib.TestResults)).Serialize(W, Load.Results)
         End Using
+        Run("lbShowReportFiles_Click", Nothing, EventArgs.Empty)
         Field("cbLogDirectory").Text = Dir
         Run("SetReportFileViewerPath")
         Run("FileListPanel_LinkClicked", LogFile)
         Assert.Equal(3, Field("GridLogViewQA").Rows)
-        Assert.Equal("unmatched", Field("GridLogViewQA").Cell(2, 1).Text)
-        Assert.Equal(LogFile, Field("GenerateReportControl1").LogFilePath)
         Field("cbLogFilter").SelectedIndex = 1
         Assert.Equal(2, Field("GridLogViewQA").Rows)
-        Assert.Equal("matched", Field("GridLogViewQA").Cell(1, 1).Text)
-        Assert.Equal(1, Field("GenerateReportControl1").LoadTestResults.Details.Count)
+        Assert.Equal("ABC quote", Field("GridLogViewQA").Cell(1, 1).Text)
+        Field("cbLogFilter").SelectedIndex = 2
+        Assert.Equal(2, Field("GridLogViewQA").Rows)
+        Assert.Equal("[Runtime Request]", Field("GridLogViewQA").Cell(1, 1).Text)
+        Using W As New ModalWatcher
+            CType(Field("GenerateReportControl1"), Control).Controls.OfType(Of Button).First.PerformClick()
+            Assert.Contains("trial license", W.Seen.Single())
+        End Using
+        Dim Viewers = Application.OpenForms.OfType(Of SOAPSimulatorReporting.SOAPSonarReportViewer).ToList()
+        Viewers.ForEach(Sub(f) f.Close())
+        Assert.Equal(1, Viewers.Count)
     End Sub
 
     ' ---- E7 licence menus and About ----
