@@ -68,7 +68,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub LoadProject_Click(ByVal sender As Object, ByVal e As EventArgs)
-        If odlgFileNames.ShowDialog(Me) = DialogResult.OK Then LoadProject(odlgFileNames.FileName)
+        Try
+            If odlgFileNames.ShowDialog(Me) = DialogResult.OK Then LoadProject(odlgFileNames.FileName)
+        Catch ex As Exception
+            MeltaNex.Utils.ShowExceptionDialog(ex)
+        End Try
     End Sub
 
     Private Sub SaveProject_Click(ByVal sender As Object, ByVal e As EventArgs)
@@ -154,11 +158,19 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub RecentProject_Click(ByVal sender As Object, ByVal e As EventArgs)
-        LoadProject(CType(sender, ToolStripItem).Text)
+        Try
+            LoadProject(CType(sender, ToolStripItem).Text)
+        Catch ex As Exception
+            MeltaNex.Utils.ShowExceptionDialog(ex)
+        End Try
     End Sub
 
     Private Sub RecentWSDL_Click(ByVal sender As Object, ByVal e As EventArgs)
-        AddWSDL(CType(sender, ToolStripItem).Text)
+        Try
+            AddWSDL(CType(sender, ToolStripItem).Text)
+        Catch ex As Exception
+            MeltaNex.Utils.ShowExceptionDialog(ex)
+        End Try
     End Sub
 
 #End Region
@@ -193,6 +205,7 @@ Partial Public Class frmMain
             XNode.Expand()
         Next
         Project.EndUpdate()
+        UpdateNetworkListenerLink()
         If Not m_ActiveTestCase Is Nothing Then
             Dim Node As TreeNode = FindNode(Project.Nodes, m_ActiveTestCase)
             If Node Is Nothing Then ShowTestCase(Nothing) Else Project.SelectedNode = Node
@@ -217,6 +230,8 @@ Partial Public Class frmMain
 
     Private Sub Project_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs)
         ShowTestCase(TryCast(e.Node.Tag, WSDL.TestCase))
+        ServerListenerContainer.Controls.Find("PanelControls", True)(0).Controls.Clear()
+        UpdateNetworkListenerLink()
     End Sub
 
     ''' <summary>
