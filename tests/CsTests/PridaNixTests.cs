@@ -79,6 +79,8 @@ namespace CsTests
         {
             var vm = new WelcomeViewModel();
             Assert.Contains("LICENCE", vm.LicenseAgrement);
+            // WPF re-checks CanExecute of bound buttons (through CommandManager) only with CommandWpf's RelayCommand.
+            Assert.IsType<GalaSoft.MvvmLight.CommandWpf.RelayCommand>(vm.FinishStepCommand);
             Assert.False(vm.FinishStepCommand.CanExecute(null));
             vm.IsAcceptLicenseAgreement = true;
             Assert.True(vm.FinishStepCommand.CanExecute(null));
@@ -115,6 +117,7 @@ namespace CsTests
         {
             var vm = InstallationPage();
             var install = vm.FinishStepCommand;
+            Assert.IsType<GalaSoft.MvvmLight.CommandWpf.RelayCommand>(install);
             Assert.False(install.CanExecute(null));              // server without a company name
             vm.CompanyName = "Acme";
             Assert.True(install.CanExecute(null));               // no SQL instance found: the bundle installs one
@@ -149,6 +152,7 @@ namespace CsTests
         {
             var client = new ChangeSetupViewModel(InstallationType.Client);
             client.IsUninstall = true;
+            Assert.IsType<GalaSoft.MvvmLight.CommandWpf.RelayCommand>(client.FinishStepCommand);
             Assert.Equal(1, Raised(h => client.NextStep += h, () => client.FinishStepCommand.Execute(null)));
             Assert.Equal(1, Raised(h => client.PrevStep += h, () => client.CancelSetupCommand.Execute(null)));
             Assert.Null(client.DatabaseItems);

@@ -1,4 +1,4 @@
-using GalaSoft.MvvmLight.Command;
+using GalaSoft.MvvmLight.CommandWpf;
 using Microsoft.Tools.WindowsInstallerXml.Bootstrapper;
 using PridaNix.Constant;
 using PridaNix.Helper;
