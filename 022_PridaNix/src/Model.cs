@@ -24,6 +24,7 @@ namespace PridaNix
         private readonly ManualResetEvent _detectCompleted = new ManualResetEvent(false);
         private LaunchAction _plannedAction;
         private InstallationType _installationType;
+        private bool _bundleInstalled;
 
         public event EventHandler<ProgressEventArgs> ProgressChanged;
         public event EventHandler<ExecutePackageBeginEventArgs> PackageChanged;
@@ -36,7 +37,7 @@ namespace PridaNix
             IsNewInstall = true;
             PackageInstallStatus = new List<PackageInstallStatus>();
 
-            ba.DetectBegin += (s, e) => { if (e.Installed) IsNewInstall = false; };
+            ba.DetectBegin += (s, e) => { _bundleInstalled = e.Installed; if (e.Installed) IsNewInstall = false; };
             ba.DetectRelatedBundle += (s, e) => { if (e.Operation == RelatedOperation.MajorUpgrade) IsNewInstall = false; };
             ba.DetectPackageComplete += (s, e) => { if (SqlExpressPackages.Contains(e.PackageId) && e.State == PackageState.Present) HasSqlInstanceFound = true; };
             ba.DetectComplete += (s, e) => _detectCompleted.Set();
@@ -110,11 +111,12 @@ namespace PridaNix
             Plan(LaunchAction.Uninstall);
         }
 
+        /// <summary>The installed bundle runs its packages again (Install leaves present ones alone); a newer bundle installs.</summary>
         public void Upgrade(params string[] dbNames)
         {
             _ba.Engine.StringVariables[UPGRADE_DB_NAMES] = string.Join(";", dbNames ?? new string[0]);
             _installationType = PrevInstallationType;
-            Plan(LaunchAction.Install);
+            Plan(_bundleInstalled ? LaunchAction.Repair : LaunchAction.Install);
         }
 
         private void Plan(LaunchAction action)
@@ -128,7 +130,7 @@ namespace PridaNix
         /// <summary>A client install needs no SQL Server instance, so SQL Express is left out.</summary>
         private void Ba_PlanPackageBegin(object sender, PlanPackageBeginEventArgs e)
         {
-            if (_plannedAction == LaunchAction.Install && _installationType == InstallationType.Client && SqlExpressPackages.Contains(e.PackageId))
+            if (_plannedAction != LaunchAction.Uninstall && _installationType == InstallationType.Client && SqlExpressPackages.Contains(e.PackageId))
                 e.State = RequestState.None;
         }
 

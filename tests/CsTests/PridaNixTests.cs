@@ -4,6 +4,8 @@ using System.IO;
 using System.Linq;
 using System.Reflection;
 using System.Runtime.Serialization;
+using System.Runtime.Remoting.Messaging;
+using System.Runtime.Remoting.Proxies;
 using Microsoft.Tools.WindowsInstallerXml.Bootstrapper;
 using PridaNix.Constant;
 using PridaNix.Helper;
@@ -192,6 +194,37 @@ namespace CsTests
             item.IsChecked = true;
             item.Text = "db1";
             Assert.Equal(new[] { "IsChecked", "Text" }, changed);
+        }
+
+        // Burn's engine as BootstrapperCore calls it: it records the planned actions and holds no variable.
+        class EngineStandIn : RealProxy
+        {
+            public readonly List<object> Plans = new List<object>();
+            public EngineStandIn() : base(typeof(IBootstrapperEngine)) { }
+            public override IMessage Invoke(IMessage msg)
+            {
+                var call = (IMethodCallMessage)msg;
+                if (call.MethodName == "Plan") Plans.Add(call.Args[0]);
+                var notFound = ((MethodInfo)call.MethodBase).ReturnType == typeof(int) ? (object)unchecked((int)0x80070490) : null;
+                return new ReturnMessage(notFound, call.Args, call.ArgCount, call.LogicalCallContext, call);
+            }
+        }
+        class Bundle : BootstrapperApplication { protected override void Run() { } }
+
+        [Fact]
+        public void Upgrade_RunsTheInstalledBundlesPackagesAgain_AndANewerBundleInstalls()
+        {
+            foreach (var installed in new[] { true, false })
+            {
+                var engine = new EngineStandIn();
+                var ba = new Bundle();
+                typeof(BootstrapperApplication).GetProperty("Engine").SetValue(ba, Activator.CreateInstance(typeof(Engine),
+                    BindingFlags.NonPublic | BindingFlags.Instance, null, new[] { engine.GetTransparentProxy() }, null));
+                var model = new PridaNix.Model(ba, new PridaNix.Logger(ba.Engine));
+                ((IBootstrapperApplication)ba).OnDetectBegin(installed, 1);
+                model.Upgrade("db1");
+                Assert.Equal(installed ? LaunchAction.Repair : LaunchAction.Install, engine.Plans.Single());
+            }
         }
 
         [Fact]
