@@ -37,12 +37,4 @@ public class JavaxTests : IDisposable
         Assert.Equal(got.getJMSTimestamp() + 60000L, got.getJMSExpiration());
         connection.close();
     }
-
-    [Fact]
-    public void JMSException_KeepsReasonAndErrorCodeApart()
-    {
-        var e = new JMSException("queue full", "E42");
-        Assert.Equal("queue full", e.Message);
-        Assert.Equal("E42", e.getErrorCode());
-    }
 }

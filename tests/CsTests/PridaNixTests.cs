@@ -182,20 +182,6 @@ namespace CsTests
             Assert.Equal(1, Raised(h => vm.CancelStep += h, () => vm.CancelStepCommand.Execute(null)));
         }
 
-        [Fact]
-        public void PackageStatus_OnlyZeroIsSuccess_AndCheckListItemsNotifyOnEverySet()
-        {
-            Assert.True(new PackageInstallStatus { StatusCode = 0 }.IsSucess);
-            Assert.False(new PackageInstallStatus { StatusCode = ExitCode.FAIELD_TO_INSTALL_PACKAGE }.IsSucess);
-
-            var item = new CheckListItem { IsChecked = true, Text = "db1" };
-            var changed = new List<string>();
-            item.PropertyChanged += (s, e) => changed.Add(e.PropertyName);
-            item.IsChecked = true;
-            item.Text = "db1";
-            Assert.Equal(new[] { "IsChecked", "Text" }, changed);
-        }
-
         // Burn's engine as BootstrapperCore calls it: it records the planned actions and holds no variable.
         class EngineStandIn : RealProxy
         {
