@@ -306,7 +306,7 @@ namespace javax.jms {
 		}
 		/// <summary>
 		/// Single-argument calls use a jvalue buffer sized to the argument count, here 1. Add
-		/// returns the arguments object, so its result is assigned back rather than dropped. The
+		/// fills that buffer in place and returns the same arguments object, so its result is not needed. The
 		/// call sits inside the using block, so the arguments are disposed only after CallBool has
 		/// returned and the result has been copied out.
 		/// </summary>
