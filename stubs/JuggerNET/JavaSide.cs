@@ -48,7 +48,6 @@ namespace Codemesh.JuggerNET.JavaSide
     {
         public virtual string toString() { return Kinds.Of(this)[0].Replace('/', '.') + "@" + hashCode().ToString("x"); }
         public int hashCode() { return System.Runtime.CompilerServices.RuntimeHelpers.GetHashCode(this); }
-        public bool equals(object o) { return ReferenceEquals(this, o); }
         public JClass getClass() { return JClass.forName(Kinds.Of(this)[0]); }
         public override string ToString() { return toString(); }
     }
@@ -57,12 +56,6 @@ namespace Codemesh.JuggerNET.JavaSide
     {
         public readonly string Name; public readonly Array Data;
         public JArray(string name, Array data) { Name = name; Data = data; }
-        public static string Code(Type t)
-        {
-            return t == typeof(byte) || t == typeof(sbyte) ? "B" : t == typeof(char) ? "C" : t == typeof(int) ? "I" : t == typeof(long) ? "J"
-                : t == typeof(short) ? "S" : t == typeof(bool) ? "Z" : t == typeof(float) ? "F" : "D";
-        }
-        public int length() { return Data.Length; }
     }
 
     /// <summary>A Java exception; the bridge throws it to .NET as the proxy exception of its kind.</summary>
@@ -92,7 +85,6 @@ namespace Codemesh.JuggerNET.JavaSide
         public static JThrowable Make(string kind, object[] args)
         { return new JThrowable(kind, args.Length > 0 ? args[0] as string : null, args.Length > 1 ? args[1] as string : null); }
         public string getMessage() { return message; }
-        public string getLocalizedMessage() { return message; }
         public string getErrorCode() { return errorCode; }
         public object getLinkedException() { return null; }
         public string toString() { return Kinds[0].Replace('/', '.') + (message == null ? "" : ": " + message); }

@@ -12,7 +12,6 @@ namespace Codemesh.JuggerNET
     {
         public readonly long Handle;
         public JNIHandle(long h) { Handle = h; }
-        public JNIHandle(IntPtr h) { Handle = h.ToInt64(); }
         public static readonly JNIHandle NULL = new JNIHandle(0L);
         public static explicit operator long(JNIHandle h) { return h.Handle; }
         public static bool operator !(JNIHandle h) { return h.Handle == 0; }
@@ -132,34 +131,23 @@ namespace Codemesh.JuggerNET
         public void CallVoid(JavaProxy t, object a, Type at) { R(t, a); }
         public void CallVoid(JavaProxy t, JavaMethodArguments a) { R(t, a); }
         public bool CallBool(JavaProxy t) { return (bool)R(t); }
-        public bool CallBool(JavaProxy t, object a) { return (bool)R(t, a); }
-        public bool CallBool(JavaProxy t, object a, Type at) { return (bool)R(t, a); }
         public bool CallBool(JavaProxy t, JavaMethodArguments a) { return (bool)R(t, a); }
         public byte CallByte(JavaProxy t) { return Convert.ToByte(R(t)); }
-        public byte CallByte(JavaProxy t, object a) { return Convert.ToByte(R(t, a)); }
         public byte CallByte(JavaProxy t, JavaMethodArguments a) { return Convert.ToByte(R(t, a)); }
         public char CallChar(JavaProxy t) { return Convert.ToChar(R(t)); }
-        public char CallChar(JavaProxy t, object a) { return Convert.ToChar(R(t, a)); }
         public char CallChar(JavaProxy t, JavaMethodArguments a) { return Convert.ToChar(R(t, a)); }
         public short CallShort(JavaProxy t) { return Convert.ToInt16(R(t)); }
-        public short CallShort(JavaProxy t, object a) { return Convert.ToInt16(R(t, a)); }
         public short CallShort(JavaProxy t, JavaMethodArguments a) { return Convert.ToInt16(R(t, a)); }
         public int CallInt(JavaProxy t) { return Convert.ToInt32(R(t)); }
-        public int CallInt(JavaProxy t, object a) { return Convert.ToInt32(R(t, a)); }
-        public int CallInt(JavaProxy t, object a, Type at) { return Convert.ToInt32(R(t, a)); }
         public int CallInt(JavaProxy t, JavaMethodArguments a) { return Convert.ToInt32(R(t, a)); }
         public long CallLong(JavaProxy t) { return Convert.ToInt64(R(t)); }
-        public long CallLong(JavaProxy t, object a) { return Convert.ToInt64(R(t, a)); }
         public long CallLong(JavaProxy t, JavaMethodArguments a) { return Convert.ToInt64(R(t, a)); }
         public float CallFloat(JavaProxy t) { return Convert.ToSingle(R(t)); }
-        public float CallFloat(JavaProxy t, object a) { return Convert.ToSingle(R(t, a)); }
         public float CallFloat(JavaProxy t, JavaMethodArguments a) { return Convert.ToSingle(R(t, a)); }
         public double CallDouble(JavaProxy t) { return Convert.ToDouble(R(t)); }
-        public double CallDouble(JavaProxy t, object a) { return Convert.ToDouble(R(t, a)); }
         public double CallDouble(JavaProxy t, JavaMethodArguments a) { return Convert.ToDouble(R(t, a)); }
         public string CallString(JavaProxy t) { return (string)R(t); }
         public string CallString(JavaProxy t, object a) { return (string)R(t, a); }
-        public string CallString(JavaProxy t, object a, Type at) { return (string)R(t, a); }
         public string CallString(JavaProxy t, JavaMethodArguments a) { return (string)R(t, a); }
         /// <summary>Raw forms: the Java result as a handle (0 for null).</summary>
         public JObjectRef CallObject(JavaProxy t) { return new JObjectRef(Bridge.Handle(R(t))); }
@@ -179,7 +167,6 @@ namespace Codemesh.JuggerNET
         { this.cls = cls; this.type = type; this.name = name; }
         object Get() { return Bridge.GetStatic(cls.Name, name); }
         public object staticobjectValue { get { return Bridge.Wrap(Get(), type); } }
-        public bool staticboolValue { get { return (bool)Get(); } }
         public byte staticbyteValue { get { return Convert.ToByte(Get()); } }
         public char staticcharValue { get { return Convert.ToChar(Get()); } }
         public short staticshortValue { get { return Convert.ToInt16(Get()); } }
@@ -197,42 +184,30 @@ namespace Codemesh.JuggerNET
         public abstract int Rank { get; }
         public abstract Type ElementType { get; }
         Array Data { get { return ((JArray)Bridge.Java(JObject)).Data; } }
-        public int Length { get { return Data.Length; } }
         public JNIHandle GetElement(int index) { return new JNIHandle(Bridge.Handle(Data.GetValue(index))); }
         public object GetElement(Type type, int index) { return Bridge.Wrap(Data.GetValue(index), type); }
         public void SetElement(int index, object value) { Data.SetValue(Bridge.ToJava(value, Data.GetType().GetElementType()), index); }
-        public object this[int index] { get { return GetElement(ElementType, index); } set { SetElement(index, value); } }
     }
 
     public abstract class PrimitiveArray : JuggerNETProxyArray
     {
         protected PrimitiveArray(JNIHandle h) : base(h) { }
-        protected PrimitiveArray(Array a) : base(JNIHandle.NULL) { JObject = Bridge.Handle(new JArray("[" + JArray.Code(a.GetType().GetElementType()), (Array)a.Clone())); }
         public override int Rank { get { return 1; } }
     }
     public sealed class byteArray : PrimitiveArray
     {
         public byteArray(JNIHandle h) : base(h) { }
-        public byteArray(byte[] a) : base(a) { }
         public override Type ElementType { get { return typeof(byte); } }
-        public static implicit operator byteArray(byte[] a) { return a == null ? null : new byteArray(a); }
-        public static implicit operator byte[](byteArray a) { return a == null ? null : (byte[])((JArray)Bridge.Java(a.JObject)).Data.Clone(); }
     }
     public sealed class charArray : PrimitiveArray
     {
         public charArray(JNIHandle h) : base(h) { }
-        public charArray(char[] a) : base(a) { }
         public override Type ElementType { get { return typeof(char); } }
-        public static implicit operator charArray(char[] a) { return a == null ? null : new charArray(a); }
-        public static implicit operator char[](charArray a) { return a == null ? null : (char[])((JArray)Bridge.Java(a.JObject)).Data.Clone(); }
     }
     public sealed class intArray : PrimitiveArray
     {
         public intArray(JNIHandle h) : base(h) { }
-        public intArray(int[] a) : base(a) { }
         public override Type ElementType { get { return typeof(int); } }
-        public static implicit operator intArray(int[] a) { return a == null ? null : new intArray(a); }
-        public static implicit operator int[](intArray a) { return a == null ? null : (int[])((JArray)Bridge.Java(a.JObject)).Data.Clone(); }
     }
 
     /// <summary>Walks a Java iterator or enumeration got from the collection through the given method.</summary>
@@ -262,8 +237,8 @@ namespace Codemesh.JuggerNET
 
     namespace TypeMapping
     {
-        /// <summary>Names the Java type a .NET value stands for.</summary>
-        public static class JavaTypes { public static string Of(object value) { return Kinds.Of(value)[0]; } }
+        /// <summary>Holds nothing: the proxies only name this namespace in their using directives.</summary>
+        public static class JavaTypes { }
     }
 
     public enum TraceFacility { Off = 0, AllFacilities = -1 }
