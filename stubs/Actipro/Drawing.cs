@@ -10,18 +10,11 @@ namespace ActiproSoftware.Drawing
 
     public class SolidColorBackgroundFill : BackgroundFill
     {
-        public SolidColorBackgroundFill(Color color) { Color = color; }
-        public Color Color { get; set; }
+        public SolidColorBackgroundFill(Color color) { }
     }
 
     public class TwoColorLinearGradient : BackgroundFill
     {
-        public TwoColorLinearGradient(Color startColor, Color endColor, float angle, TwoColorLinearGradientStyle style, BackgroundFillRotationType rotation)
-        { StartColor = startColor; EndColor = endColor; Angle = angle; Style = style; Rotation = rotation; }
-        public Color StartColor { get; set; }
-        public Color EndColor { get; set; }
-        public float Angle { get; set; }
-        public TwoColorLinearGradientStyle Style { get; set; }
-        public BackgroundFillRotationType Rotation { get; set; }
+        public TwoColorLinearGradient(Color startColor, Color endColor, float angle, TwoColorLinearGradientStyle style, BackgroundFillRotationType rotation) { }
     }
 }

@@ -13,14 +13,10 @@ namespace ActiproSoftware.TabStripPanel
 
     public partial class TabStripPanelItem
     {
-        public TabStripPanelItem() { }
-        public TabStripPanelItem(string text, int imageIndex, Image image, Control panel) { Text = text; ImageIndex = imageIndex; Image = image; Panel = panel; }
+        public TabStripPanelItem(string text, int imageIndex, Image image, Control panel) { Text = text; Panel = panel; }
         public string Text { get { return text; } set { text = value; if (Owner != null) Owner.Invalidate(); } }
         string text = "";
-        public int ImageIndex { get; set; }
-        public Image Image { get; set; }
         public Control Panel { get; set; }
-        public string ToolTipText { get; set; }
         internal FitTabStripPanel Owner;
     }
 
@@ -56,9 +52,7 @@ namespace ActiproSoftware.TabStripPanel
         public Color SeparatorColor { get; set; } = Color.Gray;
         public string DefaultToolTipText { get; set; }
         public TabStripPanelAlignment Alignment { get; set; }
-        public TabStripPanelStyle Style { get; set; }
         public TabLayoutStyle TabLayoutStyle { get; set; }
-        public SharedTabSizeMode SharedTabSizeMode { get; set; }
 
         internal void ShowSelected()
         {

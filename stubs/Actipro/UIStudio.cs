@@ -6,9 +6,6 @@ using ActiproSoftware.Drawing;
 
 namespace ActiproSoftware.UIStudio.TabStrip
 {
-    public enum TabStripStyle { Normal, Office }
-    public enum TabStripItemSizingMode { FitToImageAndText }
-
     public partial class VisualStudio2005DocumentWindowTabStripRenderer
     {
         public BackgroundFill TabStripPageDefaultBackgroundFill { get; set; }
@@ -29,8 +26,6 @@ namespace ActiproSoftware.UIStudio.TabStrip
         public TabStrip() { SetStyle(ControlStyles.ResizeRedraw, true); }
         public VisualStudio2005DocumentWindowTabStripRenderer Renderer { get; set; }
         public bool AutoSetFocusOnClick { get; set; }
-        public TabStripStyle Style { get; set; }
-        public TabStripItemSizingMode TabItemSizingMode { get; set; }
         const int Header = 22;
         public TabStripPage SelectedPage
         {
@@ -61,11 +56,7 @@ namespace ActiproSoftware.UIStudio.TabStrip
         }
     }
 
-    public class TabStripPageEventArgs : EventArgs
-    {
-        public TabStripPageEventArgs(TabStripPage page) { Page = page; }
-        public TabStripPage Page { get; private set; }
-    }
+    public class TabStripPageEventArgs : EventArgs { }
 }
 
 namespace ActiproSoftware.UIStudio.Dock
