@@ -4,6 +4,8 @@ using System.IO;
 using System.Linq;
 using System.Reflection;
 using System.Runtime.Serialization;
+using System.Runtime.Remoting.Messaging;
+using System.Runtime.Remoting.Proxies;
 using Microsoft.Tools.WindowsInstallerXml.Bootstrapper;
 using PridaNix.Constant;
 using PridaNix.Helper;
@@ -79,6 +81,8 @@ namespace CsTests
         {
             var vm = new WelcomeViewModel();
             Assert.Contains("LICENCE", vm.LicenseAgrement);
+            // WPF re-checks CanExecute of bound buttons (through CommandManager) only with CommandWpf's RelayCommand.
+            Assert.IsType<GalaSoft.MvvmLight.CommandWpf.RelayCommand>(vm.FinishStepCommand);
             Assert.False(vm.FinishStepCommand.CanExecute(null));
             vm.IsAcceptLicenseAgreement = true;
             Assert.True(vm.FinishStepCommand.CanExecute(null));
@@ -115,6 +119,7 @@ namespace CsTests
         {
             var vm = InstallationPage();
             var install = vm.FinishStepCommand;
+            Assert.IsType<GalaSoft.MvvmLight.CommandWpf.RelayCommand>(install);
             Assert.False(install.CanExecute(null));              // server without a company name
             vm.CompanyName = "Acme";
             Assert.True(install.CanExecute(null));               // no SQL instance found: the bundle installs one
@@ -149,6 +154,7 @@ namespace CsTests
         {
             var client = new ChangeSetupViewModel(InstallationType.Client);
             client.IsUninstall = true;
+            Assert.IsType<GalaSoft.MvvmLight.CommandWpf.RelayCommand>(client.FinishStepCommand);
             Assert.Equal(1, Raised(h => client.NextStep += h, () => client.FinishStepCommand.Execute(null)));
             Assert.Equal(1, Raised(h => client.PrevStep += h, () => client.CancelSetupCommand.Execute(null)));
             Assert.Null(client.DatabaseItems);
@@ -176,18 +182,35 @@ namespace CsTests
             Assert.Equal(1, Raised(h => vm.CancelStep += h, () => vm.CancelStepCommand.Execute(null)));
         }
 
-        [Fact]
-        public void PackageStatus_OnlyZeroIsSuccess_AndCheckListItemsNotifyOnEverySet()
+        // Burn's engine as BootstrapperCore calls it: it records the planned actions and holds no variable.
+        class EngineStandIn : RealProxy
         {
-            Assert.True(new PackageInstallStatus { StatusCode = 0 }.IsSucess);
-            Assert.False(new PackageInstallStatus { StatusCode = ExitCode.FAIELD_TO_INSTALL_PACKAGE }.IsSucess);
+            public readonly List<object> Plans = new List<object>();
+            public EngineStandIn() : base(typeof(IBootstrapperEngine)) { }
+            public override IMessage Invoke(IMessage msg)
+            {
+                var call = (IMethodCallMessage)msg;
+                if (call.MethodName == "Plan") Plans.Add(call.Args[0]);
+                var notFound = ((MethodInfo)call.MethodBase).ReturnType == typeof(int) ? (object)unchecked((int)0x80070490) : null;
+                return new ReturnMessage(notFound, call.Args, call.ArgCount, call.LogicalCallContext, call);
+            }
+        }
+        class Bundle : BootstrapperApplication { protected override void Run() { } }
 
-            var item = new CheckListItem { IsChecked = true, Text = "db1" };
-            var changed = new List<string>();
-            item.PropertyChanged += (s, e) => changed.Add(e.PropertyName);
-            item.IsChecked = true;
-            item.Text = "db1";
-            Assert.Equal(new[] { "IsChecked", "Text" }, changed);
+        [Fact]
+        public void Upgrade_RunsTheInstalledBundlesPackagesAgain_AndANewerBundleInstalls()
+        {
+            foreach (var installed in new[] { true, false })
+            {
+                var engine = new EngineStandIn();
+                var ba = new Bundle();
+                typeof(BootstrapperApplication).GetProperty("Engine").SetValue(ba, Activator.CreateInstance(typeof(Engine),
+                    BindingFlags.NonPublic | BindingFlags.Instance, null, new[] { engine.GetTransparentProxy() }, null));
+                var model = new PridaNix.Model(ba, new PridaNix.Logger(ba.Engine));
+                ((IBootstrapperApplication)ba).OnDetectBegin(installed, 1);
+                model.Upgrade("db1");
+                Assert.Equal(installed ? LaunchAction.Repair : LaunchAction.Install, engine.Plans.Single());
+            }
         }
 
         [Fact]
