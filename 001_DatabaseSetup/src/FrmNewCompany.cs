@@ -188,7 +188,7 @@ namespace DatabaseSetup
                 if (dbs.Count > (IsSecond ? 1 : 0))
                 {
                     SgMessageBox.Show(DatabaseSetupMessages.DataExists.UITitle);
-                    Application.Exit();
+                    Environment.Exit(0);
                     return;
                 }
                 if (!string.IsNullOrEmpty(_dbPath))
@@ -198,7 +198,7 @@ namespace DatabaseSetup
                 else
                 {
                     SgMessageBox.Show(DatabaseSetupMessages.InvalidDataPath.UITitle);
-                    Application.Exit();
+                    Environment.Exit(0);
                     return;
                 }
                 if (!string.IsNullOrEmpty(_companyName))
