@@ -29,7 +29,7 @@ namespace SMO
 
         /// <summary>Messages of the last RunScript or Execute.</summary>
         public List<string> ExceptionMessages { get; private set; }
-        /// <summary>Files that failed in the last Execute.</summary>
+        /// <summary>Files that failed in the last Execute; ResetFileList empties it too.</summary>
         public List<FileInfo> ErrorList { get; private set; }
         /// <summary>Set to stop Execute before its next file; stays set.</summary>
         public bool Cancelled { get; set; }
@@ -96,7 +96,7 @@ namespace SMO
             }
         }
 
-        public void ResetFileList() { files.Clear(); }
+        public void ResetFileList() { files.Clear(); ErrorList.Clear(); }
 
         public void AddFiles(List<string> fileNames) { files.AddRange(fileNames); }
 
