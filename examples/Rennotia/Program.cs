@@ -3,12 +3,14 @@ using System.Collections.Generic;
 using System.Configuration;
 using System.Data;
 using System.Data.Common;
+using System.IO;
 using System.Linq;
 using System.Windows.Forms;
 using RENNOTIA.Accounting.AccountManagement.Common;
 using RENNOTIA.Accounting.General.Common;
 using RENNOTIA.Accounting.General.UI;
 using RENNOTIA.Accounting.VoucherManagement.Controls;
+using RENNOTIA.DbScriptEngine;
 using RENNOTIA.Framework.Association;
 using RENNOTIA.Framework.Common;
 using RENNOTIA.Framework.Configuration;
@@ -21,6 +23,7 @@ using RENNOTIA.Framework.UI;
 using RENNOTIA.General.Review.Common;
 using RENNOTIA.General.ToDoList.UI;
 using RENNOTIA.General.UpdateDate1400.Common;
+using SMO;
 
 namespace RennotiaExample
 {
@@ -105,37 +108,51 @@ namespace RennotiaExample
             if (args.Contains("/ui")) Application.Run(shell);
         }
 
-        /// <summary>The company database of this example, made afresh: configuration, accounts, an invoice with a wrong date and the list of wrong dates.</summary>
+        /// <summary>The company database of this example, made afresh as DatabaseSetup makes one (DbScriptEngine with its scripts), then the
+        /// sample rows: a setting, accounts, an invoice with a wrong date and its entry in the list of wrong dates. The accounts and invoices
+        /// tables belong to accounting modules that are not here, so the example makes them too.</summary>
         static void PrepareDatabase()
         {
-            var setting = ConfigurationManager.ConnectionStrings[DatabaseHelper.ConnectionStringName];
-            var factory = DbProviderFactories.GetFactory(setting.ProviderName);
-            var builder = new DbConnectionStringBuilder { ConnectionString = setting.ConnectionString };
-            string database = (string)builder["Initial Catalog"];
-            builder["Initial Catalog"] = "master";
-            Run(factory, builder.ConnectionString, "IF DB_ID('" + database + "') IS NOT NULL DROP DATABASE " + database, "CREATE DATABASE " + database);
-            Run(factory, setting.ConnectionString,
-                "CREATE SCHEMA FMK", "CREATE SCHEMA ACC",
-                "CREATE TABLE [FMK].[Configuration] (Name nvarchar(100), Value nvarchar(max), UserName nvarchar(100))",
-                "INSERT INTO [FMK].[Configuration] (Name, Value, UserName) VALUES ('AccountAnalysisSl', '12', '')",
-                "CREATE TABLE [ACC].[Account] (ID int, Title nvarchar(100), FullCode nvarchar(50), [Level] int, HasDL bit)",
-                "INSERT INTO [ACC].[Account] (ID, Title, FullCode, [Level], HasDL) VALUES (11, N'فروش كالا', '6101', 3, 0)",
-                "INSERT INTO [ACC].[Account] (ID, Title, FullCode, [Level], HasDL) VALUES (12, N'تحليل', '1105', 3, 1)",
-                "CREATE TABLE Invoice (ID int, Number nvarchar(20), InvoiceDate datetime)",
-                "INSERT INTO Invoice (ID, Number, InvoiceDate) VALUES (1, '1400-17', '2020-03-21')",
-                "CREATE TABLE ItemWithWrongDate (DummyID int, Title nvarchar(100), HeaderNumber nvarchar(20), [Date] datetime, ShouldAdd bit, FieldName nvarchar(100), TableName nvarchar(100), NewDate datetime, ItemID int, IDName nvarchar(100))",
-                "INSERT INTO ItemWithWrongDate VALUES (1, N'فاكتور فروش', '1400-17', '2020-03-21', 1, 'InvoiceDate', 'Invoice', '2021-03-21', 1, 'ID')");
+            string database = (string)new DbConnectionStringBuilder { ConnectionString = ConfigurationManager.ConnectionStrings[DatabaseHelper.ConnectionStringName].ConnectionString }["Initial Catalog"];
+            using (var master = ScriptEngine.CreateConnection(".", "master", null, null, null))
+            {
+                master.Open();
+                if (Convert.ToInt32(Command(master, "SELECT COUNT(*) FROM sys.databases WHERE name = @p0", database).ExecuteScalar()) > 0)
+                    Command(master, "DROP DATABASE " + DatabaseHelper.QuoteName(database)).ExecuteNonQuery();
+            }
+            var engine = new DbScriptEngine();
+            engine.CreateDatabase(database, SqlServerStandIn.Server.DataFolder);
+            engine.UpdateDatabase(database, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, DbScriptEngine.SCRIPT_FILE_NAME), new Version(1, 0, 0));
+            engine.SetCompanyNames(database, "RENNOTIA example");
+
+            new ConfigurationService().SaveConfigurations(new Dictionary<string, string> { { "AccountAnalysisSl", "12" } });
+            Run("CREATE SCHEMA ACC");
+            Run("CREATE TABLE [ACC].[Account] (ID int, Title nvarchar(100), FullCode nvarchar(50), [Level] int, HasDL bit)");
+            Run("INSERT INTO [ACC].[Account] (ID, Title, FullCode, [Level], HasDL) VALUES (@p0, @p1, @p2, @p3, @p4)", 11, "فروش كالا", "6101", 3, false);
+            Run("INSERT INTO [ACC].[Account] (ID, Title, FullCode, [Level], HasDL) VALUES (@p0, @p1, @p2, @p3, @p4)", 12, "تحليل", "1105", 3, true);
+            Run("CREATE TABLE Invoice (ID int, Number nvarchar(20), InvoiceDate datetime)");
+            Run("INSERT INTO Invoice (ID, Number, InvoiceDate) VALUES (@p0, @p1, @p2)", 1, "1400-17", new DateTime(2020, 3, 21));
+            Run("INSERT INTO ItemWithWrongDate (DummyID, Title, HeaderNumber, [Date], ShouldAdd, FieldName, TableName, NewDate, ItemID, IDName) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9)",
+                1, "فاكتور فروش", "1400-17", new DateTime(2020, 3, 21), true, "InvoiceDate", "Invoice", new DateTime(2021, 3, 21), 1, "ID");
         }
 
-        static void Run(DbProviderFactory factory, string connectionString, params string[] statements)
+        static DbCommand Command(DbConnection connection, string sql, params object[] values)
         {
-            using (var connection = factory.CreateConnection())
+            var command = connection.CreateCommand();
+            command.CommandText = sql;
+            for (int i = 0; i < values.Length; i++)
             {
-                connection.ConnectionString = connectionString;
-                connection.Open();
-                foreach (var sql in statements)
-                    using (var command = connection.CreateCommand()) { command.CommandText = sql; command.ExecuteNonQuery(); }
+                var parameter = command.CreateParameter();
+                parameter.ParameterName = "@p" + i;
+                parameter.Value = values[i];
+                command.Parameters.Add(parameter);
             }
+            return command;
+        }
+
+        static void Run(string sql, params object[] values)
+        {
+            DatabaseHelper.ExecuteNonQuery(sql, values.Select((v, i) => new { v, i }).ToDictionary(p => "p" + p.i, p => p.v));
         }
     }
 

@@ -3,8 +3,10 @@ using System.Collections.Generic;
 using System.Configuration;
 using System.Data;
 using System.Data.Common;
+using System.IO;
 using System.Linq;
 using System.Windows.Forms;
+using DatabaseSetup;
 using RENNOTIA.Accounting.AccountManagement.Common;
 using RENNOTIA.Accounting.General.Business;
 using RENNOTIA.Accounting.General.Common;
@@ -34,17 +36,19 @@ namespace CsTests
 
         public RennotiaTests()
         {
+            // the company database as DatabaseSetup's new-company (and /Auto) path makes it, then the sample rows
+            Session.Server = "."; Session.User = ""; Session.Password = "";
             var setting = ConfigurationManager.ConnectionStrings[DatabaseHelper.ConnectionStringName];
             var factory = DbProviderFactories.GetFactory(setting.ProviderName);
-            Exec(factory, setting.ConnectionString.Replace("RennotiaTests", "master"),
-                "IF DB_ID('RennotiaTests') IS NOT NULL DROP DATABASE RennotiaTests", "CREATE DATABASE RennotiaTests");
-            Exec(factory, setting.ConnectionString, "CREATE SCHEMA FMK", "CREATE SCHEMA ACC",
-                "CREATE TABLE [FMK].[Configuration] (Name nvarchar(100), Value nvarchar(max), UserName nvarchar(100))",
+            Exec(factory, setting.ConnectionString.Replace("RennotiaTests", "master"), "IF DB_ID('RennotiaTests') IS NOT NULL DROP DATABASE RennotiaTests");
+            var folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "RennotiaTests")).FullName;
+            Assert.Equal("", Helper.CreateDatabase("RennotiaTests", folder));
+            new uscUpdateDatabase().Update("RennotiaTests", false, "", Helper.ExtractScripts());
+            Exec(factory, setting.ConnectionString, "CREATE SCHEMA ACC",
                 "CREATE TABLE [ACC].[Account] (ID int, Title nvarchar(100), FullCode nvarchar(50), [Level] int, HasDL bit)",
                 "INSERT INTO [ACC].[Account] VALUES (11, N'Sales', '6101', 3, 0), (12, N'Analysis', '1105', 3, 1)",
                 "CREATE TABLE Invoice (ID int, InvoiceDate datetime)",
                 "INSERT INTO Invoice VALUES (1, '2020-03-21'), (2, '2020-03-22')",
-                "CREATE TABLE ItemWithWrongDate (DummyID int, Title nvarchar(100), HeaderNumber nvarchar(20), [Date] datetime, ShouldAdd bit, FieldName nvarchar(100), TableName nvarchar(100), NewDate datetime, ItemID int, IDName nvarchar(100))",
                 "INSERT INTO ItemWithWrongDate VALUES (1, N'Invoice', '17', '2020-03-21', 1, 'InvoiceDate', 'Invoice', '2021-03-21', 1, 'ID'), (2, N'Invoice', '18', '2020-03-22', 1, 'InvoiceDate', 'Invoice', '2021-03-22', 2, 'ID')");
             SecurityService.CurrentUser = "tester";
             SecurityService.GrantedKeys.Clear();
@@ -66,14 +70,14 @@ namespace CsTests
 
         static string Stored(string key, string user = "")
         {
-            return DatabaseHelper.ExecuteScalar("SELECT Value FROM [FMK].[Configuration] WHERE Name = @Name AND UserName = @UserName",
-                new Dictionary<string, object> { { "Name", key }, { "UserName", user } }) as string;
+            return DatabaseHelper.ExecuteScalar("SELECT [Value] FROM [FMK].[Configuration] WHERE [Key] = @Key AND UserName = @UserName",
+                new Dictionary<string, object> { { "Key", key }, { "UserName", user } }) as string;
         }
 
         static void Store(string key, string value, string user = "")
         {
-            DatabaseHelper.ExecuteNonQuery("INSERT INTO [FMK].[Configuration] (Name, Value, UserName) VALUES (@Name, @Value, @UserName)",
-                new Dictionary<string, object> { { "Name", key }, { "Value", value }, { "UserName", user } });
+            DatabaseHelper.ExecuteNonQuery("INSERT INTO [FMK].[Configuration] ([Key], [Value], UserName) VALUES (@Key, @Value, @UserName)",
+                new Dictionary<string, object> { { "Key", key }, { "Value", value }, { "UserName", user } });
             ConfigurationService.RefreshConfiguration();
         }
 
@@ -149,7 +153,7 @@ namespace CsTests
             page.ChbAllDiscountVouchers.Checked = false;
             ConfigurationService.SaveApplicationLevelConfigurations(page.ViewPresenter);
 
-            Assert.Equal(50, DatabaseHelper.GetDataTable("SELECT Name FROM [FMK].[Configuration] WHERE UserName = ''", null).Rows.Count);
+            Assert.Equal(50, DatabaseHelper.GetDataTable("SELECT [Key] FROM [FMK].[Configuration] WHERE UserName = ''", null).Rows.Count);
             Assert.Equal("12", Stored("InventorySl"));
             Assert.Equal("11", Stored("DifferenceBetweenReturnAmountCostPriceSl"));
             Assert.Equal("11", Stored("SaleOfGoodsSl"));

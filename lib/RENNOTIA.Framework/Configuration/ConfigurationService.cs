@@ -14,9 +14,9 @@ namespace RENNOTIA.Framework.Configuration
     }
 
     /// <summary>
-    /// Configuration values live in [FMK].[Configuration] (Name, Value, UserName; UserName '' for the
-    /// application-level values). Reads go through a cache that RefreshConfiguration reloads; a user's own value
-    /// stands before the application's.
+    /// Configuration values live in [FMK].[Configuration] as the company database's scripts make it ([Key], [Value],
+    /// UserName; UserName '' for the application-level values). Reads go through a cache that RefreshConfiguration
+    /// reloads; a user's own value stands before the application's.
     /// </summary>
     public class ConfigurationService : IConfigurationService
     {
@@ -27,12 +27,12 @@ namespace RENNOTIA.Framework.Configuration
         {
             var application = new Dictionary<string, string>();
             var user = new Dictionary<string, string>();
-            var table = DatabaseHelper.GetDataTable("SELECT Name, Value, UserName FROM " + Table, null);
+            var table = DatabaseHelper.GetDataTable("SELECT [Key], [Value], UserName FROM " + Table, null);
             foreach (DataRow row in table.Rows)
             {
                 string userName = row["UserName"] as string ?? "";
-                if (userName == "") application[(string)row["Name"]] = row["Value"] as string;
-                else if (userName == SecurityService.CurrentUser) user[(string)row["Name"]] = row["Value"] as string;
+                if (userName == "") application[(string)row["Key"]] = row["Value"] as string;
+                else if (userName == SecurityService.CurrentUser) user[(string)row["Key"]] = row["Value"] as string;
             }
             applicationValues = application;
             userValues = user;
@@ -48,9 +48,9 @@ namespace RENNOTIA.Framework.Configuration
 
         static void Save(string key, string value, string user)
         {
-            var parameters = new Dictionary<string, object> { { "Name", key }, { "Value", value }, { "UserName", user } };
-            if (DatabaseHelper.ExecuteNonQuery("UPDATE " + Table + " SET Value = @Value WHERE Name = @Name AND UserName = @UserName", parameters) == 0)
-                DatabaseHelper.ExecuteNonQuery("INSERT INTO " + Table + " (Name, Value, UserName) VALUES (@Name, @Value, @UserName)", parameters);
+            var parameters = new Dictionary<string, object> { { "Key", key }, { "Value", value }, { "UserName", user } };
+            if (DatabaseHelper.ExecuteNonQuery("UPDATE " + Table + " SET [Value] = @Value WHERE [Key] = @Key AND UserName = @UserName", parameters) == 0)
+                DatabaseHelper.ExecuteNonQuery("INSERT INTO " + Table + " ([Key], [Value], UserName) VALUES (@Key, @Value, @UserName)", parameters);
         }
 
         public void SaveUserConfigurationValue(string key, string value, string user)
@@ -60,8 +60,8 @@ namespace RENNOTIA.Framework.Configuration
 
         public string GetUserConfigurationValue(string key, string user)
         {
-            return DatabaseHelper.ExecuteScalar("SELECT Value FROM " + Table + " WHERE Name = @Name AND UserName = @UserName",
-                new Dictionary<string, object> { { "Name", key }, { "UserName", user } }) as string;
+            return DatabaseHelper.ExecuteScalar("SELECT [Value] FROM " + Table + " WHERE [Key] = @Key AND UserName = @UserName",
+                new Dictionary<string, object> { { "Key", key }, { "UserName", user } }) as string;
         }
 
         public void SaveConfigurations(Dictionary<string, string> configurations)
