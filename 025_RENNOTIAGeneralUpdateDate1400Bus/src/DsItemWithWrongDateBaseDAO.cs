@@ -7,7 +7,8 @@ namespace RENNOTIA.General.UpdateDate1400.Business
 {
     /// <summary>
     /// Reads the items with wrong dates from the database object the table names (its own name where TableInfo
-    /// gives none) and writes each item's new date into the table and field that the item names.
+    /// gives none) and writes each item's new date into the table and field that the item names, taking the item
+    /// off that list in the same transaction.
     /// </summary>
     public class DsItemWithWrongDateBaseDAO
     {
@@ -26,9 +27,13 @@ namespace RENNOTIA.General.UpdateDate1400.Business
         public void Update(ItemWithWrongDateRow[] itemRows)
         {
             foreach (var row in itemRows)
+            {
                 DatabaseHelper.ExecuteNonQuery(
                     "UPDATE " + DatabaseHelper.QuoteName(row.TableName) + " SET " + DatabaseHelper.QuoteName(row.FieldName) + " = @NewDate WHERE " + DatabaseHelper.QuoteName(row.IDName) + " = @ItemID",
                     new Dictionary<string, object> { { "NewDate", row.NewDate }, { "ItemID", row.ItemID } });
+                DatabaseHelper.ExecuteNonQuery("DELETE FROM " + DatabaseHelper.QuoteName(row.Table.TableName) + " WHERE " + DatabaseHelper.QuoteName(ItemWithWrongDateDataTable.DummyIDColumnName) + " = @DummyID",
+                    new Dictionary<string, object> { { "DummyID", row.DummyID } });
+            }
         }
     }
 }

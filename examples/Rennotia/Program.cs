@@ -92,6 +92,7 @@ namespace RennotiaExample
             business.Update(items.ToArray());
             foreach (DataRow row in DatabaseHelper.GetDataTable("SELECT ID, Number, InvoiceDate FROM Invoice", null).Rows)
                 Console.WriteLine("invoice " + row["Number"] + " date now " + Convert.ToDateTime(row["InvoiceDate"]).ToShortDateString());
+            Console.WriteLine("items still listed with wrong dates: " + business.FetchAllItems().ItemWithWrongDate.Rows.Count);
 
             // J6: the account-deleting event
             var accounts = new DsAccount();

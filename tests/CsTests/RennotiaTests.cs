@@ -179,7 +179,7 @@ namespace CsTests
         }
 
         [Fact]
-        public void UpdateDate1400_FetchesTheWrongDates_AndWritesTheNewOnes()
+        public void UpdateDate1400_FetchesTheWrongDates_WritesTheNewOnes_AndListsOnlyWhatIsStillWrong()
         {
             var business = ServiceFactory.Create<IItemWithWrongDateBusiness>();
             var items = business.FetchAllItems().ItemWithWrongDate;
@@ -187,9 +187,10 @@ namespace CsTests
             Assert.Equal(2, items.Rows.Count);
             Assert.Equal(new DateTime(2020, 3, 21), items[0].Date);
             Assert.Equal("InvoiceDate", items[0].FieldName);
-            business.Update(items.ToArray());
+            business.Update(new[] { items[0] });
             Assert.Equal(new DateTime(2021, 3, 21), InvoiceDate(1));
-            Assert.Equal(new DateTime(2021, 3, 22), InvoiceDate(2));
+            Assert.Equal(new DateTime(2020, 3, 22), InvoiceDate(2));
+            Assert.Equal(2, Assert.Single(business.FetchAllItems().ItemWithWrongDate).ItemID);
         }
 
         [Fact]
@@ -201,6 +202,7 @@ namespace CsTests
 
             Assert.ThrowsAny<DbException>(() => business.Update(items.ToArray()));
             Assert.Equal(new DateTime(2020, 3, 21), InvoiceDate(1));
+            Assert.Equal(2, business.FetchAllItems().ItemWithWrongDate.Rows.Count);
         }
 
         static EntityEventArgs<DsAccount> Deleting(int id, string title)
