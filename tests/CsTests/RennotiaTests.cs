@@ -101,6 +101,7 @@ namespace CsTests
             Assert.Equal("General.ToDoList.ToDoList", action.SecurityKey.Key);
             Assert.NotNull(action.Icon);
             Assert.Equal("False", Stored("ShowToDoListOnStartup", "tester"));
+            Assert.Equal("False", ConfigurationService.GetConfigurationValue("ShowToDoListOnStartup"));
             Assert.Equal(0, JobQueueService.RunJobs());
         }
 

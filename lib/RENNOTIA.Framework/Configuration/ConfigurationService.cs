@@ -16,7 +16,7 @@ namespace RENNOTIA.Framework.Configuration
     /// <summary>
     /// Configuration values live in [FMK].[Configuration] as the company database's scripts make it ([Key], [Value],
     /// UserName; UserName '' for the application-level values). Reads go through a cache that RefreshConfiguration
-    /// reloads; a user's own value stands before the application's.
+    /// reloads, as a user value's save does; a user's own value stands before the application's.
     /// </summary>
     public class ConfigurationService : IConfigurationService
     {
@@ -56,6 +56,7 @@ namespace RENNOTIA.Framework.Configuration
         public void SaveUserConfigurationValue(string key, string value, string user)
         {
             Save(key, value, user);
+            RefreshConfiguration();
         }
 
         public string GetUserConfigurationValue(string key, string user)
