@@ -9,11 +9,9 @@ namespace RENNOTIA.Framework.ManagementReports
         public Type SheetType { get; private set; }
     }
 
-    /// <summary>The review sheets that components give for the management reports.</summary>
+    /// <summary>The review sheets that components give for the management reports: none of the components here gives one.</summary>
     public static class ManagementReportService
     {
-        static readonly List<ManagementReportInfo> sheets = new List<ManagementReportInfo>();
-        public static void AddManagementReportSheet(Type sheetType) { sheets.Add(new ManagementReportInfo(sheetType)); }
-        public static List<ManagementReportInfo> GetManagementReportSheets() { return new List<ManagementReportInfo>(sheets); }
+        public static List<ManagementReportInfo> GetManagementReportSheets() { return new List<ManagementReportInfo>(); }
     }
 }
