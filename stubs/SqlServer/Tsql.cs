@@ -14,6 +14,7 @@ namespace SqlServerStandIn
     {
         const RegexOptions O = RegexOptions.IgnoreCase | RegexOptions.Singleline;
         const string Name = @"(\[(?:[^\]]|\]\])+\]|[\w#@$]+)";
+        const string Value = @"(N?'(?:[^']|'')*'|@\w+)";
         readonly StandInConnection conn;
         readonly Dictionary<string, object> vars;
         DataTable last;
@@ -27,6 +28,8 @@ namespace SqlServerStandIn
             return n.StartsWith("[") ? n.Substring(1, n.Length - 2).Replace("]]", "]") : n;
         }
         static string Lit(string s) { return s.Replace("''", "'"); }
+        /// <summary>A string literal's text or a parameter's value.</summary>
+        string Val(string v) { return v.StartsWith("@") ? Convert.ToString(vars[v.Substring(1)]) : Lit(v.Substring(v.IndexOf('\'') + 1, v.Length - v.IndexOf('\'') - 2)); }
         static StandInException Err(string m) { return new StandInException(m); }
 
         public DataTable Batch(string sql, out int affected)
@@ -82,8 +85,8 @@ namespace SqlServerStandIn
             else if ((m = Regex.Match(st, @"^alter\s+database\s+" + Name + @"\s+set\s+(.*)$", O)).Success) AlterDatabase(Unq(m.Groups[1].Value), m.Groups[2].Value.Trim());
             else if ((m = Regex.Match(st, @"^drop\s+database\s+" + Name + "$", O)).Success) DropDatabase(Unq(m.Groups[1].Value));
             else if ((m = Regex.Match(st, @"^backup\s+database\s+" + Name + @"\s+to\s+disk\s*=\s*N?'((?:[^']|'')*)'(.*)$", O)).Success) Backup(Unq(m.Groups[1].Value), Lit(m.Groups[2].Value), m.Groups[3].Value);
-            else if ((m = Regex.Match(st, @"^restore\s+filelistonly\s+from\s+disk\s*=\s*N?'((?:[^']|'')*)'", O)).Success) last = FileList(Lit(m.Groups[1].Value));
-            else if ((m = Regex.Match(st, @"^restore\s+database\s+" + Name + @"\s+from\s+disk\s*=\s*N?'((?:[^']|'')*)'(.*)$", O)).Success) Restore(Unq(m.Groups[1].Value), Lit(m.Groups[2].Value), m.Groups[3].Value);
+            else if ((m = Regex.Match(st, @"^restore\s+filelistonly\s+from\s+disk\s*=\s*" + Value, O)).Success) last = FileList(Val(m.Groups[1].Value));
+            else if ((m = Regex.Match(st, @"^restore\s+database\s+" + Name + @"\s+from\s+disk\s*=\s*" + Value + "(.*)$", O)).Success) Restore(Unq(m.Groups[1].Value), Val(m.Groups[2].Value), m.Groups[3].Value);
             else if ((m = Regex.Match(st, @"^create\s+schema\s+" + Name, O)).Success) Sql("INSERT INTO [sys.schemas] VALUES (@p0)", "There is already an object named '{0}' in the database.", Unq(m.Groups[1].Value));
             else if ((m = Regex.Match(st, @"^drop\s+(proc|procedure|function|view)\s+" + Name + @"(\s*\.\s*" + Name + ")?$", O)).Success) { if (Server.Exec(conn.Inner, "DELETE FROM [sys.objects] WHERE name = @p0", ObjName(m.Groups[2].Value + m.Groups[3].Value)) == 0) throw Err("Cannot drop the procedure '" + ObjName(m.Groups[2].Value + m.Groups[3].Value) + "', because it does not exist or you do not have permission."); }
             else if ((m = Regex.Match(st, @"^create\s+login\s+" + Name + @"\s+with\s+password\s*=\s*N?'((?:[^']|'')*)'", O)).Success) Master(c => Sql(c, "INSERT INTO [sys.syslogins](name, password) VALUES (@p0, @p1)", "The server principal '{0}' already exists.", Unq(m.Groups[1].Value), Lit(m.Groups[2].Value)));
@@ -394,7 +397,7 @@ namespace SqlServerStandIn
         void Restore(string db, string disk, string with)
         {
             var list = FileList(disk);
-            var moves = Regex.Matches(with, @"move\s+N?'((?:[^']|'')*)'\s+to\s+N?'((?:[^']|'')*)'", O).Cast<Match>().ToDictionary(x => Lit(x.Groups[1].Value), x => Lit(x.Groups[2].Value), StringComparer.OrdinalIgnoreCase);
+            var moves = Regex.Matches(with, @"move\s+" + Value + @"\s+to\s+" + Value, O).Cast<Match>().ToDictionary(x => Val(x.Groups[1].Value), x => Val(x.Groups[2].Value), StringComparer.OrdinalIgnoreCase);
             Func<string, string> target = type => { var r = list.Rows.Cast<DataRow>().First(x => (string)x["Type"] == type); string p; return moves.TryGetValue((string)r["LogicalName"], out p) ? p : (string)r["PhysicalName"]; };
             string data = target("D"), log = target("L");
             bool exists = Server.FileOf(db) != null;

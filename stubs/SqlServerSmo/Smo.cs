@@ -1,4 +1,4 @@
-// Stand-in for SQL Server Management Objects (Server, Database, Restore, RelocateFile, ServerConnection): each call is sent as T-SQL to the server of the DbProvider setting.
+// Stand-in for SQL Server Management Objects (Server, Database, Restore, RelocateFile, ServerConnection): each call is sent as T-SQL, its values as parameters, to the server of the DbProvider setting.
 using System;
 using System.Collections.Generic;
 using System.Configuration;
@@ -18,11 +18,12 @@ namespace Microsoft.SqlServer.Management.Common
         public string Login { get; private set; }
         public string Password { get; private set; }
 
-        internal DataTable Execute(string sql, string database = "master")
+        /// <summary>Runs sql on master with values as the parameters @p0, @p1, ….</summary>
+        internal DataTable Execute(string sql, params object[] values)
         {
             var factory = DbProviderFactories.GetFactory(ConfigurationManager.AppSettings["DbProvider"] ?? "System.Data.SqlClient");
             var b = factory.CreateConnectionStringBuilder() ?? new DbConnectionStringBuilder();
-            b["Data Source"] = ServerInstance; b["Initial Catalog"] = database;
+            b["Data Source"] = ServerInstance; b["Initial Catalog"] = "master";
             if (string.IsNullOrEmpty(Login)) b["Integrated Security"] = true; else { b["User ID"] = Login; b["Password"] = Password ?? ""; }
             using (var c = factory.CreateConnection())
             {
@@ -32,6 +33,13 @@ namespace Microsoft.SqlServer.Management.Common
                 {
                     cmd.CommandText = sql;
                     cmd.CommandTimeout = 0;
+                    for (int i = 0; i < values.Length; i++)
+                    {
+                        var p = cmd.CreateParameter();
+                        p.ParameterName = "@p" + i;
+                        p.Value = values[i];
+                        cmd.Parameters.Add(p);
+                    }
                     var t = new DataTable();
                     using (var r = cmd.ExecuteReader()) t.Load(r);
                     return t;
@@ -48,7 +56,8 @@ namespace Microsoft.SqlServer.Management.Smo
     internal static class Q
     {
         public static string Name(string n) { return "[" + (n ?? "").Replace("]", "]]") + "]"; }
-        public static string Lit(string s) { return "N'" + (s ?? "").Replace("'", "''") + "'"; }
+        /// <summary>Adds value to the statement's values and names its parameter.</summary>
+        public static string Param(List<object> values, object value) { values.Add(value); return "@p" + (values.Count - 1); }
     }
 
     public class Server
@@ -75,7 +84,7 @@ namespace Microsoft.SqlServer.Management.Smo
         {
             get
             {
-                var t = server.ConnectionContext.Execute("SELECT name FROM sys.databases WHERE name = " + Q.Lit(name));
+                var t = server.ConnectionContext.Execute("SELECT name FROM sys.databases WHERE name = @p0", name);
                 return t.Rows.Count == 0 ? null : new Database(server, (string)t.Rows[0][0]);
             }
         }
@@ -119,17 +128,23 @@ namespace Microsoft.SqlServer.Management.Smo
         public BackupDeviceList Devices { get; private set; }
         public List<RelocateFile> RelocateFiles { get; private set; }
 
-        string From() { return string.Join(", ", Devices.Select(d => (d.DeviceType == DeviceType.File ? "DISK = " : "TAPE = ") + Q.Lit(d.Name))); }
+        string From(List<object> values) { return string.Join(", ", Devices.Select(d => (d.DeviceType == DeviceType.File ? "DISK = " : "TAPE = ") + Q.Param(values, d.Name))); }
 
         /// <summary>The backup's files: LogicalName, PhysicalName, Type.</summary>
-        public DataTable ReadFileList(Server server) { return server.ConnectionContext.Execute("RESTORE FILELISTONLY FROM " + From()); }
+        public DataTable ReadFileList(Server server)
+        {
+            var values = new List<object>();
+            return server.ConnectionContext.Execute("RESTORE FILELISTONLY FROM " + From(values), values.ToArray());
+        }
 
         public void SqlRestore(Server server)
         {
-            var with = RelocateFiles.Select(r => "MOVE " + Q.Lit(r.LogicalFileName) + " TO " + Q.Lit(r.PhysicalFileName)).ToList();
+            var values = new List<object>();
+            string from = From(values);
+            var with = RelocateFiles.Select(r => "MOVE " + Q.Param(values, r.LogicalFileName) + " TO " + Q.Param(values, r.PhysicalFileName)).ToList();
             if (ReplaceDatabase) with.Add("REPLACE");
             if (PercentCompleteNotification > 0) with.Add("STATS = " + PercentCompleteNotification);
-            server.ConnectionContext.Execute("RESTORE DATABASE " + Q.Name(Database) + " FROM " + From() + (with.Count > 0 ? " WITH " + string.Join(", ", with) : ""));
+            server.ConnectionContext.Execute("RESTORE DATABASE " + Q.Name(Database) + " FROM " + from + (with.Count > 0 ? " WITH " + string.Join(", ", with) : ""), values.ToArray());
         }
     }
 }
