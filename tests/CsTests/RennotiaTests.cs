@@ -41,7 +41,10 @@ namespace CsTests
             var setting = ConfigurationManager.ConnectionStrings[DatabaseHelper.ConnectionStringName];
             var factory = DbProviderFactories.GetFactory(setting.ProviderName);
             Exec(factory, setting.ConnectionString.Replace("RennotiaTests", "master"), "IF DB_ID('RennotiaTests') IS NOT NULL DROP DATABASE RennotiaTests");
-            var folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "RennotiaTests")).FullName;
+            // files left by a run against another data folder would stop the server from creating them
+            var folder = Path.Combine(Path.GetTempPath(), "RennotiaTests");
+            if (Directory.Exists(folder)) Directory.Delete(folder, true);
+            Directory.CreateDirectory(folder);
             Assert.Equal("", Helper.CreateDatabase("RennotiaTests", folder));
             new uscUpdateDatabase().Update("RennotiaTests", false, "", Helper.ExtractScripts());
             Exec(factory, setting.ConnectionString, "CREATE SCHEMA ACC",

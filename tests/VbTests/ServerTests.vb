@@ -383,17 +383,20 @@ Public Class ServerTests
                 ' Browse picks a file outside the list (the file dialog is answered), then OK takes it
                 Dim Other As String = Path.Combine(Profiles, "other.xml")
                 File.Copy(SampleProject(), Other)
-                Dim Picker As New Timer With {.Interval = 100}
+                ' The file dialog is answered as a user does: the folder typed first (the dialog goes into
+                ' it, wherever it started), then the file
+                Dim Picker As New Timer With {.Interval = 100}, InFolder As Boolean = False
                 AddHandler Picker.Tick, Sub()
                                             For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                                Picker.Stop()
                                                 Dim Open As Button = F.Controls.OfType(Of Button).First(Function(b) b.Text = "Open")
-                                                F.Controls.OfType(Of ComboBox).First(Function(c) c.Top = Open.Top).Text = Other
+                                                F.Controls.OfType(Of ComboBox).First(Function(c) c.Top = Open.Top).Text = If(InFolder, Other, Profiles)
+                                                InFolder = True
                                                 Open.PerformClick()
                                             Next
                                         End Sub
                 Picker.Start()
                 Invoke(Dialog, "btnBrowse_Click")
+                Picker.Stop()
                 Invoke(Dialog, "btnOK_Click")
                 Assert.Equal(DialogResult.OK, Dialog.DialogResult)
                 Assert.Equal(Other, Dialog.SelectedProjectFile)
