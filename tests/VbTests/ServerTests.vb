@@ -381,15 +381,15 @@ Public Class ServerTests
                 Application.DoEvents()
                 Assert.Equal(Files.Items(1).Text, Dialog.SelectedProjectFile)
                 ' Browse picks a file outside the list (the file dialog is answered), then OK takes it
-                Dim Other As String = Path.Combine(Profiles, "other.xml")
-                File.Copy(SampleProject(), Other)
                 ' The file dialog is answered as a user does: the folder typed first (the dialog goes into
-                ' it, wherever it started), then the file
+                ' it, wherever it started), then the file; the dialog keeps that folder for the next one
+                Dim Other As String = Path.Combine(Path.GetTempPath(), "other" & Guid.NewGuid.ToString("N") & ".xml")
+                File.Copy(SampleProject(), Other)
                 Dim Picker As New Timer With {.Interval = 100}, InFolder As Boolean = False
                 AddHandler Picker.Tick, Sub()
                                             For Each F As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
                                                 Dim Open As Button = F.Controls.OfType(Of Button).First(Function(b) b.Text = "Open")
-                                                F.Controls.OfType(Of ComboBox).First(Function(c) c.Top = Open.Top).Text = If(InFolder, Other, Profiles)
+                                                F.Controls.OfType(Of ComboBox).First(Function(c) c.Top = Open.Top).Text = If(InFolder, Other, Path.GetTempPath())
                                                 InFolder = True
                                                 Open.PerformClick()
                                             Next
@@ -400,6 +400,7 @@ Public Class ServerTests
                 Invoke(Dialog, "btnOK_Click")
                 Assert.Equal(DialogResult.OK, Dialog.DialogResult)
                 Assert.Equal(Other, Dialog.SelectedProjectFile)
+                File.Delete(Other)
             End Using
         Finally
             Directory.Delete(Profiles, True)
