@@ -500,19 +500,11 @@ Public Class ServerTests
         Dim Load As New SoapLoad(Servers)
         Load.StartSimulation()
         Try
-            Dim Err As String = ""
-            Dim Client As GarroTro.IMessageProvider = GarroTro.MessageProviderManager.GetInterfaceClassInstance(AppDomain.CurrentDomain.BaseDirectory, GarroTro.MessageProviderManager.MessageProviderType.MQ, Err)
             Dim Props As New GarroTro.MessageProviderProperties
             With Props.PropertiesMQ
                 .MqHostName = "127.0.0.1" : .MqQueueManagerName = QM : .MqPutQueueName = "REQUEST" : .MqGetQueueName = "REPLY" : .MqReadTimeout = 10000
             End With
-            Assert.True(Client.Connect(Props, Err), Err)
-            Dim Reply As String = "", Header As String = "", Correlation As Byte() = Nothing
-            Assert.True(Client.SendMessage(String.Format(QuoteRequest, "ABC"), Header, Correlation, Err), Err)
-            Assert.True(Client.GetMessage(Reply, Header, Correlation, Err), Err)
-            Assert.Equal("<q>Queue 42</q>", Reply)
-            Client.DisconnectQueueManager(Err)
-            Assert.Equal(1, Servers(0).Statistics.NbrOfSucceedMessages)
+            AssertQueueAnswers(GarroTro.MessageProviderManager.MessageProviderType.MQ, Props, "<q>Queue 42</q>", Servers(0))
         Finally
             Load.Abort()
             Environment.SetEnvironmentVariable("WMQ_DATA_FOLDER", Nothing)
@@ -536,6 +528,19 @@ Public Class ServerTests
         End Using
     End Sub
 
+    ''' <summary>A client of that provider sends a quote request for ABC to the running server, gets Expected back, and the server counts it.</summary>
+    Private Shared Sub AssertQueueAnswers(ByVal Kind As GarroTro.MessageProviderManager.MessageProviderType, ByVal Props As GarroTro.MessageProviderProperties, ByVal Expected As String, ByVal Server As RuntimeServer)
+        Dim Err As String = ""
+        Dim Client As GarroTro.IMessageProvider = GarroTro.MessageProviderManager.GetInterfaceClassInstance(AppDomain.CurrentDomain.BaseDirectory, Kind, Err)
+        Assert.True(Client.Connect(Props, Err), Err)
+        Dim Reply As String = "", Header As String = "", Correlation As Byte() = Nothing
+        Assert.True(Client.SendMessage(String.Format(QuoteRequest, "ABC"), Header, Correlation, Err), Err)
+        Assert.True(Client.GetMessage(Reply, Header, Correlation, Err), Err)
+        Assert.Equal(Expected, Reply)
+        Client.DisconnectQueueManager(Err)
+        Assert.Equal(1, Server.Statistics.NbrOfSucceedMessages)
+    End Sub
+
     <Fact>
     Public Sub JmsLoopAnswersRequestsFromItsQueue()
         Dim Data As String = Path.Combine(Path.GetTempPath(), "simjms" & Guid.NewGuid.ToString("N"))
@@ -554,18 +559,10 @@ Public Class ServerTests
         Dim Load As New SoapLoad(Servers)
         Load.StartSimulation()
         Try
-            Dim Err As String = ""
-            Dim Client As GarroTro.IMessageProvider = GarroTro.MessageProviderManager.GetInterfaceClassInstance(AppDomain.CurrentDomain.BaseDirectory, GarroTro.MessageProviderManager.MessageProviderType.JMS, Err)
             Dim Props As New GarroTro.MessageProviderProperties With {.ProviderType = GarroTro.MessageProviderProperties.MessageProviderPropertyType.JMS}
             SetJms(Props.PropertiesJMS, "REQ", "REP")
             Props.PropertiesJMS.JmsReadTimeout = 10000
-            Assert.True(Client.Connect(Props, Err), Err)
-            Dim Reply As String = "", Header As String = "", Correlation As Byte() = Nothing
-            Assert.True(Client.SendMessage(String.Format(QuoteRequest, "ABC"), Header, Correlation, Err), Err)
-            Assert.True(Client.GetMessage(Reply, Header, Correlation, Err), Err)
-            Assert.Equal("<q>Topic 42</q>", Reply)
-            Client.DisconnectQueueManager(Err)
-            Assert.Equal(1, Servers(0).Statistics.NbrOfSucceedMessages)
+            AssertQueueAnswers(GarroTro.MessageProviderManager.MessageProviderType.JMS, Props, "<q>Topic 42</q>", Servers(0))
         Finally
             Load.Abort()
             Directory.Delete(Data, True)
