@@ -252,11 +252,11 @@ Public Class MessageProviderMQ
             If mqMsg Is Null = False Then
                 myCorrelationID = mqMsg.CorrelationId
             End If
-            ' With correlation IDs on, the get uses a fresh message that carries the correlation
+            ' The get uses a fresh message. With correlation IDs on, it carries the correlation
             ' ID saved from the previous mqMsg, normally the one SendMessage left.
+            mqMsg = Nothing
+            mqMsg = mqSession.AccessMessage
             If Props.UseCorrelationID Then
-                mqMsg = Nothing
-                mqMsg = mqSession.AccessMessage
                 mqMsg.CorrelationId = myCorrelationID
             End If
             mqGetMsgOpts.WaitInterval = Props.MqReadTimeout
@@ -316,6 +316,7 @@ Public Class MessageProviderMQ
 
         Try
             mqGetMsgOpts = mqSession.AccessGetMessageOptions
+            mqGetMsgOpts.Options = IBM.WMQ.MQC.MQGMO_WAIT Or IBM.WMQ.MQC.MQGMO_FAIL_IF_QUIESCING
             'Reset the message  Save the CorrelationId to use
             Dim myCorrelationID As Byte()
             If mqMsg Is Null = False Then
@@ -395,12 +396,12 @@ Public Class MessageProviderMQ
 
             Dim myCorrelationID As Byte()
             myCorrelationID = CorrelationID
-            ' A given CorrelationID is decoded as ASCII and used as both correlation ID and
+            ' A given CorrelationID is used as both correlation ID and
             ' message ID, replacing the GUID set earlier. With none given, the header records
             ' "(Not Set)".
             If myCorrelationID Is Null = False Then
-                mqMsg.CorrelationIdString = byteArrayToString(myCorrelationID)
-                mqMsg.MessageIdString = mqMsg.CorrelationIdString
+                mqMsg.CorrelationId = myCorrelationID
+                mqMsg.MessageId = myCorrelationID
                 messageHeader = messageHeader & "MqCorrelationId: " & mqMsg.CorrelationIdString & vbCrLf
             Else
                 messageHeader = messageHeader & "MqCorrelationId: " & "(Not Set)" & vbCrLf
