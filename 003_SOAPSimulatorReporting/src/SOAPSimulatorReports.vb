@@ -326,8 +326,8 @@ ErrorCheck:
         ' Generate text alerts
         For i = 0 To X.Details.Count - 1
             ' This loop ignores LogViewMode and writes rows for every detail. The branch is
-            ' chosen by Alerts.Count, but the rows come from FunctionalAlerts.
-            If X.Details(i).Alerts.Count > 0 Then
+            ' chosen by FunctionalAlerts.Count, and the rows come from FunctionalAlerts.
+            If X.Details(i).FunctionalAlerts.Count > 0 Then
                 For Each objAVDMatch As AVD.MatchResult In X.Details(i).FunctionalAlerts
                     Dim row As DataRow = TableSuccessCriteria.NewRow
                     row("Index") = X.Details(i).Index
@@ -827,8 +827,7 @@ ErrorCheck:
     ''' <summary>
     ''' Rebuilds every report table from Results on each call, then selects the layout whose
     ''' display name equals ReportType. It either exports a PDF or shows the viewer. Initialize
-    ''' must have run first. Every exception is swallowed by the empty Catch, so a failure shows
-    ''' nothing to the user.
+    ''' must have run first. Any exception is reported through the exception dialog.
     ''' </summary>
     Public Sub GenerateReport(ByRef CurrentAVD As AVD, ByVal ReportType As String, ByRef Results As TestResults, ByVal LogFilePath As String, ByRef LogViewMode As LogViewSettings, ByVal IsTrial As Boolean, ByVal ExportFilename As String)
         Dim Report As ReportDocument = Nothing
@@ -900,6 +899,7 @@ ErrorCheck:
                 ReportForm.Show()
             End If
         Catch ex As Exception
+            ShowExceptionDialog(ex)
         End Try
     End Sub
 
@@ -1246,7 +1246,7 @@ ErrorCheck:
                         objReport.WriteLine("[END]")
 
                     Catch ItemEx As Exception
-
+                        WriteConsoleMessage(ItemEx.Message, True)
                     End Try
                 Next
 
