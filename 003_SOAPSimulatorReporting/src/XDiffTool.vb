@@ -20,8 +20,7 @@ Public Class XDiffTool
     ''' </summary>
     Public Function CleanReport(ByVal ReportFile As String, ByVal BaselineFilename As String, ByVal ResponseFilename As String, ByVal ExclusionList As ArrayList) As Boolean
         Try
-            ' Any exception is caught and swallowed, so a failure before the final check returns
-            ' True, the value set here.
+            ' Any exception is caught and swallowed, and the function then returns False.
             CleanReport = True
             Dim fileContents As New System.Text.StringBuilder(MeltaNex.Utils.GetFileContents(ReportFile))
             fileContents.Replace("<html>", "<html>" & vbCrLf & "<link rel=""stylesheet"" type=""text/css"" title=""default"" href=""qareport.css"">" & vbCrLf)
@@ -57,6 +56,7 @@ Public Class XDiffTool
                 CleanReport = False
             End If
         Catch ex As Exception
+            CleanReport = False
 
         End Try
     End Function
