@@ -469,7 +469,7 @@ Partial Class SOAPSimulatorRuleViewer
         '
         'SplitterRequestSyntax
         '
-        Me.SplitterRequestSyntax.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.SplitterRequestSyntax.Dock = System.Windows.Forms.DockStyle.Top
         Me.SplitterRequestSyntax.Location = New System.Drawing.Point(0, 33)
         Me.SplitterRequestSyntax.Name = "SplitterRequestSyntax"
         Me.SplitterRequestSyntax.Size = New System.Drawing.Size(620, 4)
