@@ -39,16 +39,16 @@ Public Class SplashEnterprise
                     Splash4.Visible = False
             End Select
             Select Case CurrentIndex + 1
-                Case 0
+                Case 4
                     Splash1.Visible = True
+                    ' Set to -1 so the increment below brings the index back to 0.
+                    CurrentIndex = -1
                 Case 1
                     Splash2.Visible = True
                 Case 2
                     Splash3.Visible = True
                 Case 3
                     Splash4.Visible = True
-                    ' Set to -1 so the increment below brings the index back to 0.
-                    CurrentIndex = -1
             End Select
         End If
 
