@@ -900,21 +900,21 @@ Partial Public Class frmMain
    ''' DLL or entry point surfaces as DllNotFoundException or EntryPointNotFoundException at that
    ''' call. Declare without Ansi, Unicode or Auto marshals String arguments as ANSI.
    ''' </summary>
-   Private Declare Function OpenIcon Lib "user32" (ByVal hwnd As Long) As Long
-   Private Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As Long) As Long
+   Private Declare Function OpenIcon Lib "user32" (ByVal hwnd As IntPtr) As Long
+   Private Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As IntPtr) As Long
    ''' <summary>
    ''' Used together with the two constants above, OpenProcess returns a handle whose requested
    ''' access must include PROCESS_QUERY_INFORMATION. GetExitCodeProcess then reports either the
    ''' exit code or STILL_ACTIVE.
    ''' </summary>
-   Private Declare Function OpenProcess Lib "Kernel32" (ByVal dwDesiredAccess As Long, ByVal bInheritHandle As Long, ByVal dwProcessId As Long) As Long
-   Private Declare Function GetExitCodeProcess Lib "Kernel32" (ByVal hProcess As Long, ByVal lpExitCode As Long) As Long
+   Private Declare Function OpenProcess Lib "Kernel32" (ByVal dwDesiredAccess As Integer, ByVal bInheritHandle As Integer, ByVal dwProcessId As Integer) As IntPtr
+   Private Declare Function GetExitCodeProcess Lib "Kernel32" (ByVal hProcess As IntPtr, ByRef lpExitCode As Integer) As Long
    ''' <summary>
    ''' Sleep blocks the calling thread for the given number of milliseconds. Called on the UI
    ''' thread, it freezes painting and input for that whole time, and Windows Forms timers do not
    ''' tick during it.
    ''' </summary>
-   Private Declare Sub Sleep Lib "Kernel32" (ByVal dwMilliseconds As Long)
+   Private Declare Sub Sleep Lib "Kernel32" (ByVal dwMilliseconds As Integer)
    ''' <summary>
    ''' Every entry point from here to the end of the block lives in ArmAccess.DLL, so each call
    ''' depends on that file being found on the process's DLL search path. Most return a single Byte,
