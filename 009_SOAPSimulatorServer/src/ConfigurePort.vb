@@ -1,7 +1,7 @@
 Imports System.Net.NetworkInformation
 ''' <summary>
 ''' Shows one port row and checks whether the number typed in txPort appears among the machine's
-''' active TCP connections, showing the matching icon and storing the result in Available. Editing
+''' active TCP connections or listeners, showing the matching icon and storing the result in Available. Editing
 ''' the text hides both icons until the next test.
 ''' </summary>
 Public Class ConfigurePort
@@ -30,6 +30,13 @@ Public Class ConfigurePort
                 success = False
                 Exit For
             ElseIf String.Compare(connectionInfo.RemoteEndPoint.Port.ToString, txPort.Text.Trim) = 0 Then
+                success = False
+                Exit For
+            End If
+        Next
+
+        For Each listener As System.Net.IPEndPoint In ipProperties.GetActiveTcpListeners()
+            If String.Compare(listener.Port.ToString, txPort.Text.Trim) = 0 Then
                 success = False
                 Exit For
             End If
