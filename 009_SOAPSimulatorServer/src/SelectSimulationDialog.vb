@@ -47,9 +47,13 @@ Public Class SelectSimulationDialog
             ' With no resolver, loading never fetches external DTDs or entities that a file refers
             ' to.
             doc.XmlResolver = Nothing
-            doc.Load(fi.FullName)
-
-            Dim proj As New SimulationProject(doc, projectLoadTypes.ProjectID)
+            Dim proj As SimulationProject = Nothing
+            Try
+                doc.Load(fi.FullName)
+                proj = New SimulationProject(doc, projectLoadTypes.ProjectID)
+            Catch ex As Exception
+                Continue For
+            End Try
             ' Locations are compared as exact, case-sensitive strings, so the same path written
             ' with different casing appears twice.
             If Not WSDL_list.Contains(proj.wsdl_location) Then
