@@ -298,7 +298,7 @@ Public Class MPItemEMS
     End Sub
     Private Sub TextDelete(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.Cut()
+            m_ActiveTextControl.SelectedText = ""
         Catch ex As Exception
         End Try
     End Sub
@@ -310,7 +310,7 @@ Public Class MPItemEMS
     End Sub
     Private Sub TextRedo(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.ClearUndo()
+            m_ActiveTextControl.Undo()
         Catch ex As Exception
         End Try
     End Sub
@@ -607,6 +607,7 @@ Public Class MPItemEMS
             Finally
                 If fs IsNot Null Then fs.Close()
             End Try
+            RetVal = Saved
 
         Catch ex As Exception
             ShowExceptionDialog(ex)
