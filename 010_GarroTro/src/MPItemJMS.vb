@@ -310,7 +310,7 @@ Public Class MPItemJMS
     End Sub
     Private Sub TextDelete(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.Cut()
+            m_ActiveTextControl.SelectedText = ""
         Catch ex As Exception
 
         End Try
@@ -327,7 +327,8 @@ Public Class MPItemJMS
     End Sub
     Private Sub TextRedo(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.ClearUndo()
+            ' A TextBox has no Redo; its Undo takes back the last undo.
+            m_ActiveTextControl.Undo()
         Catch ex As Exception
 
         End Try
@@ -586,6 +587,7 @@ Public Class MPItemJMS
                 ' file.
                 m_MPSerializer.Serialize(SaveStream, M_Item)
                 FileSaved = True
+                SaveProject = True
                 MsgBox("Settings successfully saved to " & FullName, MsgBoxStyle.Information)
             Catch ex As Exception
                 Utils.ShowExceptionDialog(ex.Message)
