@@ -84,6 +84,7 @@ Public Class MPItemMQ
         If M_Item IsNot Null Then RefreshLocalEntries()
         InitializeCustomContextMenu()
         SetPanelEventHandlers(Me)
+        RemoveHandler cbGetQueueEnabled.CheckedChanged, AddressOf FieldChanged
         ' From here on every field change raises ItemChanged, including the bulk updates
         ' LoadProject makes through RefreshLocalEntries.
         m_Initializing = False
@@ -283,7 +284,7 @@ Public Class MPItemMQ
 
     Private Sub TextDelete(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.Cut()
+            m_ActiveTextControl.SelectedText = ""
         Catch ex As Exception
 
         End Try
@@ -546,7 +547,7 @@ Public Class MPItemMQ
                     If FileExists(str_filename) Then
                         ' Cancel in the replace prompt returns before anything is deleted or
                         ' written.
-                        If MsgBox("This folder already contains a file named " & IO.Path.GetFileName(.FileName) & "." & vbCrLf & vbCrLf & "Would you like to replace the existing file?", MsgBoxStyle.OkCancel, "Confirm File Replace") = MsgBoxResult.Cancel Then Exit Function
+                        If MsgBox("This folder already contains a file named " & IO.Path.GetFileName(str_filename) & "." & vbCrLf & vbCrLf & "Would you like to replace the existing file?", MsgBoxStyle.OkCancel, "Confirm File Replace") = MsgBoxResult.Cancel Then Exit Function
                     End If
                 Else
                     Exit Function
@@ -571,6 +572,7 @@ Public Class MPItemMQ
                 fs = New IO.FileStream(fileName, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
                 m_MPSerializer.Serialize(fs, M_Item)
                 exportOK = True
+                bSuccess = True
                 MsgBox("Settings successfully saved to " & fileName, MsgBoxStyle.Information)
             Catch ex As Exception
                 ShowExceptionDialog(ex.Message)
