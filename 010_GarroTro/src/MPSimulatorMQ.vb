@@ -97,8 +97,8 @@ Public Class MPSimulatorMQ
         m_Initializing = False
     End Sub
     ''' <summary>
-    ''' Rebinds the panel to another item with the same sequence as the constructor. Any exception
-    ''' is swallowed without a message.
+    ''' Rebinds the panel to another item with the same sequence as the constructor. An exception
+    ''' while filling the fields is shown in the exception dialog; the fields are wired all the same.
     ''' </summary>
     Public Sub UpdateSource(ByRef Item As MessageProviderProperties)
 
@@ -111,14 +111,14 @@ Public Class MPSimulatorMQ
             If Not M_Item Is Null Then
                 RefreshLocalEntries()
             End If
-
-            InitializeCustomContextMenu()
-            SetPanelEventHandlers(Me)
-
-            m_Initializing = False
         Catch ex As Exception
-
+            ShowExceptionDialog(ex)
         End Try
+
+        If CustomContextMenu.MenuItems.Count = 0 Then InitializeCustomContextMenu()
+        SetPanelEventHandlers(Me)
+
+        m_Initializing = False
     End Sub
     ''' <summary>
     ''' Requires M_Item and its PropertiesMQ to be set. Numeric properties reach the Text boxes by
@@ -226,12 +226,17 @@ Public Class MPSimulatorMQ
         Try
             For Each c As Control In Pane.Controls
                 If TypeOf c Is TextBox Then
+                    RemoveHandler DirectCast(c, TextBox).Enter, AddressOf SetContextMenu
+                    RemoveHandler DirectCast(c, TextBox).TextChanged, AddressOf FieldChanged
                     AddHandler DirectCast(c, TextBox).Enter, AddressOf SetContextMenu
                     AddHandler DirectCast(c, TextBox).TextChanged, AddressOf FieldChanged
                 ElseIf TypeOf c Is ComboBox Then
+                    RemoveHandler DirectCast(c, ComboBox).Enter, AddressOf SetContextMenu
+                    RemoveHandler DirectCast(c, ComboBox).TextChanged, AddressOf FieldChanged
                     AddHandler DirectCast(c, ComboBox).Enter, AddressOf SetContextMenu
                     AddHandler DirectCast(c, ComboBox).TextChanged, AddressOf FieldChanged
                 ElseIf TypeOf c Is CheckBox Then
+                    RemoveHandler DirectCast(c, CheckBox).CheckedChanged, AddressOf FieldChanged
                     AddHandler DirectCast(c, CheckBox).CheckedChanged, AddressOf FieldChanged
                 ElseIf (TypeOf c Is Panel) Or (TypeOf c Is UserControl) Or (TypeOf c Is GroupBox) Then
                     SetPanelEventHandlers(c)
@@ -321,7 +326,7 @@ Public Class MPSimulatorMQ
     End Sub
     Private Sub TextDelete(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.Cut()
+            m_ActiveTextControl.SelectedText = ""
         Catch ex As Exception
 
         End Try
@@ -335,7 +340,8 @@ Public Class MPSimulatorMQ
     End Sub
     Private Sub TextRedo(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.ClearUndo()
+            ' A TextBox has no Redo; its Undo takes back the last undo.
+            m_ActiveTextControl.Undo()
         Catch ex As Exception
 
         End Try
@@ -568,7 +574,7 @@ Public Class MPSimulatorMQ
                     If System.IO.Path.GetExtension(.FileName).ToLower <> ".xml" Then .FileName &= ".xml"
                     If FileExists(strFileName) Then
                         ' OK overwrites and Cancel aborts the save with False.
-                        If MsgBox("This folder already contains a file named " & System.IO.Path.GetFileName(.FileName) & "." & vbCrLf & vbCrLf & "Would you like to replace the existing file?", MsgBoxStyle.OkCancel, "Confirm File Replace") = MsgBoxResult.Cancel Then
+                        If MsgBox("This folder already contains a file named " & System.IO.Path.GetFileName(strFileName) & "." & vbCrLf & vbCrLf & "Would you like to replace the existing file?", MsgBoxStyle.OkCancel, "Confirm File Replace") = MsgBoxResult.Cancel Then
                             Exit Function
                         End If
                     End If
