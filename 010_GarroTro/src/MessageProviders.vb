@@ -443,7 +443,7 @@ Public Class MessageProviderManager
     ''' from RootDirectory. For MQ, the MQ .NET client library must be present in RootDirectory.
     ''' If it is missing, the library is copied there from the MQ install's bin folder, located
     ''' through the registry; if it is still missing, ErrorText is set and Nothing is returned.
-    ''' Any exception is swallowed and gives Nothing, with ErrorText left empty.
+    ''' Any exception gives Nothing, with its message in ErrorText.
     ''' </summary>
     Public Shared Function GetInterfaceClassInstance(ByVal RootDirectory As String, ByVal Type As MessageProviderType, ByRef ErrorText As String) As IMessageProvider
         Try
@@ -462,16 +462,20 @@ Public Class MessageProviderManager
                     ' HKLM\Software\IBM\MQSeries\CurrentVersion, and the library is taken from
                     ' FilePath\bin. If that key is absent, OpenSubKey returns Nothing and the
                     ' next call throws, which the outer Catch turns into a Nothing result with
-                    ' no ErrorText.
+                    ' the exception message as ErrorText.
                     Dim rkSW As RegistryKey = Registry.LocalMachine.OpenSubKey("Software")
-                    Dim rkIBM As RegistryKey = rkSW.OpenSubKey("IBM\MQSeries\CurrentVersion")
-                    strMQLibPath = CStr(rkIBM.GetValue("FilePath"))
-                    If strMQLibPath IsNot Null AndAlso strMQLibPath.Length > 0 Then
-                        Dim strMQLibFull As String = Path.Combine(strMQLibPath, "bin\amqmdnet.dll")
-                        Utils.FileCopy(strMQLibFull, mqNetFile)
-                        rkIBM.Close()
-                    End If
-                    rkSW.Close()
+                    Dim rkIBM As RegistryKey = Nothing
+                    Try
+                        rkIBM = rkSW.OpenSubKey("IBM\MQSeries\CurrentVersion")
+                        strMQLibPath = CStr(rkIBM.GetValue("FilePath"))
+                        If strMQLibPath IsNot Null AndAlso strMQLibPath.Length > 0 Then
+                            Dim strMQLibFull As String = Path.Combine(strMQLibPath, "bin\amqmdnet.dll")
+                            Utils.FileCopy(strMQLibFull, mqNetFile)
+                        End If
+                    Finally
+                        If rkIBM IsNot Nothing Then rkIBM.Close()
+                        If rkSW IsNot Nothing Then rkSW.Close()
+                    End Try
                     ' Checked again after the copy attempt, so an empty registry value and a
                     ' failed copy both end here with ErrorText set.
                     If Not Utils.FileExists(mqNetFile) Then
@@ -493,7 +497,7 @@ Public Class MessageProviderManager
 
 
         Catch ex As Exception
-
+            ErrorText = ex.Message
         End Try
     End Function
 
