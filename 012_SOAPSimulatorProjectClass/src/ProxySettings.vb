@@ -61,6 +61,8 @@ Public Class ProxySettings
             keyLanvabex.Close()
             keySoftware.Close()
 
+            DialogResult = Windows.Forms.DialogResult.OK
+
         Catch ex As Exception
 
             Utils.ShowExceptionDialog(ex)
@@ -79,7 +81,6 @@ Public Class ProxySettings
                 keySoftware.Close()
             End If
 
-            DialogResult = Windows.Forms.DialogResult.OK
             Close()
 
         End Try
@@ -148,6 +149,20 @@ Public Class ProxySettings
             End If
 
         Catch ex As Exception
+
+        Finally
+
+            If keyAuthentication IsNot Null Then
+                keyAuthentication.Close()
+            End If
+
+            If keyLanvabex IsNot Null Then
+                keyLanvabex.Close()
+            End If
+
+            If keySoftware IsNot Null Then
+                keySoftware.Close()
+            End If
 
         End Try
 
