@@ -145,6 +145,7 @@ Public Class SOAPSimulatorRuleViewer
             End If
 
         Catch ex As Exception
+            Throw
         End Try
     End Sub
     Private Sub UpdateXPathSelector(ByRef TC As RenbeTor.WSDL.TestCase)
@@ -167,7 +168,8 @@ Public Class SOAPSimulatorRuleViewer
                     Row.Add(Header.Name & "|" & Header.Value)
                 Next
                 XMLPanelRequestVariable.UpdateSource(Row, Me.InputSyntax.Text)
-            Catch
+            Catch ex As Exception
+                MeltaNex.Utils.ShowExceptionDialog(ex)
             End Try
 
             ' Request counts call GetCount(True), and the response side uses False.
@@ -192,7 +194,8 @@ Public Class SOAPSimulatorRuleViewer
                     Row.Add(Header.Name & "|" & Header.Value)
                 Next
                 Me.XmlPanelResponseVariable.UpdateSource(Row, Me.ResponseSyntax.Text)
-            Catch
+            Catch ex As Exception
+                MeltaNex.Utils.ShowExceptionDialog(ex)
             End Try
 
             ' Same labelling rule as the request side, applied to response item 3.
