@@ -77,6 +77,9 @@ Namespace TestManager
             ' This loop runs even when XColl is Nothing, because it sits outside the Nothing check
             ' above.
             For Each tg In XColl
+                If NameExists(tg.Name) Then
+                    tg.Name = GetUniqueName(tg.Name)
+                End If
                 Add(tg)
             Next
         End Function
