@@ -478,6 +478,7 @@ Public Class XpathSelectorPanel
             Dim nd As TreeNode = RVTree.SelectedNode
             Dim ElementPath As String = GetITreePath(nd)
             Dim Found As Boolean = False
+            If Not M_XCriteriaCollection Is Null Then
             For x As Integer = 0 To M_XCriteriaCollection.Count - 1
                 If ElementPath = M_XCriteriaCollection(x).ElementPath And Not M_XCriteriaCollection(x).CaptureType = 0 Then
                     M_XCriteriaCollection(x).Value = e.Label
@@ -487,6 +488,7 @@ Public Class XpathSelectorPanel
                     Exit For
                 End If
             Next
+            End If
             If Not Found Then
                 Try
                     ' Stays set until the new criterion is in place; the Finally clears it even on
@@ -839,6 +841,7 @@ Public Class XpathSelectorPanel
                         If CObj(M_XCriteriaCollection(i)) Is CObj(sender.M_Variable) Then
                             M_XCriteriaCollection.RemoveAt(i)
                             PanelRules.Controls.Remove(itm)
+                            sender.Dispose()
                             UpdateSource()
                             Exit For
                         End If
