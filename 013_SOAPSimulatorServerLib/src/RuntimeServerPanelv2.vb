@@ -186,13 +186,15 @@ Public Class RuntimeServerPanelv2
 
     End Sub
     Private Sub linkWSDL_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkWSDL.LinkClicked
-        VisitLink(linkWSDL.Text)
+        If m_RuntimeServer.GetURIList(ListenerPath).Count = 1 Then
+            VisitLink(linkWSDL.Text)
+        End If
 
     End Sub
 
     ''' <summary>
     ''' UseShellExecute lets the shell pick the program for the text, such as the default browser
-    ''' for an http address. The full link text is passed, including a joined list of several URIs.
+    ''' for an http address. The link handler passes the text only when it is a single URI.
     ''' </summary>
     Sub VisitLink(ByVal Link As String)
         Dim psi As Diagnostics.ProcessStartInfo
