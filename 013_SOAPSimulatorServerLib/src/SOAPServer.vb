@@ -48,8 +48,8 @@ Public Class SOAPServer
     ''' </summary>
     Public Sub StartListener()
 
-        ' Both threads wait 4 seconds before acting; the background loop keeps running only if
-        ' InitialiseListener has set _keepAppRunning by the time that loop first checks it.
+        ' Both threads wait 4 seconds before acting; the background loop then waits for
+        ' InitialiseListener to finish, so it sees the _keepAppRunning that the start has set.
         _backgroundThread = New Thread(AddressOf BackgroundThread)
         _backgroundThread.Start()
 
@@ -128,8 +128,11 @@ Public Class SOAPServer
             ' Any exception, from Start or from GetContext, leaves the loop for good; nothing
             ' restarts listening.
             Trace.WriteLine(ex.Message)
+            _ServerStatus.SetServerStatus(False)
 
         End Try
+
+        _listener.Close()
 
     End Sub
 
@@ -139,6 +142,7 @@ Public Class SOAPServer
     Private Shared Sub BackgroundThread()
 
         Thread.Sleep(4000)
+        If Not _startThread Is Nothing Then _startThread.Join()
 
         While _keepAppRunning
 
@@ -196,7 +200,8 @@ skip:
 
         ' Clearing the shared flag here also makes ListeningThread and BackgroundThread stop at
         ' their next check.
-        _ServerStatus.SetServerStatus(True)
+        _ServerStatus.SetServerStatus(False)
+        _ServerStatus.SetClientStatus(True)
         _keepAppRunning = False
 
         Thread.Sleep(2000)
