@@ -194,6 +194,7 @@ End Class
     Public Sub Clone(ByRef Collect As RuntimeServerCollection)
 
         Collect = New RuntimeServerCollection
+        Collect.AAFReference = Me.AAFReference
         Dim i As Integer
         For i = 0 To Me.Count - 1
             Dim item As RuntimeServer
