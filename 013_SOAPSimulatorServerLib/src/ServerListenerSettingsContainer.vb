@@ -65,11 +65,13 @@ Public Class ServerListenerSettingsContainer
 
     Public Function CommitValues() As Boolean
 
-        Me.ValidateChildren()
+        Dim ChildrenValid As Boolean = Me.ValidateChildren()
 
         ' The event is raised on a later tick, after about 100 ms, the default interval, since
         ' none is set.
         Timer1.Enabled = True
+
+        Return ChildrenValid
 
     End Function
 
@@ -80,6 +82,8 @@ Public Class ServerListenerSettingsContainer
             RaiseEvent SettingsCommitted(M_ServerListeners)
 
         Catch ex As Exception
+
+            MessageBox.Show(ex.Message, "Settings were not committed", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
