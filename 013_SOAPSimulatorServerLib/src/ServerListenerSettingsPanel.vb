@@ -186,9 +186,9 @@ Public Class ServerListenerSettingsPanel
                 rbJMS.Checked = False
                 MpSimulatorJMS1.DisableEdit()
 
-                ' The radio handlers do not test M_Initializing, so checking a button here still
-                ' raises ItemChanged during a load. UpdateTab and BuildURI return early, so the
-                ' tab selection and txURI stay as they are.
+                ' The radio handlers return early while M_Initializing is set, so checking a button
+                ' here raises no ItemChanged during a load and txURI stays as it is. The tab is
+                ' selected once the load is done.
                 rbHTTP.Checked = True
                 rbMQ.Checked = False
 
@@ -240,6 +240,7 @@ Public Class ServerListenerSettingsPanel
         End Try
 
         M_Initializing = False
+        UpdateTab()
     End Sub
 
     ''' <summary>
@@ -339,8 +340,7 @@ Public Class ServerListenerSettingsPanel
 
         ElseIf rbMQ.Checked Then
             ' Takes its values from the MQ provider's own IP and port fields, not cbIP or txPort.
-            ' MpSimulator_ItemChanged does not call BuildURI, so edits there show up in txURI only
-            ' when another handler here rebuilds it.
+            ' MpSimulator_ItemChanged calls BuildURI, so edits there show up in txURI.
             txURI.Text = "mqs://" & MpSimulatorMQ1.txQMIP.Text & ":" & MpSimulatorMQ1.txQMPort.Text & "/"
 
         ElseIf rbJMS.Checked Then
@@ -430,7 +430,7 @@ Public Class ServerListenerSettingsPanel
     ''' newly checked button.
     ''' </summary>
     Private Sub rbHTTP_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbHTTP.CheckedChanged
-        If rbHTTP.Checked Then
+        If rbHTTP.Checked AndAlso Not M_Initializing Then
 
             UpdateTab()
             BuildURI()
@@ -445,7 +445,7 @@ Public Class ServerListenerSettingsPanel
     End Sub
 
     Private Sub rbMQ_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbMQ.CheckedChanged
-        If rbMQ.Checked Then
+        If rbMQ.Checked AndAlso Not M_Initializing Then
 
             UpdateTab()
             BuildURI()
@@ -461,7 +461,7 @@ Public Class ServerListenerSettingsPanel
     End Sub
 
     Private Sub rbJMS_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbJMS.CheckedChanged
-        If rbJMS.Checked Then
+        If rbJMS.Checked AndAlso Not M_Initializing Then
 
             UpdateTab()
             BuildURI()
@@ -513,5 +513,6 @@ Public Class ServerListenerSettingsPanel
         If M_Initializing Then Return
 
         RaiseEvent ItemChanged()
+        BuildURI()
     End Sub
 End Class
