@@ -200,6 +200,7 @@ Imports SOAPSimulator.ShellTraceListener
         ' Thread safe method to update the stats in real time
 
         Monitor.Enter(Me)
+        Try
 
         ' Update cumulative counters
         TransferErrors += StatItem.TransferErrors
@@ -229,9 +230,11 @@ Imports SOAPSimulator.ShellTraceListener
         ' This does not need to synchronized because mutual exclusion is handled by the STAT.CONT object
         ' The TCP part is not critical sections
         SetLastUpdated()
+        Finally
         ' Releases the lock taken at the top. The nested Enter and Exit inside SetLastUpdated work
         ' because a Monitor can be re-entered by the thread that already owns it.
         Monitor.Exit(Me)
+        End Try
     End Sub
 
     ''' <summary>
