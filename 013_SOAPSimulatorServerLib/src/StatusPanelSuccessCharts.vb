@@ -128,8 +128,9 @@ Public Class StatusPanelSuccessCharts
             ' callers must check for Nothing. The image is always 300 by 300 pixels, whatever the
             ' on-screen chart size.
             Dim bmp As New System.Drawing.Bitmap(300, 300)
-            Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmp)
-            ChartFunctionalAnalysis.Paint(g)
+            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmp)
+                ChartFunctionalAnalysis.Paint(g)
+            End Using
 
             GetSuccessChartBitmap = bmp
 
@@ -152,8 +153,9 @@ Public Class StatusPanelSuccessCharts
             ' Same as GetSuccessChartBitmap but for the governance pie, with Nothing returned on
             ' any exception.
             Dim bmp As New System.Drawing.Bitmap(300, 300)
-            Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmp)
-            ChartGovernance.Paint(g)
+            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmp)
+                ChartGovernance.Paint(g)
+            End Using
 
             GetGovernamceBreakdownBitmap = bmp
 
