@@ -135,8 +135,8 @@ Imports System.Web.HttpUtility
 
     ''' <summary>
     ''' TC must already hold a collection or the Add below throws NullReferenceException; neither
-    ''' this method nor Clear creates it. No return value is assigned, so callers get 0, and the new
-    ''' entry's index is TC.Count - 1 afterwards.
+    ''' this method nor Clear creates it. Returns the new entry's index, which is TC.Count - 1 after
+    ''' the Add.
     ''' </summary>
     Public Function AddTC(ByVal WSDL As String, ByVal Service As String, ByVal Operation As String, ByVal TestCase As String, ByVal RequestURL As String, ByVal RequestHeader As String, ByVal RequestText As String, ByVal AAFGroups As AAFGroupCollection, ByVal AVDGroup As AVDGroup) As Integer
 
@@ -151,6 +151,7 @@ Imports System.Web.HttpUtility
         newitem.RequestText = RequestText
         newitem.AAFGroups = AAFGroups
         Me.TC.Add(newitem)
+        Return Me.TC.Count - 1
 
     End Function
 
