@@ -13,12 +13,14 @@ Public Class XGraphicAlerts
         Dim ctrl As Control
 
         PanelFill.Visible = False
-        PanelFill.Controls.Clear()
+        Dim ctrls(PanelFill.Controls.Count - 1) As Control
+        PanelFill.Controls.CopyTo(ctrls, 0)
 
-        For Each ctrl In PanelFill.Controls
+        For Each ctrl In ctrls
             ctrl.Dispose()
             PanelFill.Controls.Remove(ctrl)
         Next
+        PanelFill.Controls.Clear()
         PanelFill.Visible = True
     End Sub
 
