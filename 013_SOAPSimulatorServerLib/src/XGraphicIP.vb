@@ -13,12 +13,13 @@ Public Class XGraphicIP
         Dim ctrl As Control
 
         PanelFill.Visible = False
-        PanelFill.Controls.Clear()
 
-        For Each ctrl In PanelFill.Controls
+        For i As Integer = PanelFill.Controls.Count - 1 To 0 Step -1
+            ctrl = PanelFill.Controls(i)
             ctrl.Dispose()
             PanelFill.Controls.Remove(ctrl)
         Next
+        PanelFill.Controls.Clear()
         PanelFill.Visible = True
     End Sub
 
