@@ -8,11 +8,11 @@ Public Class XGraphicPolicyTx
         Dim ctrl As Control
 
         PanelFill.Visible = False
-        PanelFill.Controls.Clear()
-        For Each ctrl In PanelFill.Controls
-            ctrl.Dispose()
+        While PanelFill.Controls.Count > 0
+            ctrl = PanelFill.Controls(0)
             PanelFill.Controls.Remove(ctrl)
-        Next
+            ctrl.Dispose()
+        End While
 
         PanelFill.Visible = True
     End Sub
