@@ -21,6 +21,7 @@ Public Class HPQCScriptGenerator
             Dim ScriptFile As String
             Dim Template As String
 
+            Me.SaveFileDialog.RestoreDirectory = True
             If Me.SaveFileDialog.ShowDialog(Me) = DialogResult.OK Then
                 ScriptFile = SaveFileDialog.FileName
                 ' The install path is joined without a separator, so it must end with a backslash;
@@ -53,11 +54,11 @@ Public Class HPQCScriptGenerator
     ''' to the output while scanning for ¦ markers, and writes each result line to ScriptFile.
     ''' </summary>
     Private Sub Browse(ByVal Template As String, ByVal ScriptFile As String)
+        Dim sr As StreamReader = Nothing
+        Dim sw As StreamWriter = Nothing
         Try
-            Dim sr As StreamReader
 
             sr = New StreamReader(Template)
-            Dim sw As StreamWriter
 
             Dim buffer As String
             Dim w_buffer As String
@@ -86,7 +87,7 @@ Public Class HPQCScriptGenerator
                 For j = 0 To Len(buffer) - 1
 
                     ' did we hit a key char?
-                    If Mid(buffer, i + 1, 1) = "¦" Or (j >= i And Mid(buffer, j + 1, 1) = "\n") Then
+                    If Mid(buffer, i + 1, 1) = "¦" Or (j >= i And Mid(buffer, j + 1, 1) = vbLf) Then
 
                         ' append some string?
                         If j > i Then
@@ -164,7 +165,10 @@ Public Class HPQCScriptGenerator
             sr.Close()
             sw.Close()
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
+        Finally
+            If sr IsNot Nothing Then sr.Close()
+            If sw IsNot Nothing Then sw.Close()
         End Try
     End Sub
 
