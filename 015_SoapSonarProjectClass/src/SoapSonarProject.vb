@@ -193,7 +193,6 @@ Imports System.Xml.Serialization
 
         ProjectSuites.AddRange(Prj.ProjectSuites)
         ProjectTestManager.AddRange(Prj.ProjectTestManager.AllChildIDs)
-        ProjectWSDL.AddRange(Prj.ProjectWSDL)
         ProjectWSI.AddRange(Prj.ProjectWSI)
         ProjectXML.AddRange(Prj.ProjectXML)
     End Sub
@@ -500,6 +499,10 @@ Imports System.Xml.Serialization
         End If
         ' The WSDL is found by the suite's ServerName, the same key that ExportSuite uses.
         Dim WSDLProject As RenbeTor.WSDL = ProjectWSDL.Item(Suite.ServerName)
+        If WSDLProject Is Nothing Then
+            ErrorText = "The WSDL for server " & Suite.ServerName & " was not found in the project."
+            Return False
+        End If
         ' The blank load object is replaced by one carrying the test's VG credentials, named by
         ' the test ID.
         Dim W As New SOAPSonarLoad.TestCaseLoad
@@ -618,8 +621,10 @@ Imports System.Xml.Serialization
 
                 WSIDependancy.AttachmentsHR = WSIData.AttachmentsHR
                 WSIDependancy.MessageHR = WSIData.MessageHR
-                ' The WSDL schema text is read here, so this branch needs WSDLXSD to be set.
-                WSIDependancy.WSDLData = WSDLProject.WSDLXSD.XMLText
+                ' The WSDL schema text is read here when the WSDL has a schema.
+                If WSDLProject.WSDLXSD Is Nothing = False Then
+                    WSIDependancy.WSDLData = WSDLProject.WSDLXSD.XMLText
+                End If
                 WSIDependancy.WSIDependancy = Dependancy
 
                 .WSI.GetStaticWSIDataDependancy(WSIDependancy)
@@ -651,7 +656,7 @@ Imports System.Xml.Serialization
 
                 WSIDependancy.AttachmentsHR = WSIData.AttachmentsHR
                 WSIDependancy.MessageHR = WSIData.MessageHR
-                WSIDependancy.WSDLData = WSDLProject.WSDLXSD.XMLText
+                If WSDLProject.WSDLXSD Is Nothing = False Then WSIDependancy.WSDLData = WSDLProject.WSDLXSD.XMLText
                 WSIDependancy.WSIDependancy = Dependancy
 
             End If
