@@ -189,6 +189,7 @@ Partial Public Class TestManager
 
             Dim TestGroupNode As New TreeNode()
             TestGroupNode.Text = TG.Name
+            TestGroupNode.ImageIndex = 0
 
             tv.Nodes.Add(TestGroupNode)
 
