@@ -48,10 +48,13 @@ Public Class MessageProviderJMS
         ' The settings are cloned before anything else so that InitJvm and all later calls work
         ' from this one snapshot.
         Properties.PropertiesJMS.Clone(Props)
+        Dim IsOK As Boolean
+        Dim JndiCtxt As InitialContext = Nothing
+        Dim NewConnection As QueueConnection = Nothing
         Try
             ' IsOK starts as False, so any branch that does not set it to True ends in a False
             ' return.
-            ErrorText = "" : Dim IsOK As Boolean
+            ErrorText = ""
             ' When InitJvm fails, the empty Then branch leaves IsOK False and keeps the ErrorText
             ' that InitJvm wrote.
             If Not InitJvm(ErrorText, Props) Then
@@ -59,7 +62,7 @@ Public Class MessageProviderJMS
                 ' An InitialContext built without an environment takes the naming factory and
                 ' provider URL from the JVM's -D system properties, which is why InitJvm must have
                 ' loaded the JVM first.
-                Dim JndiCtxt As New InitialContext
+                JndiCtxt = New InitialContext
                 JmsQueueConnectionFactory = JndiCtxt.lookup(Props.JmsConnectionFactory)
                 If JmsQueueConnectionFactory Is Nothing Then
                     ErrorText = "CF not found for lookup name '" + (Props.JmsConnectionFactory) + "'"
@@ -70,6 +73,7 @@ Public Class MessageProviderJMS
                     JmsPutQueue = CType(JndiCtxt.lookup(Props.JmsPutQueueName), Queue)
                     JmsGetQueue = CType(JndiCtxt.lookup(Props.JmsGetQueueName), Queue)
                     JmsQueueConnection = JmsQueueConnectionFactory.createQueueConnection()
+                    NewConnection = JmsQueueConnection
                     ' Non-transacted with AUTO_ACKNOWLEDGE, so each message is acknowledged as
                     ' soon as receive returns it.
                     JmsQueueSession = JmsQueueConnection.createQueueSession(False, SessionImpl.AUTO_ACKNOWLEDGE)
@@ -94,6 +98,19 @@ Public Class MessageProviderJMS
         Catch RMExp As Exception
             ErrorText = String.Format("JmsConnect:: Exception: {0}", RMExp.ToString())
             Return False
+        Finally
+            If Not IsOK AndAlso NewConnection IsNot Nothing Then
+                Try
+                    NewConnection.close()
+                Catch
+                End Try
+            End If
+            If JndiCtxt IsNot Nothing Then
+                Try
+                    JndiCtxt.close()
+                Catch
+                End Try
+            End If
         End Try
     End Function
 
@@ -106,6 +123,7 @@ Public Class MessageProviderJMS
             JmsQueueConnection.stop()
             JmsQueueSession.close()
             JmsQueueConnection.close()
+            Return True
         Catch RMExp As JMSException
             ErrorText = String.Format("JmsDisconnectQueueManager:: Exited with: {0}", _
                 RMExp.Message)
@@ -116,11 +134,12 @@ Public Class MessageProviderJMS
     End Function
 
     ''' <summary>
-    ''' Polls the receiver and, when correlation is on, keeps discarding messages until one's
-    ''' message ID equals the ASCII text of CorrelationID; it then fills Message and builds the
+    ''' Polls the receiver and, when correlation is on, takes only a message whose correlation
+    ''' ID equals the ASCII text of CorrelationID; it then fills Message and builds the
     ''' header. With the get queue disabled it returns True at once and leaves Message untouched.
     ''' </summary>
     Public Function GetMessage(ByRef Message As String, ByRef messageHeader As String, ByRef CorrelationID As Byte(), ByRef ErrorText As String) As Boolean Implements GarroTro.IMessageProvider.GetMessage
+        Dim Receiver As QueueReceiver = Nothing
         Try
             Dim JmsMsg As javax.jms.Message
             ' Starting at False means any exception caught below returns False.
@@ -138,11 +157,16 @@ Public Class MessageProviderJMS
                 JmsWaitInterval = 1
             End If
 
+            Receiver = JmsQueueReceiver
+            If Props.UseCorrelationID Then
+                ' Only a message whose correlation ID matches is delivered, so other messages stay
+                ' on the queue.
+                Receiver = JmsQueueSession.createReceiver(JmsGetQueue, "JMSCorrelationID = '" & Replace(byteArrayToString(CorrelationID), "'", "''") & "'")
+            End If
+
             Do
-                ' Every pass waits up to the full interval, and a message that does not match is
-                ' already consumed and dropped, so the total wait can run well past
-                ' JmsReadTimeout.
-                JmsMsg = JmsQueueReceiver.receive(JmsWaitInterval)
+                ' Waits up to the interval for the next message the receiver delivers.
+                JmsMsg = Receiver.receive(JmsWaitInterval)
                 If JmsMsg Is Null Then
                     ' The configured timeout is reported here, not the adjusted interval.
                     ErrorText = String.Format("JMSQueue::GetMessage ended with timeout after waiting {0} for message.", Props.JmsReadTimeout)
@@ -150,9 +174,9 @@ Public Class MessageProviderJMS
                 End If
                 If Props.UseCorrelationID Then
                     ' CorrelationID normally holds the bytes SendMessage stored from the sent
-                    ' message's ID; if it held the bytes of "ID:42", only a message whose ID is
-                    ' "ID:42" would end the loop.
-                    If JmsMsg.getJMSMessageID() <> byteArrayToString(CorrelationID) Then
+                    ' message's ID; if it held the bytes of "ID:42", only a message whose
+                    ' correlation ID is "ID:42" would end the loop.
+                    If JmsMsg.getJMSCorrelationID() <> byteArrayToString(CorrelationID) Then
                     Else
                         Exit Do
                     End If
@@ -166,10 +190,10 @@ Public Class MessageProviderJMS
             ' lines are appended after them.
             messageHeader = GetHeader()
             Dim MsgBody As String = ""
-            ' The branch is picked by the JMS type header text; a map body is read from the "Body"
+            ' The branch is picked by the message's type; a map body is read from the "Body"
             ' entry that SendMessage and PublishMessage write, and any other message is cast to
             ' TextMessage.
-            If JmsMsg.getJMSType = "MapMessage" Then
+            If TypeOf JmsMsg Is MapMessage Then
                 Message = CType(JmsMsg, MapMessage).getString("Body")
                 messageHeader &= "JmsMsgFormat: Map" & vbCrLf
                 messageHeader &= "JmsMsgId: " & CType(JmsMsg, MapMessage).getJMSMessageID() & vbCrLf
@@ -188,6 +212,13 @@ Public Class MessageProviderJMS
             ErrorText = String.Format("JMSQueue::GetMessage ended with {0}", RMExp.Message)
         Catch RMExp As Exception
             ErrorText = String.Format("JMSQueue::GetMessage ended with {0}", RMExp.Message)
+        Finally
+            If Receiver IsNot Nothing AndAlso Receiver IsNot JmsQueueReceiver Then
+                Try
+                    Receiver.close()
+                Catch
+                End Try
+            End If
         End Try
     End Function
 
@@ -213,7 +244,7 @@ Public Class MessageProviderJMS
             CorrelationID = stringToByteArray(JmsMsg.getJMSMessageID())
             messageHeader &= "JmsCorrelationId: " & JmsMsg.getJMSMessageID & vbCrLf
             ' The same type test as in GetMessage chooses between the map and text bodies.
-            If JmsMsg.getJMSType = "MapMessage" Then
+            If TypeOf JmsMsg Is MapMessage Then
                 Message = CType(JmsMsg, MapMessage).getString("Body")
                 messageHeader &= "JmsMsgFormat: Map" & vbCrLf
                 messageHeader &= "JmsMsgId: " & CType(JmsMsg, MapMessage).getJMSMessageID() & vbCrLf
@@ -269,8 +300,8 @@ Public Class MessageProviderJMS
                 JmsQueueSender.send(JmsMapMsg)
                 messageHeader &= "JmsMsgId: " & JmsMapMsg.getJMSMessageID() & vbCrLf
                 If Props.UseCorrelationID Then
-                    ' The ID bytes handed back here let GetMessage select the message whose ID
-                    ' matches.
+                    ' The ID bytes handed back here let GetMessage select the reply whose
+                    ' correlation ID matches.
                     CorrelationID = stringToByteArray(JmsMapMsg.getJMSMessageID())
                     messageHeader &= "JmsCorrelationId: " & JmsMapMsg.getJMSMessageID & vbCrLf
                 End If
@@ -426,8 +457,8 @@ Public Class MessageProviderJMS
                     InitJvm = False
                     Exit Function
                 Else
-                    ' If the search fails, FindFiles returns Nothing, the Count call then throws,
-                    ' and the handler below stores that exception text.
+                    ' If the search fails, FindFiles passes the error on, and the handler below
+                    ' stores that exception text.
                     Dim FileOnPath As ArrayList = FindFiles(JavaHomePath, "jvm.dll")
                     If FileOnPath.Count > 0 Then
                         JvmLoader.JvmPath = FileOnPath.Item(0)
@@ -488,7 +519,7 @@ Public Class MessageProviderJMS
 
     ''' <summary>
     ''' Searches the folder and every subfolder for the pattern and returns full paths; any error,
-    ''' such as a missing or unreadable folder, gives Nothing.
+    ''' such as a missing or unreadable folder, is passed on to the caller.
     ''' </summary>
     Private Shared Function FindFiles(ByVal FolderPath As String, ByVal Pattern As String) As ArrayList
         Try
@@ -501,6 +532,7 @@ Public Class MessageProviderJMS
             Next
             Return Location
         Catch RMExp As Exception
+            Throw
         End Try
     End Function
 
