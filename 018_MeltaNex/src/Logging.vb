@@ -15,7 +15,7 @@ Public Class Logging
     End Sub
 
     Public Shared Sub WriteDebugLogMessage(ByVal Message As String, ByVal Level As LoggingLevelEnum, ByVal LogFilePath As String)
-        If Level >= GlobalLevel Then
+        If Level <= GlobalLevel Then
             Dim LogStr As String = Level.ToString + ": " + DateTime.Now.ToShortDateString + " " + DateTime.Now.ToShortTimeString + ": " + Message + vbCrLf
             Dim sw As StreamWriter = New StreamWriter(LogFilePath, True)
             sw.Write(LogStr)
