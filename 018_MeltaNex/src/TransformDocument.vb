@@ -16,14 +16,14 @@ Public Class TransformDocument
             Dim oXSLDoc As XmlDocument = New XmlDocument
             Dim br, bw, bn, x
 
-            br = LCase(XSL)
-            x = InStr(br, "http://")
+            br = XSL
+            x = InStr(1, br, "http://", CompareMethod.Text)
             bw = ""
             While x > 0
                 bn = Mid(br, 1, x - 1) + "http://dead.address/"
                 br = Mid(br, x + 7)
                 bw = bw + bn
-                x = InStr(br, "http://")
+                x = InStr(1, br, "http://", CompareMethod.Text)
             End While
             bw = bw + br
 
@@ -43,10 +43,9 @@ Public Class TransformDocument
 
             oXSLDoc.CreateNavigator()
 
-            If oXSLT Is Nothing Then
-                oXSLT = New System.Xml.Xsl.XslCompiledTransform
-                oXSLT.Load(oXSLDoc, MakeXsltSetting(), xslResolver)
-            End If
+            Dim oNewXSLT As New System.Xml.Xsl.XslCompiledTransform
+            oNewXSLT.Load(oXSLDoc, MakeXsltSetting(), xslResolver)
+            oXSLT = oNewXSLT
 
             Return True
         Catch ex As Exception
@@ -81,14 +80,14 @@ Public Class TransformDocument
 
             oXML = New XmlDocument
 
-            br = LCase(XSL)
-            x = InStr(br, "http://")
+            br = XSL
+            x = InStr(1, br, "http://", CompareMethod.Text)
             bw = ""
             While x > 0
                 bn = Mid(br, 1, x - 1) + "http://dead.address/"
                 br = Mid(br, x + 7)
                 bw = bw + bn
-                x = InStr(br, "http://")
+                x = InStr(1, br, "http://", CompareMethod.Text)
             End While
             bw = bw + br
 
