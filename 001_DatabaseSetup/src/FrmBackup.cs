@@ -76,7 +76,7 @@ namespace DatabaseSetup
                 return;
             var sql = string.Format("Backup Database [{0}] To Disk='{1}' with Init ,name ='{2}'", 
                 db.Name.Replace("]", "]]"), 
-                Path.Combine(txtPath.Text, txtFileName.Text).Replace(" ","_").Replace("'", "''"),
+                Path.Combine(txtPath.Text, txtFileName.Text.Replace(" ","_")).Replace("'", "''"),
                 txtLabel.Text.Replace("'", "''"));
             SMO.ScriptEngine se=new SMO.ScriptEngine(Session.Server, "master", Session.User, Session.Password,UpdateInstallerHelper.ApplicationName);
             se.RunScript(sql);
