@@ -95,7 +95,7 @@ namespace DatabaseSetup
 				foreach (SgDatabaseInfo databaseInfo in list)
 				{
 					int number = 0;
-					int.TryParse(databaseInfo.Name.Replace("Nornevel", ""), out number);
+					int.TryParse(databaseInfo.Name.Substring("Nornevel".Length), out number);
 					if (number > 0)
 					{
 						number++;
