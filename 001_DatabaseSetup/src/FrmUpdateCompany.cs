@@ -33,7 +33,7 @@ namespace DatabaseSetup
 
                 foreach (SgDatabaseInfo item in clbDatabases.CheckedItems)
                 {
-                    lblDB.Text = string.Format(RENNOTIA.Framework.DatabaseSetupMessages.Updating.UITitle, item.PersianTitle);
+                    lblDB.Text = string.Format(RENNOTIA.Framework.DatabaseSetupMessages.Updating.UITitle, Session.Language == Language.English && !string.IsNullOrEmpty(item.EnglishTitle) ? item.EnglishTitle : item.PersianTitle);
                     this.databaseUpdater.Update(item.Name, false, Session.Language == Language.Persian ? item.PersianTitle : item.EnglishTitle, scriptDir);
                     // Lets a cancel click be processed. Cancel is checked only between databases,
                     // so the current one always finishes.
