@@ -186,7 +186,7 @@ namespace COMPAREFILESXLib
 				{
 					// The count is read before the loop. The loop always breaks right after
 					// RemoveAt, so the stale count is never used to index past the shrunken list.
-					int count = m_aEventSinkHelpers.Count;
+					int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 					for (int i = 0; i < count; i++)
 					{
 						_DCompareFilesXEvents_SinkHelper sinkHelper = (_DCompareFilesXEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -240,7 +240,7 @@ namespace COMPAREFILESXLib
 			{
 				lock (this)
 				{
-					int count = m_aEventSinkHelpers.Count;
+					int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 					for (int i = 0; i < count; i++)
 					{
 						_DCompareFilesXEvents_SinkHelper sinkHelper = (_DCompareFilesXEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -286,7 +286,7 @@ namespace COMPAREFILESXLib
 			{
 				lock (this)
 				{
-					int count = m_aEventSinkHelpers.Count;
+					int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 					for (int i = 0; i < count; i++)
 					{
 						_DCompareFilesXEvents_SinkHelper sinkHelper = (_DCompareFilesXEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -333,7 +333,7 @@ namespace COMPAREFILESXLib
 			{
 				lock (this)
 				{
-					int count = m_aEventSinkHelpers.Count;
+					int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 					for (int i = 0; i < count; i++)
 					{
 						_DCompareFilesXEvents_SinkHelper sinkHelper = (_DCompareFilesXEvents_SinkHelper)m_aEventSinkHelpers[i];
@@ -379,7 +379,7 @@ namespace COMPAREFILESXLib
 			{
 				lock (this)
 				{
-					int count = m_aEventSinkHelpers.Count;
+					int count = m_aEventSinkHelpers == null ? 0 : m_aEventSinkHelpers.Count;
 					for (int i = 0; i < count; i++)
 					{
 						_DCompareFilesXEvents_SinkHelper sinkHelper = (_DCompareFilesXEvents_SinkHelper)m_aEventSinkHelpers[i];
