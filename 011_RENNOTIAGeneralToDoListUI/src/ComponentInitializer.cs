@@ -293,7 +293,8 @@ GROUP BY CreationDate";
                                  "Count"
                                 , true
                                 );
-            data.Columns.Remove("Empty");
+            if (data.Columns.Contains("Empty"))
+                data.Columns.Remove("Empty");
 
             foreach (DataRow item in data.Rows)
             {
