@@ -128,7 +128,7 @@ namespace PridaNix.ViewModel
                 this.OnPropertyChanged("NornevelInstallationLocation");
                 // The low-space properties are computed from the drive of this folder, so they
                 // must be re-read whenever it changes.
-                this.OnPropertyChanged("LowSpaceVisibilty");
+                this.OnPropertyChanged("NornevelLowDiskWarning");
                 this.OnPropertyChanged("NornevelLowSpaceVisibilty");
             }
         }
