@@ -66,6 +66,10 @@ namespace RENNOTIA.DbScriptEngine
         /// </summary>
         private DbEngine _dbEngine;
 
+        private string _extractionFolder;
+
+        private string _targetDbName;
+
         /// <summary>
         /// ایجاد نمونه جدید
         /// </summary>
@@ -114,7 +118,7 @@ namespace RENNOTIA.DbScriptEngine
 
             try
             {
-                _dbEngine.ExecuteNoneQuery(script);
+                _dbEngine.ExecuteNoneQuery(string.IsNullOrEmpty(_targetDbName) ? script : "use " + QuoteIdentifier(_targetDbName) + "; " + script);
             }
             catch (Exception exc)
             {
@@ -254,6 +258,7 @@ CREATE LOGIN [damavand] WITH PASSWORD=N'<PASSWORD>', DEFAULT_DATABASE=[master], 
             var zipHelper = new ICSharpCode.SharpZipLib.ZipHelper();
             LogService.Log(" GetExtractionTempFolder");
             string tempFolderPath = GetExtractionTempFolder();
+            _extractionFolder = tempFolderPath;
             LogService.Log(" ExtractFilesFromZip");
             zipHelper.ExtractFilesFromZip(filePath, tempFolderPath, "");
             LogService.Log(" GetDirectories-DBObjects");
@@ -422,6 +427,7 @@ CREATE LOGIN [damavand] WITH PASSWORD=N'<PASSWORD>', DEFAULT_DATABASE=[master], 
                 se.OperationCanceled += EngineOperationCanceled;
                 path = ExtractScripts(scriptPath);
                 LogService.Log(" path  dbName " + path + " " + dbName);
+                _targetDbName = dbName;
                 CorrectUsers();
                 LogService.Log(" CorrectUsers dbname :" + dbName);
 
@@ -480,6 +486,9 @@ CREATE LOGIN [damavand] WITH PASSWORD=N'<PASSWORD>', DEFAULT_DATABASE=[master], 
             {
                 try
                 {
+                    if (!string.IsNullOrEmpty(_extractionFolder))
+                        path = _extractionFolder;
+                    _extractionFolder = null;
                     if (!string.IsNullOrEmpty(path))
                     {
                         DirectoryDeleter.DeleteFoldrtWhenUnlocked(path); 
