@@ -30,7 +30,7 @@ namespace DatabaseSetup
             // Suggest the next number. The highest name whose suffix parses as a positive integer
             // is incremented, e.g. Nornevel07 gives Nornevel08. Names with other suffixes parse to
             // 0 and are skipped, and past 99 the name grows to three digits.
-            var dbs = allSgDatabases.Where(i => i.Name.StartsWith("Nornevel", StringComparison.OrdinalIgnoreCase)).OrderByDescending(i => { int v; int.TryParse(i.Name.Replace("Nornevel", ""), out v); return v; }).ToList();
+            var dbs = allSgDatabases.Where(i => i.Name.StartsWith("Nornevel", StringComparison.OrdinalIgnoreCase)).OrderByDescending(i => { int v; int.TryParse(i.Name.Substring("Nornevel".Length), out v); return v; }).ToList();
             if (dbs.Count == 0)
                 txtDBName.Text = "Nornevel01";
             else
@@ -38,7 +38,7 @@ namespace DatabaseSetup
                 foreach (var item in dbs)
                 {
                     int n = 0;
-                    int.TryParse(item.Name.Replace("Nornevel", ""), out n);
+                    int.TryParse(item.Name.Substring("Nornevel".Length), out n);
                     if (n > 0)
                     {
                         n++;
