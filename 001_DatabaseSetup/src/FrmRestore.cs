@@ -86,7 +86,7 @@ namespace DatabaseSetup
 				// after the prefix, the box keeps its current text.
 				List<SgDatabaseInfo> list = (from i in sgDatabases
 				where i.Name.StartsWith("Nornevel", StringComparison.OrdinalIgnoreCase)
-				select i).OrderByDescending((SgDatabaseInfo i) => i.Name).ToList<SgDatabaseInfo>();
+				select i).OrderByDescending(delegate(SgDatabaseInfo i) { int n; int.TryParse(i.Name.Substring("Nornevel".Length), out n); return n; }).ToList<SgDatabaseInfo>();
 				if (list.Count == 0)
 				{
 					this.txtDbName.Text = "Nornevel01";
