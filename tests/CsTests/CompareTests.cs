@@ -74,5 +74,15 @@ namespace CsTests
             events.DirCompareStarted += () => { };
             Assert.Single(c.Asked);
         }
+
+        [Fact]
+        public void RemovingAHandlerBeforeAnyIsAddedDoesNothing()
+        {
+            Container c = new Container();
+            _DCompareFilesXEvents_Event events = Provider(c);
+            events.FileCompareCompleted -= r => { };
+            events.OnError -= (int code, ref string text) => { };
+            Assert.Empty(c.Asked);
+        }
     }
 }

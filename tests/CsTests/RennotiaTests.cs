@@ -127,6 +127,19 @@ namespace CsTests
         }
 
         [Fact]
+        public void SoftwareUsageReport_OpensWhenNoEntityHasRows()
+        {
+            DatabaseHelper.ExecuteNonQuery("DELETE FROM [ACC].[Account]", new Dictionary<string, object>());
+            DatabaseHelper.ExecuteNonQuery("DELETE FROM ItemWithWrongDate", new Dictionary<string, object>());
+            var info = new ReviewInfo("", "Software Usage Report");
+            info.Parameters["FromDate"] = -1;
+            info.Parameters["ToDate"] = -1;
+            var sheet = new EntityUsageReport();
+            info.Sheets.Add(sheet);
+            Assert.Empty(sheet.GetData(info.Parameters).Rows);
+        }
+
+        [Fact]
         public void BasicPOSEdition_HasNoToDoList()
         {
             int links = SubSystem.Reports.UILists.Count, resources = SubSystem.Reports.LogicalResources.Count;
