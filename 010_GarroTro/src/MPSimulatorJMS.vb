@@ -98,8 +98,8 @@ Public Class MPSimulatorJMS
         m_Initializing = False
     End Sub
     ''' <summary>
-    ''' Repeats the constructor's loading steps for a different item; any exception is swallowed,
-    ''' leaving m_Initializing as it was at the failure point.
+    ''' Repeats the constructor's loading steps for a different item; an exception while filling
+    ''' the fields is shown, and the fields are wired all the same.
     ''' </summary>
     Public Sub UpdateSource(ByRef Item As MessageProviderProperties)
         Try
@@ -111,14 +111,13 @@ Public Class MPSimulatorJMS
             If Not M_Item Is Null Then
                 RefreshLocalEntries()
             End If
-            Me.InitializeCustomContextMenu()
-            Me.SetPanelEventHandlers(Me)
-
-            m_Initializing = False
-
         Catch ex As Exception
-
+            Utils.ShowExceptionDialog(ex)
         End Try
+        If CustomContextMenu.MenuItems.Count = 0 Then Me.InitializeCustomContextMenu()
+        Me.SetPanelEventHandlers(Me)
+
+        m_Initializing = False
     End Sub
 #Region " Public Methods "
     ''' <summary>
@@ -228,14 +227,19 @@ Public Class MPSimulatorJMS
                     ' Text boxes and combo boxes get the custom context menu on focus and report
                     ' edits through TextChanged; a drop-down list's Text follows its selection, so
                     ' selection changes count as edits.
+                    RemoveHandler DirectCast(Ctl, TextBox).Enter, AddressOf Me.SetContextMenu
+                    RemoveHandler DirectCast(Ctl, TextBox).TextChanged, AddressOf Me.FieldChanged
                     AddHandler DirectCast(Ctl, TextBox).Enter, AddressOf Me.SetContextMenu
                     AddHandler DirectCast(Ctl, TextBox).TextChanged, AddressOf Me.FieldChanged
                 ElseIf TypeOf Ctl Is ComboBox Then
+                    RemoveHandler DirectCast(Ctl, ComboBox).Enter, AddressOf Me.SetContextMenu
+                    RemoveHandler DirectCast(Ctl, ComboBox).TextChanged, AddressOf Me.FieldChanged
                     AddHandler DirectCast(Ctl, ComboBox).Enter, AddressOf Me.SetContextMenu
                     AddHandler DirectCast(Ctl, ComboBox).TextChanged, AddressOf Me.FieldChanged
                 ElseIf TypeOf Ctl Is CheckBox Then
                     ' Check boxes report edits but get no context menu, since there is no text to
                     ' cut or paste.
+                    RemoveHandler DirectCast(Ctl, CheckBox).CheckedChanged, AddressOf Me.FieldChanged
                     AddHandler DirectCast(Ctl, CheckBox).CheckedChanged, AddressOf Me.FieldChanged
                 ElseIf TypeOf Ctl Is Panel Or TypeOf Ctl Is UserControl Or TypeOf Ctl Is GroupBox Then
                     Me.SetPanelEventHandlers(Ctl)
@@ -317,7 +321,7 @@ Public Class MPSimulatorJMS
 
     Private Sub TextDelete(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.Cut()
+            m_ActiveTextControl.SelectedText = ""
         Catch ex As Exception
         End Try
     End Sub
@@ -331,7 +335,8 @@ Public Class MPSimulatorJMS
 
     Private Sub TextRedo(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.ClearUndo()
+            ' A TextBox has no Redo; its Undo takes back the last undo.
+            m_ActiveTextControl.Undo()
         Catch ex As Exception
         End Try
     End Sub
@@ -551,7 +556,7 @@ read_again:
                     ' anything is written, returning the Boolean default of False.
                     If Utils.FileExists(ProjectPath) Then
                         If MsgBox("This folder already contains a file named " _
-                            & Path.GetFileName(.FileName) _
+                            & Path.GetFileName(ProjectPath) _
                             & "." & vbCrLf & vbCrLf & "Would you like to replace the existing file?" _
                             , MsgBoxStyle.OkCancel, "Confirm File Replace") = MsgBoxResult.Cancel Then
                             Exit Function
@@ -579,6 +584,7 @@ read_again:
                 MessageStream = New FileStream(TmpFilePath, FileMode.Create, FileAccess.Write, FileShare.None)
                 m_MPSerializer.Serialize(MessageStream, M_Item)
                 FileSaveSucceeded = True
+                SaveProject = True
                 MsgBox("Settings successfully saved to " & TmpFilePath, MsgBoxStyle.Information)
             Catch ex As Exception
                 Utils.ShowExceptionDialog(ex.Message)
