@@ -300,7 +300,8 @@ Public Class MPItemMQ
 
     Private Sub TextRedo(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.ClearUndo()
+            ' A TextBox has no Redo; its Undo takes back the last undo.
+            m_ActiveTextControl.Undo()
         Catch ex As Exception
         End Try
     End Sub
