@@ -96,6 +96,7 @@ Public Class MPItemEMS
 
         InitializeCustomContextMenu()
         SetPanelEventHandlers(Me)
+        RemoveHandler cbGetQueueEnabled.CheckedChanged, AddressOf FieldChanged
         m_Initializing = False
 
     End Sub
@@ -570,7 +571,7 @@ Public Class MPItemEMS
                     End If
 
                     If FileExists(FileLocation) Then
-                        Dim res As MsgBoxResult = MsgBox("This folder already contains a file named " & Path.GetFileName(SaveFileDialog1.FileName) & "." & vbCrLf & vbCrLf & "Would you like to replace the existing file?", MsgBoxStyle.OkCancel, "Confirm File Replace")
+                        Dim res As MsgBoxResult = MsgBox("This folder already contains a file named " & Path.GetFileName(FileLocation) & "." & vbCrLf & vbCrLf & "Would you like to replace the existing file?", MsgBoxStyle.OkCancel, "Confirm File Replace")
 
                         If res = MsgBoxResult.Cancel Then
                             Exit Function
