@@ -94,6 +94,7 @@ Public Class MPItemJMS
         If M_Item IsNot Null Then RefreshLocalEntries()
         InitializeCustomContextMenu()
         SetPanelEventHandlers(Me)
+        RemoveHandler cbGetQueueEnabled.CheckedChanged, AddressOf FieldChanged
         m_Initializing = False
     End Sub
     ''' <summary>
@@ -562,7 +563,7 @@ Public Class MPItemJMS
                     .FileName += ".xml"
                 End If
                 If Utils.FileExists(saveFileName) Then
-                    If MsgBox("This folder already contains a file named " & IO.Path.GetFileName(.FileName) & vbCrLf & vbCrLf & _
+                    If MsgBox("This folder already contains a file named " & IO.Path.GetFileName(saveFileName) & vbCrLf & vbCrLf & _
                     "Would you like to replace the existing file?", MsgBoxStyle.OkCancel, "Confirm File Replace") = MsgBoxResult.Cancel Then Exit Function
                 End If
             End With
