@@ -263,6 +263,46 @@ Public Class GarroTroTests
         Assert.Equal("Ems::Bus", Clipboard.GetText)
     End Sub
 
+    <Fact> Public Sub MPItemMQ_MenuDeleteLeavesTheClipboard_AndTheReceiveQueueBoxRaisesOneChange()
+        Dim panel As New MPItemMQ(MQProps("REQ", "REP"), Nothing, Nothing, Nothing, 0)
+        Using f As New Form
+            f.Controls.Add(panel) : f.Show() : Application.DoEvents()
+            Dim box = Ctl(Of TextBox)(panel, "txMqChannelName")
+            box.Focus() : Application.DoEvents()
+            Clipboard.SetText("copied before")
+            box.SelectAll()
+            box.ContextMenu.MenuItems.Cast(Of MenuItem).First(Function(m) m.Text = "Delete").PerformClick()
+            Assert.Equal("", box.Text)
+            Assert.Equal("copied before", Clipboard.GetText)
+
+            Dim changes As Integer = 0
+            AddHandler panel.ItemChanged, Sub() changes += 1
+            Ctl(Of CheckBox)(panel, "cbGetQueueEnabled").Checked = False
+            Assert.Equal(1, changes)
+        End Using
+    End Sub
+
+    <Fact> Public Sub MPSimulatorPanels_BoundAgain_KeepOneMenuAndRaiseOneChangePerEdit()
+        Dim mq As New MPSimulatorMQ, jms As New MPSimulatorJMS
+        Using f As New Form
+            f.Controls.Add(mq) : f.Controls.Add(jms) : f.Show() : Application.DoEvents()
+            For i As Integer = 1 To 2
+                mq.UpdateSource(MQProps("REQ", "REP"))
+                jms.UpdateSource(New MessageProviderProperties With {.ProviderType = MessageProviderProperties.MessageProviderPropertyType.JMS})
+            Next
+            Dim changes As Integer = 0
+            AddHandler mq.ItemChanged, Sub() changes += 1
+            AddHandler jms.ItemChanged, Sub() changes += 1
+            For Each box As TextBox In {mq.txQMPort, Ctl(Of TextBox)(jms, "txJmsGetQueueName")}
+                box.Focus() : Application.DoEvents()
+                changes = 0
+                box.Text = "1415"
+                Assert.Equal(1, changes)
+                Assert.Equal(1, box.ContextMenu.MenuItems.Cast(Of MenuItem).Count(Function(m) m.Text = "Undo"))
+            Next
+        End Using
+    End Sub
+
     ' M5: the simulator panels as the server's listener settings panel drives them
     <Fact> Public Sub MPSimulatorPanels_LoadEditAndReturnListenerSettings()
         Dim mq As New MPSimulatorMQ

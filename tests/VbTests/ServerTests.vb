@@ -433,6 +433,27 @@ Public Class ServerTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub SimulationListGoesOnPastAFileThatIsNotAProject()
+        Dim Profiles As String = Path.Combine(Path.GetTempPath(), "simlist" & Guid.NewGuid.ToString("N"))
+        Dim Folder As String = Path.Combine(Profiles, "simulations")
+        Directory.CreateDirectory(Folder)
+        Try
+            File.WriteAllText(Path.Combine(Folder, "a-unfinished.xml"), "<SimulationProject><WSDL")
+            File.Copy(SampleProject(), Path.Combine(Folder, "b-one.xml"))
+            File.WriteAllText(Path.Combine(Folder, "c-unfinished.xml"), "<SimulationProject><WSDL")
+            SOAPSimulatorServer.Globals.Config_Info("profilesdirectory") = Profiles
+            Using Dialog As New SOAPSimulatorServer.SelectSimulationDialog
+                Dialog.PopulateWSDLAndProjectMenu()
+                Assert.Equal(3, CType(Member(Dialog, "lbFiles"), ListView).Items.Count)
+                Dim Locations As ComboBox = CType(Member(Dialog, "WSDLDoc"), ComboBox)
+                Assert.Equal(New Object() {"http://127.0.0.1:8089/stockquote?wsdl"}, Locations.Items.Cast(Of Object).ToArray)
+            End Using
+        Finally
+            Directory.Delete(Profiles, True)
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Writes a tiny program that leaves "launched-Name.txt" beside itself when it runs.
     ''' </summary>
