@@ -62,7 +62,7 @@ namespace Codemesh.JuggerNET.JavaSide
     [JavaName("java/lang/Throwable", "java/lang/Exception", "java/lang/RuntimeException", "java/lang/Error", "java/lang/ClassNotFoundException",
         "java/lang/UnsupportedOperationException", "java/lang/NoClassDefFoundError", "java/lang/NoSuchFieldError",
         "javax/naming/NamingException", "javax/naming/NameNotFoundException", "javax/naming/NoInitialContextException",
-        "javax/jms/JMSException", "javax/jms/IllegalStateException", "javax/jms/InvalidDestinationException")]
+        "javax/jms/JMSException", "javax/jms/IllegalStateException", "javax/jms/InvalidDestinationException", "javax/jms/InvalidSelectorException")]
     public class JThrowable : Exception
     {
         static readonly Dictionary<string, string> super = new Dictionary<string, string> {
@@ -73,7 +73,7 @@ namespace Codemesh.JuggerNET.JavaSide
             { "javax/naming/NamingException", "java/lang/Exception" }, { "javax/naming/NameNotFoundException", "javax/naming/NamingException" },
             { "javax/naming/NoInitialContextException", "javax/naming/NamingException" },
             { "javax/jms/JMSException", "java/lang/Exception" }, { "javax/jms/IllegalStateException", "javax/jms/JMSException" },
-            { "javax/jms/InvalidDestinationException", "javax/jms/JMSException" } };
+            { "javax/jms/InvalidDestinationException", "javax/jms/JMSException" }, { "javax/jms/InvalidSelectorException", "javax/jms/JMSException" } };
         public readonly List<string> Kinds = new List<string>();
         readonly string message, errorCode;
         public JThrowable(string kind, string message, string errorCode = null) : base(message)
@@ -204,6 +204,18 @@ namespace Codemesh.JuggerNET.JavaSide
             if (queue == null || !Directory.Exists(queue.Folder)) throw new JThrowable("javax/jms/InvalidDestinationException", "Cannot receive from queue " + queue);
             return new JQueueReceiver(this, queue);
         }
+        /// <summary>A receiver that takes only the messages the selector matches; this broker reads selectors of the form
+        /// JMSCorrelationID = 'text' ('' stands for a quote); an empty selector matches all.</summary>
+        public JQueueReceiver createReceiver(JQueue queue, string messageSelector)
+        {
+            var r = createReceiver(queue);
+            if (string.IsNullOrWhiteSpace(messageSelector)) return r;
+            var m = System.Text.RegularExpressions.Regex.Match(messageSelector, @"^\s*JMSCorrelationID\s*=\s*'((?:[^']|'')*)'\s*$");
+            if (!m.Success) throw new JThrowable("javax/jms/InvalidSelectorException", "Selector not understood by this broker: " + messageSelector);
+            string value = m.Groups[1].Value.Replace("''", "'");
+            r.Selector = x => x.CorrelationID == value;
+            return r;
+        }
         public JTextMessage createTextMessage() { Check(); return new JTextMessage(); }
         public JTextMessage createTextMessage(string text) { Check(); return new JTextMessage { Text = text }; }
         public JMapMessage createMapMessage() { Check(); return new JMapMessage(); }
@@ -253,6 +265,8 @@ namespace Codemesh.JuggerNET.JavaSide
     public class JQueueReceiver : JObj
     {
         readonly JQueueSession session; readonly JQueue queue; bool closed;
+        /// <summary>Set by a message selector: only messages it accepts are taken, the others stay on the queue.</summary>
+        internal Func<JMessage, bool> Selector;
         public JQueueReceiver(JQueueSession s, JQueue q) { session = s; queue = q; }
         public JQueue getQueue() { return queue; }
         public JMessage receive() { return receive(0); }
@@ -277,6 +291,13 @@ namespace Codemesh.JuggerNET.JavaSide
             if (!session.Connection.Started) return null;
             foreach (var f in Directory.GetFiles(queue.Folder, "*.msg").OrderBy(x => x, StringComparer.Ordinal))
             {
+                if (Selector != null)
+                {
+                    JMessage seen;
+                    try { using (var r = new BinaryReader(File.OpenRead(f))) seen = JMessage.Read(r, queue); }
+                    catch (IOException) { continue; } // another reader took it
+                    if (!Selector(seen)) continue;
+                }
                 string taken = f + "." + Guid.NewGuid().ToString("N");
                 try { File.Move(f, taken); } catch (IOException) { continue; }
                 JMessage m;
