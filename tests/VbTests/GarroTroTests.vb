@@ -30,6 +30,8 @@ Public Class GarroTroTests
         Return p
     End Function
 
+    Private Const MqFmtString As String = "MQSTR   "
+
     Private Function MQProvider() As IMessageProvider
         Dim err As String = ""
         Return MessageProviderManager.GetInterfaceClassInstance(BinDir, MessageProviderManager.MessageProviderType.MQ, err)
@@ -143,6 +145,47 @@ Public Class GarroTroTests
         Assert.Equal("re:first", msg)
         Assert.False(simulator.ReceiveMessage(msg, header, corr, err))
         Assert.Equal("MQQueue::Get ended with MQRC_NO_MSG_AVAILABLE", err)
+    End Sub
+
+    ' The simulator side waits its read timeout for a request, and answers a requester whose queue manager gave a binary
+    ' message ID with those very bytes as correlation ID.
+    <Fact> Public Sub ReceiveMessage_WaitsForALateRequest_AndAnswersABinaryMessageIdUnchanged()
+        Dim simulator = MQProvider()
+        Dim err As String = "", header As String = "", corr As Byte() = Nothing, msg As String = ""
+        Assert.True(simulator.Connect(MQProps("REP", "REQ"), err), err)
+        Dim session As Object = Activator.CreateInstance(Type.GetType("IBM.WMQAX.MQSession, amqmdnet", True))
+        Dim qm As Object = session.AccessQueueManager("QM1")
+        Dim requestId As Byte() = {&H41, &H4D, &H51, &H20, &H80, &HC3, &HFF, 0, 1, 2}
+        Dim request As Object = session.AccessMessage()
+        request.MessageId = requestId : request.Format = MqFmtString : request.writeString("<order/>")
+        ' Open options: 16 output, 2 shared input.
+        Dim late = Threading.Tasks.Task.Run(Sub()
+                                                 Threading.Thread.Sleep(500)
+                                                 qm.AccessQueue("REQ", 16).Put(request, session.AccessPutMessageOptions())
+                                             End Sub)
+        Assert.True(simulator.ReceiveMessage(msg, header, corr, err), err)
+        late.Wait()
+        Assert.Equal("<order/>", msg)
+        Assert.Equal(requestId, corr)
+        Assert.True(simulator.PublishMessage("<ok/>", header, corr, err), err)
+        Dim reply As Object = session.AccessMessage()
+        reply.CorrelationId = requestId
+        Dim gmo As Object = session.AccessGetMessageOptions()
+        qm.AccessQueue("REP", 2).Get(reply, gmo)
+        Assert.Equal("<ok/>", reply.ReadString(reply.MessageLength))
+    End Sub
+
+    ' A client that uses no correlation IDs takes the next message on its get queue, also before it has sent anything.
+    <Fact> Public Sub GetMessage_WithoutCorrelationIds_TakesTheNextMessage_BeforeAnySend()
+        Dim client = MQProvider(), simulator = MQProvider()
+        Dim err As String = "", header As String = "", msg As String = ""
+        Dim clientProps = MQProps("REQ", "REP")
+        clientProps.PropertiesMQ.UseCorrelationID = False
+        Assert.True(client.Connect(clientProps, err), err)
+        Assert.True(simulator.Connect(MQProps("REP", "REQ"), err), err)
+        Assert.True(simulator.PublishMessage("<notice/>", header, Nothing, err), err)
+        Assert.True(client.GetMessage(msg, header, Nothing, err), err)
+        Assert.Equal("<notice/>", msg)
     End Sub
 
     <Fact> Public Sub Connect_ReportsUnknownQueueManagerQueueAndBadPort_AndSkipsADisabledGetQueue()

@@ -68,7 +68,7 @@ Public Class JmsProviderTests
         Assert.Equal("<order id='7'/>", request)
         Assert.Equal(sentId, Text.Encoding.ASCII.GetString(reqCorr))
 
-        ' An unrelated answer ahead of the correlated one is read and dropped by GetMessage.
+        ' An unrelated answer ahead of the correlated one is passed over by GetMessage.
         Assert.True(server.PublishMessage("<stale/>", header, Nothing, err), err)
         Assert.Contains("JmsCorrelationId: (Not Set)", header)
         Assert.True(server.PublishMessage("<ok/>", header, reqCorr, err), err)
@@ -80,6 +80,26 @@ Public Class JmsProviderTests
         Assert.Contains("JmsMsgFormat: " & FormatName, replyHeader)
         Assert.Contains("JmsCorrelationId: " & sentId, replyHeader)
         Assert.Equal("", err)
+    End Sub
+
+    ' Two clients share the reply queue: each gets its own reply, whichever comes first, and disconnects with success.
+    <Fact> Public Sub GetMessage_LeavesAnotherClientsReplyOnTheQueue()
+        Dim first = Connected(Props("REQ", "REP")), second = Connected(Props("REQ", "REP")), server = Connected(Props("REP", "REQ"))
+        Dim header As String = "", err As String = "", firstCorr As Byte() = Nothing, secondCorr As Byte() = Nothing
+        Assert.True(first.SendMessage("first", header, firstCorr, err), err)
+        Assert.True(second.SendMessage("second", header, secondCorr, err), err)
+        For i As Integer = 1 To 2
+            Dim request As String = "", reqCorr As Byte() = Nothing
+            Assert.True(server.ReceiveMessage(request, header, reqCorr, err), err)
+            Assert.True(server.PublishMessage("re:" & request, header, reqCorr, err), err)
+        Next
+        Dim reply As String = ""
+        Assert.True(second.GetMessage(reply, header, secondCorr, err), err)
+        Assert.Equal("re:second", reply)
+        Assert.True(first.GetMessage(reply, header, firstCorr, err), err)
+        Assert.Equal("re:first", reply)
+        Assert.True(first.DisconnectQueueManager(err), err)
+        Open.Remove(first)
     End Sub
 
     <Fact> Public Sub GetMessage_TimesOutWithTheConfiguredTimeout_WhenNoReplyCame()
