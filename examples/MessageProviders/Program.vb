@@ -28,7 +28,7 @@ Module Program
         If mode = "answer" Then
             Dim count As Integer = If(args.Length > 1, CInt(args(1)), 1)
             Dim polls As Integer = 0
-            Do While count > 0 AndAlso polls < 600
+            Do While count > 0 AndAlso polls < 6
                 If provider.ReceiveMessage(message, header, correlationID, err) Then
                     Console.WriteLine("Request: " & message)
                     Console.Write(header)
