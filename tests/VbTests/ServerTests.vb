@@ -297,6 +297,48 @@ Public Class ServerTests
     End Sub
 
     <Fact>
+    Public Sub ListenerSettingsPanelLoadsAnMqListenerQuietlyOnItsTabAndFollowsMqEdits()
+        Using Panel As New ServerListenerSettingsPanel
+            Dim Changes As Integer
+            AddHandler Panel.ItemChanged, Sub() Changes += 1
+            Dim Settings As New ServerListenerSettings With {.Name = "Q", .ListenerType = ServerListenerSettings.ServerListenerSettingsType.MQSeries, .SimulatorURI = "mqs://qm:1414/"}
+            Settings.MqSeriesSettings.MqHostName = "qm"
+            Panel.UpdateSettings(Settings)
+            Assert.Equal(0, Changes)
+            Assert.Same(Member(Panel, "PanelMQ"), CType(Member(Panel, "tabPolicyType"), ActiproSoftware.TabStripPanel.FitTabStripPanel).SelectedTab)
+            CType(Member(Panel, "MpSimulatorMQ1"), GarroTro.MPSimulatorMQ).txQMIP.Text = "qm2"
+            Assert.Equal("mqs://qm2:1414/", CType(Member(Panel, "txURI"), TextBox).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GraphicTablesDisposeTheRowsTheyReplace()
+        Dim Stats As New SimulationStatisticsCollection
+        Stats.Add(New SimulationStatistics With {.IP = "10.0.0.1", .PolicyName = "P"})
+        Using Alerts As New XGraphicAlerts, IP As New XGraphicIP, Policy As New XGraphicPolicyTx
+            For Each Table As Object In New Object() {Alerts, IP, Policy}
+                Table.UpdateData(Stats)
+                Dim Rows As Control.ControlCollection = CType(Member(Table, "PanelFill"), Control).Controls
+                Dim Old As Control() = Rows.Cast(Of Control).ToArray
+                Table.UpdateData(Stats)
+                Assert.All(Old, Sub(c) Assert.True(c.IsDisposed))
+                Assert.Equal(Old.Length, Rows.Count)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CloningServersKeepsTheOriginalsAdfReference()
+        Dim Servers As New RuntimeServerCollection With {.AAFReference = New GalreVo.AAF}
+        Dim Server As New RuntimeServer(New ServerListenerSettings With {.Name = "S"}, QuoteTests()) With {.ResponseVariables = New FenroRo.ResponseVariableCollection}
+        Servers.Add(Server)
+        Dim Copy As RuntimeServerCollection = Nothing
+        Servers.Clone(Copy)
+        Assert.Same(Servers.AAFReference, Server.Tests.AAFReference)
+        Assert.Same(Servers.AAFReference, Copy.AAFReference)
+    End Sub
+
+    <Fact>
     Public Sub TestCaseViewListsAndSelectsTheServersCases()
         Dim Server As New RuntimeServer(New ServerListenerSettings With {.Name = "S"}, QuoteTests())
         Using Host As New Form, View As New SimulatorTestCaseView
