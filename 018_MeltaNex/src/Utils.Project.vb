@@ -158,11 +158,12 @@ Partial Public Class Utils
 
     ''' <summary>
     ''' A child's tag is of the same kind as its parent's (the panel tags the root with an
-    ''' XPathCriteriaTag), made from the child's image index and XML node.
+    ''' XPathCriteriaTag), made from the child's image index and XML node. Under an untagged root
+    ''' every node is tagged with its XML node.
     ''' </summary>
     Private Shared Function NewTreeNode(ByVal Parent As TreeNode, ByVal Text As String, ByVal ImageIndex As Integer, ByVal Source As Object) As TreeNode
         Dim n As New TreeNode(Text, ImageIndex, ImageIndex)
-        n.Tag = If(Parent.Tag Is Nothing, Source, Activator.CreateInstance(Parent.Tag.GetType(), ImageIndex, Source))
+        n.Tag = If(Parent.Tag Is Nothing OrElse TypeOf Parent.Tag Is XmlNode, Source, Activator.CreateInstance(Parent.Tag.GetType(), ImageIndex, Source))
         Return n
     End Function
 
