@@ -4,14 +4,16 @@ Imports MeltaNex
 Public Class MeltaNexTests
 
     <Fact>
-    Public Sub WriteDebugLogMessage_DropsLevelsBelowTheConfiguredOne()
+    Public Sub WriteDebugLogMessage_DropsLevelsMoreVerboseThanTheConfiguredOne()
         Dim path As String = IO.Path.GetTempFileName()
         IO.File.Delete(path)
         Logging.WriteDebugLogMessage("kept", Logging.LoggingLevelEnum.Info, path)
-        Logging.WriteDebugLogMessage("dropped", Logging.LoggingLevelEnum.Warning, path)
+        Logging.WriteDebugLogMessage("warned", Logging.LoggingLevelEnum.Warning, path)
+        Logging.WriteDebugLogMessage("dropped", Logging.LoggingLevelEnum.Debug, path)
         Dim text As String = IO.File.ReadAllText(path)
         Assert.Contains("Info: ", text)
         Assert.Contains("kept", text)
+        Assert.Contains("warned", text)
         Assert.DoesNotContain("dropped", text)
     End Sub
 
