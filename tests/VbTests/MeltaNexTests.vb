@@ -30,6 +30,21 @@ Public Class MeltaNexTests
     End Sub
 
     <Fact>
+    Public Sub Transform_AppliesTheStylesheetOfEachCall()
+        Dim firstXsl As String = IO.Path.Combine(IO.Path.GetTempPath(), "meltanex_first.xsl")
+        Dim secondXsl As String = IO.Path.Combine(IO.Path.GetTempPath(), "meltanex_second.xsl")
+        IO.File.WriteAllText(firstXsl, "<xsl:stylesheet version=""1.0"" xmlns:xsl=""http://www.w3.org/1999/XSL/Transform""><xsl:output method=""xml"" omit-xml-declaration=""yes""/><xsl:template match=""/a""><b><xsl:value-of select=""c""/></b></xsl:template></xsl:stylesheet>")
+        IO.File.WriteAllText(secondXsl, "<xsl:stylesheet version=""1.0"" xmlns:xsl=""http://www.w3.org/1999/XSL/Transform""><xsl:output method=""xml"" omit-xml-declaration=""yes""/><xsl:template match=""/a""><d><xsl:value-of select=""c""/></d></xsl:template></xsl:stylesheet>")
+        Dim errorText As String = ""
+        Dim xml As String = "<a><c>one</c></a>"
+        Assert.True(TransformDocument.Transform(xml, firstXsl, New XmlUrlResolver(), New XmlUrlResolver(), errorText), errorText)
+        Assert.Equal("<b>one</b>", xml)
+        xml = "<a><c>two</c></a>"
+        Assert.True(TransformDocument.Transform(xml, secondXsl, New XmlUrlResolver(), New XmlUrlResolver(), errorText), errorText)
+        Assert.Equal("<d>two</d>", xml)
+    End Sub
+
+    <Fact>
     Public Sub Transform_ReportsAMissingStylesheet()
         Dim xml As String = "<a/>"
         Dim xsl As String = IO.Path.Combine(IO.Path.GetTempPath(), "no_such_stylesheet.xsl")

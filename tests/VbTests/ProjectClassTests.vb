@@ -648,4 +648,15 @@ Public Class ProjectClassTests
         Assert.Equal(2, tm.Root.Count)
         Assert.Equal("Group1", tm.Root(0).Name)
     End Sub
+
+    <Fact>
+    Public Sub TestManager_MergeGivesTwoIncomingGroupsOfOneNameDistinctNames()
+        Dim tm As New TestManager.TestManager
+        tm.Root.Add(New TestManager.TestManager.TestGroup With {.Name = "Smoke"})
+        Dim Other As New TestManager.TestManager
+        Other.Root.Add(New TestManager.TestManager.TestGroup With {.Name = "Smoke"})
+        Other.Root.Add(New TestManager.TestManager.TestGroup With {.Name = "Smoke"})
+        tm.Merge(Other)
+        Assert.Equal(3, tm.Root.Cast(Of TestManager.TestManager.TestGroup)().Select(Function(x) x.Name).Distinct().Count())
+    End Sub
 End Class

@@ -84,6 +84,18 @@ Public Class SoapSonarTests
     End Sub
 
     <Fact>
+    Public Sub TestManager_GroupsShownFromALoadedProjectCanBeDeleted()
+        Dim tm As New TestManager.TestManager
+        tm.Root.Add(New TestManager.TestManager.TestGroup With {.Name = "Smoke"})
+        Dim shown As New TreeView
+        tm.ShowTree(shown, New TreeView)
+        Using New Answerer("Yes")
+            Assert.True(tm.DeleteTestGroup(shown.Nodes(0)))
+        End Using
+        Assert.Equal(0, tm.Root.Count)
+    End Sub
+
+    <Fact>
     Public Sub TestManager_MergeAppendsSameNamedGroupsAndUpdateIDReachesEveryGroup()
         Dim tv As New TreeView
         Dim a As New TestManager.TestManager, b As New TestManager.TestManager
@@ -364,5 +376,12 @@ Public Class SoapSonarProjectTests
         Assert.Equal(2, prj.GetAllTestCases().Count)
         Assert.Equal(2, prj.ProjectADF.Count)
         Assert.Equal(2, prj.ProjectSuites.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Project_MergeAddsEachIncomingWSDLOnce()
+        Dim prj = Sample("http://127.0.0.1:1/q/")
+        prj.Merge(Sample("http://127.0.0.1:2/q/"))
+        Assert.Equal(2, prj.ProjectWSDL.Count)
     End Sub
 End Class
