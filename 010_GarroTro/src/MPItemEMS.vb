@@ -96,6 +96,7 @@ Public Class MPItemEMS
 
         InitializeCustomContextMenu()
         SetPanelEventHandlers(Me)
+        RemoveHandler cbGetQueueEnabled.CheckedChanged, AddressOf FieldChanged
         m_Initializing = False
 
     End Sub
@@ -298,7 +299,7 @@ Public Class MPItemEMS
     End Sub
     Private Sub TextDelete(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.Cut()
+            m_ActiveTextControl.SelectedText = ""
         Catch ex As Exception
         End Try
     End Sub
@@ -310,7 +311,7 @@ Public Class MPItemEMS
     End Sub
     Private Sub TextRedo(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.ClearUndo()
+            m_ActiveTextControl.Undo()
         Catch ex As Exception
         End Try
     End Sub
@@ -570,7 +571,7 @@ Public Class MPItemEMS
                     End If
 
                     If FileExists(FileLocation) Then
-                        Dim res As MsgBoxResult = MsgBox("This folder already contains a file named " & Path.GetFileName(SaveFileDialog1.FileName) & "." & vbCrLf & vbCrLf & "Would you like to replace the existing file?", MsgBoxStyle.OkCancel, "Confirm File Replace")
+                        Dim res As MsgBoxResult = MsgBox("This folder already contains a file named " & Path.GetFileName(FileLocation) & "." & vbCrLf & vbCrLf & "Would you like to replace the existing file?", MsgBoxStyle.OkCancel, "Confirm File Replace")
 
                         If res = MsgBoxResult.Cancel Then
                             Exit Function
@@ -607,6 +608,7 @@ Public Class MPItemEMS
             Finally
                 If fs IsNot Null Then fs.Close()
             End Try
+            RetVal = Saved
 
         Catch ex As Exception
             ShowExceptionDialog(ex)

@@ -94,6 +94,7 @@ Public Class MPItemJMS
         If M_Item IsNot Null Then RefreshLocalEntries()
         InitializeCustomContextMenu()
         SetPanelEventHandlers(Me)
+        RemoveHandler cbGetQueueEnabled.CheckedChanged, AddressOf FieldChanged
         m_Initializing = False
     End Sub
     ''' <summary>
@@ -310,7 +311,7 @@ Public Class MPItemJMS
     End Sub
     Private Sub TextDelete(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.Cut()
+            m_ActiveTextControl.SelectedText = ""
         Catch ex As Exception
 
         End Try
@@ -327,7 +328,8 @@ Public Class MPItemJMS
     End Sub
     Private Sub TextRedo(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            m_ActiveTextControl.ClearUndo()
+            ' A TextBox has no Redo; its Undo takes back the last undo.
+            m_ActiveTextControl.Undo()
         Catch ex As Exception
 
         End Try
@@ -561,7 +563,7 @@ Public Class MPItemJMS
                     .FileName += ".xml"
                 End If
                 If Utils.FileExists(saveFileName) Then
-                    If MsgBox("This folder already contains a file named " & IO.Path.GetFileName(.FileName) & vbCrLf & vbCrLf & _
+                    If MsgBox("This folder already contains a file named " & IO.Path.GetFileName(saveFileName) & vbCrLf & vbCrLf & _
                     "Would you like to replace the existing file?", MsgBoxStyle.OkCancel, "Confirm File Replace") = MsgBoxResult.Cancel Then Exit Function
                 End If
             End With
@@ -586,6 +588,7 @@ Public Class MPItemJMS
                 ' file.
                 m_MPSerializer.Serialize(SaveStream, M_Item)
                 FileSaved = True
+                SaveProject = True
                 MsgBox("Settings successfully saved to " & FullName, MsgBoxStyle.Information)
             Catch ex As Exception
                 Utils.ShowExceptionDialog(ex.Message)

@@ -30,6 +30,8 @@ Public Class GarroTroTests
         Return p
     End Function
 
+    Private Const MqFmtString As String = "MQSTR   "
+
     Private Function MQProvider() As IMessageProvider
         Dim err As String = ""
         Return MessageProviderManager.GetInterfaceClassInstance(BinDir, MessageProviderManager.MessageProviderType.MQ, err)
@@ -143,6 +145,47 @@ Public Class GarroTroTests
         Assert.Equal("re:first", msg)
         Assert.False(simulator.ReceiveMessage(msg, header, corr, err))
         Assert.Equal("MQQueue::Get ended with MQRC_NO_MSG_AVAILABLE", err)
+    End Sub
+
+    ' The simulator side waits its read timeout for a request, and answers a requester whose queue manager gave a binary
+    ' message ID with those very bytes as correlation ID.
+    <Fact> Public Sub ReceiveMessage_WaitsForALateRequest_AndAnswersABinaryMessageIdUnchanged()
+        Dim simulator = MQProvider()
+        Dim err As String = "", header As String = "", corr As Byte() = Nothing, msg As String = ""
+        Assert.True(simulator.Connect(MQProps("REP", "REQ"), err), err)
+        Dim session As Object = Activator.CreateInstance(Type.GetType("IBM.WMQAX.MQSession, amqmdnet", True))
+        Dim qm As Object = session.AccessQueueManager("QM1")
+        Dim requestId As Byte() = {&H41, &H4D, &H51, &H20, &H80, &HC3, &HFF, 0, 1, 2}
+        Dim request As Object = session.AccessMessage()
+        request.MessageId = requestId : request.Format = MqFmtString : request.writeString("<order/>")
+        ' Open options: 16 output, 2 shared input.
+        Dim late = Threading.Tasks.Task.Run(Sub()
+                                                 Threading.Thread.Sleep(500)
+                                                 qm.AccessQueue("REQ", 16).Put(request, session.AccessPutMessageOptions())
+                                             End Sub)
+        Assert.True(simulator.ReceiveMessage(msg, header, corr, err), err)
+        late.Wait()
+        Assert.Equal("<order/>", msg)
+        Assert.Equal(requestId, corr)
+        Assert.True(simulator.PublishMessage("<ok/>", header, corr, err), err)
+        Dim reply As Object = session.AccessMessage()
+        reply.CorrelationId = requestId
+        Dim gmo As Object = session.AccessGetMessageOptions()
+        qm.AccessQueue("REP", 2).Get(reply, gmo)
+        Assert.Equal("<ok/>", reply.ReadString(reply.MessageLength))
+    End Sub
+
+    ' A client that uses no correlation IDs takes the next message on its get queue, also before it has sent anything.
+    <Fact> Public Sub GetMessage_WithoutCorrelationIds_TakesTheNextMessage_BeforeAnySend()
+        Dim client = MQProvider(), simulator = MQProvider()
+        Dim err As String = "", header As String = "", msg As String = ""
+        Dim clientProps = MQProps("REQ", "REP")
+        clientProps.PropertiesMQ.UseCorrelationID = False
+        Assert.True(client.Connect(clientProps, err), err)
+        Assert.True(simulator.Connect(MQProps("REP", "REQ"), err), err)
+        Assert.True(simulator.PublishMessage("<notice/>", header, Nothing, err), err)
+        Assert.True(client.GetMessage(msg, header, Nothing, err), err)
+        Assert.Equal("<notice/>", msg)
     End Sub
 
     <Fact> Public Sub Connect_ReportsUnknownQueueManagerQueueAndBadPort_AndSkipsADisabledGetQueue()
@@ -261,6 +304,46 @@ Public Class GarroTroTests
         Assert.Equal("bus.in", ems.PropertiesEMS.EMSPutQueueName)
         Ctl(Of Button)(ep, "btnCopytoClipboard").PerformClick()
         Assert.Equal("Ems::Bus", Clipboard.GetText)
+    End Sub
+
+    <Fact> Public Sub MPItemMQ_MenuDeleteLeavesTheClipboard_AndTheReceiveQueueBoxRaisesOneChange()
+        Dim panel As New MPItemMQ(MQProps("REQ", "REP"), Nothing, Nothing, Nothing, 0)
+        Using f As New Form
+            f.Controls.Add(panel) : f.Show() : Application.DoEvents()
+            Dim box = Ctl(Of TextBox)(panel, "txMqChannelName")
+            box.Focus() : Application.DoEvents()
+            Clipboard.SetText("copied before")
+            box.SelectAll()
+            box.ContextMenu.MenuItems.Cast(Of MenuItem).First(Function(m) m.Text = "Delete").PerformClick()
+            Assert.Equal("", box.Text)
+            Assert.Equal("copied before", Clipboard.GetText)
+
+            Dim changes As Integer = 0
+            AddHandler panel.ItemChanged, Sub() changes += 1
+            Ctl(Of CheckBox)(panel, "cbGetQueueEnabled").Checked = False
+            Assert.Equal(1, changes)
+        End Using
+    End Sub
+
+    <Fact> Public Sub MPSimulatorPanels_BoundAgain_KeepOneMenuAndRaiseOneChangePerEdit()
+        Dim mq As New MPSimulatorMQ, jms As New MPSimulatorJMS
+        Using f As New Form
+            f.Controls.Add(mq) : f.Controls.Add(jms) : f.Show() : Application.DoEvents()
+            For i As Integer = 1 To 2
+                mq.UpdateSource(MQProps("REQ", "REP"))
+                jms.UpdateSource(New MessageProviderProperties With {.ProviderType = MessageProviderProperties.MessageProviderPropertyType.JMS})
+            Next
+            Dim changes As Integer = 0
+            AddHandler mq.ItemChanged, Sub() changes += 1
+            AddHandler jms.ItemChanged, Sub() changes += 1
+            For Each box As TextBox In {mq.txQMPort, Ctl(Of TextBox)(jms, "txJmsGetQueueName")}
+                box.Focus() : Application.DoEvents()
+                changes = 0
+                box.Text = "1415"
+                Assert.Equal(1, changes)
+                Assert.Equal(1, box.ContextMenu.MenuItems.Cast(Of MenuItem).Count(Function(m) m.Text = "Undo"))
+            Next
+        End Using
     End Sub
 
     ' M5: the simulator panels as the server's listener settings panel drives them
