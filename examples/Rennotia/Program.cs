@@ -55,7 +55,7 @@ namespace RennotiaExample
             if (args.Contains("/ShowToDoList"))
                 ServiceFactory.Create<IConfigurationService>().SaveUserConfigurationValue("ShowToDoListOnStartup", "True", SecurityService.CurrentUser);
 
-            // J1-J3: the edition's initializers of the to-do list component
+            // the edition's initializers of the to-do list component
             foreach (var type in typeof(ComponentInitializer).Assembly.GetTypes().Where(t => typeof(ComponentInitializerBase).IsAssignableFrom(t)
                 && t.GetCustomAttributes(typeof(AssociationAttribute), false).Cast<AssociationAttribute>().Any(a => a.AssociationType == edition)))
             {
@@ -74,7 +74,7 @@ namespace RennotiaExample
                 }
             }
 
-            // J4: the settings host
+            // the settings host
             var page = new VoucherConfigurations();
             Console.WriteLine("settings page " + page.TitlePersian.Trim() + ": OrderInSetting " + page.OrderInSetting + (page.OrderInSetting < 0 ? " (hidden: AccountManagement not licensed)" : ""));
             if (page.OrderInSetting >= 0)
@@ -84,7 +84,7 @@ namespace RennotiaExample
                 ConfigurationService.SaveApplicationLevelConfigurations(page.ViewPresenter);
             }
 
-            // J5: UpdateDate1400
+            // UpdateDate1400
             var business = ServiceFactory.Create<IItemWithWrongDateBusiness>();
             var items = business.FetchAllItems().ItemWithWrongDate;
             foreach (var row in items)
@@ -94,7 +94,7 @@ namespace RennotiaExample
                 Console.WriteLine("invoice " + row["Number"] + " date now " + Convert.ToDateTime(row["InvoiceDate"]).ToShortDateString());
             Console.WriteLine("items still listed with wrong dates: " + business.FetchAllItems().ItemWithWrongDate.Rows.Count);
 
-            // J6: the account-deleting event
+            // the account-deleting event
             var accounts = new DsAccount();
             var account = accounts.Account.NewRow();
             account.ID = 12; account.Title = "تحليل"; account.FullCode = "1105";
@@ -102,7 +102,7 @@ namespace RennotiaExample
             ServiceFactory.Create<IAccountingGeneralService>().BeforeDeleteingAccountHandler(null, new EntityEventArgs<DsAccount>(accounts));
             Console.WriteLine("after deleting account 12: AccountAnalysisSl = '" + ConfigurationService.GetConfigurationValue("AccountAnalysisSl") + "'");
 
-            // J7: message catalogues
+            // message catalogues
             foreach (var message in new ControlsMessages().GetMessages().Concat(new RENNOTIA.Accounting.General.Business.BusinessMessages().GetMessages()))
                 Console.WriteLine("message " + message.Key + ": " + message.Value.UITitle);
 

@@ -7,8 +7,8 @@ Imports WelsaNo
 ''' <summary>
 ''' Does the host's part for the reports: runs a quote simulation on a free port of this machine,
 ''' posts three GetQuote requests (ABC, ZZ, MSFT), stops, and from the run's results writes into
-''' the folder given (default: a temp folder) each report as PDF (G1; "show" opens the report
-''' control instead), the baseline difference report (G2) and the HP Quality Center text (G3).
+''' the folder given (default: a temp folder) each report as PDF ("show" opens the report
+''' control instead), the baseline difference report and the HP Quality Center text.
 ''' </summary>
 Module Program
 
@@ -26,7 +26,7 @@ Module Program
         ' The trial state the programs pass (ActiveLicense Is Nothing OrElse .Trial): no licence here, so a trial
         Const IsTrial As Boolean = True
         If Array.IndexOf(Args, "show") >= 0 Then
-            ' G1 on screen: the report control as a host window holds it
+            ' On screen: the report control as a host window holds it
             Dim Window As New Form With {.Text = "Reports", .Width = 560, .Height = 80}
             Dim Control As New GenerateReportControl With {.Dock = DockStyle.Fill}
             Window.Controls.Add(Control)
@@ -39,22 +39,22 @@ Module Program
 
         Dim Reports As New SOAPSimulatorReports
         Reports.Initialize()
-        ' G1: each report type exported as PDF
+        ' Each report type exported as PDF
         For Each Name As String In SOAPSimulatorReports.GetReportTypes()
             Dim Pdf As String = Path.Combine(OutDir, Name & ".pdf")
             Reports.GenerateReport(Rules, SOAPSimulatorReports.ConvertShortReportName(Name), Results, "", SOAPSimulatorReports.LogViewSettings.All, IsTrial, Pdf)
-            Console.WriteLine("G1 " & Pdf & If(File.Exists(Pdf), "", " (not written)"))
+            Console.WriteLine("PDF " & Pdf & If(File.Exists(Pdf), "", " (not written)"))
         Next
-        ' G2: baseline against response of each transaction
+        ' Baseline against response of each transaction
         Dim DiffError As String = Reports.GenerateBaselineDiffReport(Results, OutDir, "baseline.htm", SOAPSimulatorReports.LogViewSettings.All)
-        Console.WriteLine("G2 " & Path.Combine(OutDir, "baseline.htm") & If(String.IsNullOrEmpty(DiffError), "", " failed: " & DiffError))
-        ' G3: the run's log as the server saves it, exported for Quality Center
+        Console.WriteLine("Baseline difference " & Path.Combine(OutDir, "baseline.htm") & If(String.IsNullOrEmpty(DiffError), "", " failed: " & DiffError))
+        ' The run's log as the server saves it, exported for Quality Center
         Dim LogFile As String = Path.Combine(OutDir, "run.xml"), QCFile As String = Path.Combine(OutDir, "qualitycenter.txt")
         Using s As New FileStream(LogFile, FileMode.Create)
             Call New XmlSerializer(GetType(TestResults)).Serialize(s, Results)
         End Using
         Reports.GenerateHPQualityCenterReport(LogFile, QCFile)
-        Console.WriteLine("G3 " & QCFile)
+        Console.WriteLine("Quality Center " & QCFile)
         Console.Write(File.ReadAllText(QCFile))
     End Sub
 

@@ -95,7 +95,7 @@ Public Class EditorTests
         Return Found
     End Function
 
-    ' ---- E1 project file ----
+    ' ---- project file ----
 
     <Fact>
     Public Sub SavedProjectLoadsBackAfterNewProject()
@@ -111,7 +111,7 @@ Public Class EditorTests
         Assert.True(Editor.IsDisposed)
     End Sub
 
-    ' ---- E2 WSDL ----
+    ' ---- WSDL ----
 
     <Fact>
     Public Sub WsdlBecomesGroupWithOneTestCasePerOperation()
@@ -133,7 +133,7 @@ Public Class EditorTests
         Assert.Equal(2, Editor.M_Project.ProjectWSDL.Count)
     End Sub
 
-    ' ---- E3 project tree ----
+    ' ---- project tree ----
 
     <Fact>
     Public Sub TreeAddsRenamesCopiesPastesAndRemoves()
@@ -160,7 +160,7 @@ Public Class EditorTests
         Assert.Equal(1, Node("QuoteService", "QuoteService").Nodes.Count)
     End Sub
 
-    ' ---- E4 test case rules ----
+    ' ---- test case rules ----
 
     <Fact>
     Public Sub EditedResponseIsKeptAndSaved()
@@ -183,7 +183,7 @@ Public Class EditorTests
         Assert.Equal(1, Back.XpathExpressions.Count)
     End Sub
 
-    ' ---- E5 launch server ----
+    ' ---- launch server ----
 
     <Fact>
     Public Sub LaunchSavesProjectAmongServerSimulations()
@@ -210,7 +210,7 @@ Public Class EditorTests
         End Try
     End Sub
 
-    ' ---- E6 results ----
+    ' ---- results ----
 
     <Fact>
     Public Sub ServersResultsLogIsListedFilteredAndReported()
@@ -250,7 +250,7 @@ Public Class EditorTests
         Assert.Equal(1, Viewers.Count)
     End Sub
 
-    ' ---- E7 licence menus and About ----
+    ' ---- licence menus and About ----
 
     <Fact>
     Public Sub LicenceMenusOpenTheLicenceDialogsAndAboutSaysUnlicensed()
@@ -267,7 +267,7 @@ Public Class EditorTests
         End Using
     End Sub
 
-    ' ---- E8 XML tree ----
+    ' ---- XML tree ----
 
     <Fact>
     Public Sub ShowTreeShowsElementsWithTheirText()
@@ -277,7 +277,7 @@ Public Class EditorTests
         Assert.Equal({"b = 5", "c"}, Tv.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
     End Sub
 
-    ' ---- E9 network listener ----
+    ' ---- network listener ----
 
     <Fact>
     Public Sub ListenerSetOnTheNetworkListenerPanelServesTheSavedProject()

@@ -5,8 +5,8 @@ Imports WelsaNo
 Imports CrystalDecisions.Windows.Forms
 
 ''' <summary>
-''' The reports (003): on screen and as PDF (G1), the baseline difference report (G2) and the HP
-''' Quality Center export (G3), on a run's results as the simulation server logs them.
+''' The reports (003): on screen and as PDF, the baseline difference report and the HP
+''' Quality Center export, on a run's results as the simulation server logs them.
 ''' </summary>
 Public Class ReportTests
 

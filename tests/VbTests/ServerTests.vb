@@ -4,8 +4,8 @@ Imports RenbeTor
 Imports WelsaNo
 
 ''' <summary>
-''' The simulation server: answering SOAP over HTTP (R4), the fixed-prefix engine (R6), the panels
-''' (R7), results (R8), the ports (R3), the simulation list (R2) and the launcher (R1).
+''' The simulation server: answering SOAP over HTTP, the fixed-prefix engine, the panels,
+''' results, the ports, the simulation list and the launcher.
 ''' </summary>
 Public Class ServerTests
 

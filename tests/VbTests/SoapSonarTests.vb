@@ -46,7 +46,7 @@ Public Class SoapSonarTests
         End If
     End Sub
 
-    ' --- C2 test manager ---
+    ' --- test manager ---
 
     <Fact>
     Public Sub TestManager_AddsRenamesRefreshesAndShowsGroups()
@@ -109,7 +109,7 @@ Public Class SoapSonarTests
         Assert.Equal({"y", "y"}, a.Root(0).TC.Cast(Of TestManager.TestManager.Test).Select(Function(t) t.ID).ToArray())
     End Sub
 
-    ' --- C3 activation against the refusing activation service ---
+    ' --- activation against the refusing activation service ---
 
     <Fact>
     Public Sub Activation_TrialAndKeyRequestsAreRefusedByTheService()
@@ -142,7 +142,7 @@ Public Class SoapSonarTests
         Assert.False(Licencing.serialmask(18, 10, "0", "ABCDEF-ABC0EF-ABCDEF-1"))
     End Sub
 
-    ' --- C4 QC script generator ---
+    ' --- QC script generator ---
 
     <Fact>
     Public Sub ScriptGenerator_WritesTheScriptAndTheLibraryWithTheProjectPath()
@@ -160,7 +160,7 @@ Public Class SoapSonarTests
         Assert.Contains("<ProjectPath>" & project & "</ProjectPath>", File.ReadAllText(Path.Combine(project, "QTPComponentTestLibraray.html")))
     End Sub
 
-    ' --- C5 load-run item ---
+    ' --- load-run item ---
 
     Private Shared Function Run(ByVal endpoint As String, ByRef item As SuiteRunItem) As String
         Dim profile As New LoadProfile With {.ConcurrentUsers = 2, .Iterations = 2}
@@ -245,7 +245,7 @@ Public Class SoapSonarTests
 
 End Class
 
-' C1: the test client's project model, saved and loaded as XML.
+' The test client's project model, saved and loaded as XML.
 Public Class SoapSonarProjectTests
 
     ' A project with one service description (documents, one test case) and one suite running that test.
