@@ -27,12 +27,12 @@ Public Class XpathSelectorPanel
     Private Shared Null As System.DBNull
 
     ''' <summary>
-    ''' Image list indexes for tree nodes: 0 marks container nodes that cannot be label-edited, 2
-    ''' marks value nodes, 3 and 4 mark checked and excluded nodes. Index 1, used literally below,
-    ''' marks attribute nodes, and indexes from 5 up are the numbered rule icons.
+    ''' Image list indexes for tree nodes: 0 marks container nodes that cannot be label-edited, 1
+    ''' marks attribute nodes, 2 value nodes, 3 and 4 checked and excluded nodes,
+    ''' and indexes from 5 up are the numbered rule icons.
     ''' </summary>
     Const IMAGE_NODE = 0
-    Const IMAGE_ATTRIBUTE = 2
+    Const IMAGE_ATTRIBUTE = 1
     Const IMAGE_ELEMENT = 2
     Const IMAGE_CHECKED = 3
     Const IMAGE_EXCLUDED = 4
@@ -223,18 +223,18 @@ Public Class XpathSelectorPanel
                     If Hdrs.Count > 0 Then
                         Dim node3m As TreeNode, node4m As TreeNode
                         RVTree.Nodes.Add("HTTP Headers")
-                        RVTree.Nodes(0).Tag = New XPathCriteriaTag(0, "HTTP Headers")
+                        RVTree.Nodes(0).Tag = New XPathCriteriaTag(IMAGE_NODE, "HTTP Headers")
                         RVTree.Nodes(0).ImageIndex = IMAGE_NODE
                         RVTree.Nodes(0).SelectedImageIndex = IMAGE_NODE
                         For Each Hdr As MeltaNex.HTTPHeader In Hdrs
                             node3m = New TreeNode(Hdr.Name)
                             node3m.ImageIndex = IMAGE_NODE
                             node3m.SelectedImageIndex = IMAGE_NODE
-                            node3m.Tag = New XPathCriteriaTag(0, Hdr.Name)
+                            node3m.Tag = New XPathCriteriaTag(IMAGE_NODE, Hdr.Name)
                             node4m = New TreeNode(Hdr.Value)
                             node4m.ImageIndex = IMAGE_ELEMENT
                             node4m.SelectedImageIndex = IMAGE_ELEMENT
-                            node4m.Tag = New XPathCriteriaTag(2, Hdr.Value)
+                            node4m.Tag = New XPathCriteriaTag(IMAGE_ELEMENT, Hdr.Value)
                             node3m.Nodes.Add(node4m)
                             RVTree.Nodes(0).Nodes.Add(node3m)
                         Next
@@ -269,7 +269,7 @@ Public Class XpathSelectorPanel
                         currentnode = RVTree.Nodes.Item(counter)
                         ' Replaces the tag set just above; the root ends up tagged as a
                         ' capture-type-0 node like the header nodes.
-                        currentnode.Tag = New XPathCriteriaTag(0, Soap.DocumentElement)
+                        currentnode.Tag = New XPathCriteriaTag(IMAGE_NODE, Soap.DocumentElement)
                         PopulateTreeView(Soap.DocumentElement, currentnode)
                         RVTree.Nodes.Item(counter).ExpandAll()
 
@@ -414,9 +414,9 @@ Public Class XpathSelectorPanel
             xt.ElementPath = ElementPath
             If tNode.ImageIndex = IMAGE_NODE Then
                 xt.Value = ""
-            ElseIf tNode.ImageIndex = IMAGE_ATTRIBUTE Then
+            ElseIf tNode.ImageIndex = IMAGE_ELEMENT Then
                 xt.Value = tNode.Text
-            ElseIf tNode.ImageIndex = 1 Then
+            ElseIf tNode.ImageIndex = IMAGE_ATTRIBUTE Then
                 xt.Value = ExtractXMLAttributeValue(tNode.Text)
             ElseIf tNode.ImageIndex = IMAGE_EXCLUDED Then
                 xt.Value = tNode.Text
@@ -429,10 +429,10 @@ Public Class XpathSelectorPanel
             If tNode.ImageIndex = IMAGE_NODE Then
                 Name = tNode.Text
                 xt.CompareSubMode = CompareSubType
-            ElseIf tNode.ImageIndex = IMAGE_ATTRIBUTE Then
+            ElseIf tNode.ImageIndex = IMAGE_ELEMENT Then
                 Name = tNode.Parent.Text
                 xt.CompareSubMode = CompareSubType
-            ElseIf tNode.ImageIndex = 1 Then
+            ElseIf tNode.ImageIndex = IMAGE_ATTRIBUTE Then
                 Name = ExtractXMLAttributeName(tNode.Text)
                 xt.CompareSubMode = CompareSubType
             Else
@@ -591,11 +591,11 @@ Public Class XpathSelectorPanel
             MenuItemCompareNode.Enabled = True
             MenuItemCompareElement.Enabled = False
             MenuItemCompareAttribute.Enabled = False
-        ElseIf e.Node.ImageIndex = IMAGE_ATTRIBUTE Then
+        ElseIf e.Node.ImageIndex = IMAGE_ELEMENT Then
             MenuItemCompareNode.Enabled = False
             MenuItemCompareElement.Enabled = True
             MenuItemCompareAttribute.Enabled = False
-        ElseIf e.Node.ImageIndex = 1 Then
+        ElseIf e.Node.ImageIndex = IMAGE_ATTRIBUTE Then
             MenuItemCompareNode.Enabled = False
             MenuItemCompareElement.Enabled = False
             MenuItemCompareAttribute.Enabled = True
@@ -698,33 +698,33 @@ Public Class XpathSelectorPanel
             y = 0
             If Not M_XCriteriaCollection Is Null Then
                 For q As Integer = 0 To M_XCriteriaCollection.Count - 1
-                    Dim nItm As XPathExpressionv2
+                    Dim CriterionRow As XPathExpressionv2
                     If M_XCriteriaCollection(q).Exclude Then
-                        nItm = New XPathExpressionv2(M_XCriteriaCollection(q), M_XCriteriaCollection, ImageListXPath, ToolTip1, IMAGE_EXCLUDED, ShowDynamicSelector)
+                        CriterionRow = New XPathExpressionv2(M_XCriteriaCollection(q), M_XCriteriaCollection, ImageListXPath, ToolTip1, IMAGE_EXCLUDED, ShowDynamicSelector)
                     Else
-                        nItm = New XPathExpressionv2(M_XCriteriaCollection(q), M_XCriteriaCollection, ImageListXPath, ToolTip1, y + CUSTOM_ICONS_STARTINDEX, ShowDynamicSelector)
+                        CriterionRow = New XPathExpressionv2(M_XCriteriaCollection(q), M_XCriteriaCollection, ImageListXPath, ToolTip1, y + CUSTOM_ICONS_STARTINDEX, ShowDynamicSelector)
                     End If
 
                     ' Placement uses the row's position in the whole collection, excluded rows
                     ' included, so the third criterion sits at Top 40.
-                    nItm.Top = q * 20
-                    nItm.Width = nItm.GetWidth
+                    CriterionRow.Top = q * 20
+                    CriterionRow.Width = CriterionRow.GetWidth
                     ' A wider row raises the shared width, and a narrower one is stretched to it.
                     ' Rows built earlier keep their width until ItemChangedHandler evens them out.
-                    If nItm.Width > m_MaxItemWidth Then
-                        m_MaxItemWidth = nItm.Width
+                    If CriterionRow.Width > m_MaxItemWidth Then
+                        m_MaxItemWidth = CriterionRow.Width
                     Else
-                        nItm.Width = m_MaxItemWidth
+                        CriterionRow.Width = m_MaxItemWidth
                     End If
-                    AddHandler nItm.ItemChanged, AddressOf ItemChangedHandler
-                    AddHandler nItm.ItemResized, AddressOf ItemResizedHandler
-                    AddHandler nItm.DeleteRequest, AddressOf ItemDeleteHandler
-                    AddHandler nItm.ShowNode, AddressOf ItemShowNodeHandler
-                    AddHandler nItm.RequestContextMenu, AddressOf SetContextMenu
-                    AddHandler nItm.RequestDynamicContextMenu, AddressOf SetDynamicContextMenu
-                    nItm.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowOnly
-                    nItm.AutoSize = True
-                    PanelRules.Controls.Add(nItm)
+                    AddHandler CriterionRow.ItemChanged, AddressOf ItemChangedHandler
+                    AddHandler CriterionRow.ItemResized, AddressOf ItemResizedHandler
+                    AddHandler CriterionRow.DeleteRequest, AddressOf ItemDeleteHandler
+                    AddHandler CriterionRow.ShowNode, AddressOf ItemShowNodeHandler
+                    AddHandler CriterionRow.RequestContextMenu, AddressOf SetContextMenu
+                    AddHandler CriterionRow.RequestDynamicContextMenu, AddressOf SetDynamicContextMenu
+                    CriterionRow.AutoSizeMode = Windows.Forms.AutoSizeMode.GrowOnly
+                    CriterionRow.AutoSize = True
+                    PanelRules.Controls.Add(CriterionRow)
                     If Not M_XCriteriaCollection(q).Exclude Then
                         y = y + 1
                     End If
@@ -757,28 +757,28 @@ Public Class XpathSelectorPanel
             For q As Integer = 0 To M_XCriteriaCollection.Count - 1
                 If Not M_XCriteriaCollection(q).Exclude Then y = y + 1
             Next
-            Dim ticr As XPathExpressionv2
+            Dim CriterionRow As XPathExpressionv2
             If XCriteria.Exclude Then
-                ticr = New XPathExpressionv2(XCriteria, M_XCriteriaCollection, ImageListXPath, ToolTip1, IMAGE_EXCLUDED, ShowDynamicSelector)
+                CriterionRow = New XPathExpressionv2(XCriteria, M_XCriteriaCollection, ImageListXPath, ToolTip1, IMAGE_EXCLUDED, ShowDynamicSelector)
             Else
-                ticr = New XPathExpressionv2(XCriteria, M_XCriteriaCollection, ImageListXPath, ToolTip1, y + 4, ShowDynamicSelector)
+                CriterionRow = New XPathExpressionv2(XCriteria, M_XCriteriaCollection, ImageListXPath, ToolTip1, y + 4, ShowDynamicSelector)
             End If
 
-            ticr.Width = ticr.GetWidth
-            If ticr.Width < m_MaxItemWidth Then
-                ticr.Width = m_MaxItemWidth
+            CriterionRow.Width = CriterionRow.GetWidth
+            If CriterionRow.Width < m_MaxItemWidth Then
+                CriterionRow.Width = m_MaxItemWidth
             Else
-                m_MaxItemWidth = ticr.Width
+                m_MaxItemWidth = CriterionRow.Width
             End If
             ' The new criterion is already last in the collection, so its row goes below the
             ' others: with three criteria, Top is 40.
-            ticr.Top = (M_XCriteriaCollection.Count - 1) * 20
-            AddHandler ticr.ItemChanged, AddressOf ItemChangedHandler
-            AddHandler ticr.DeleteRequest, AddressOf ItemDeleteHandler
-            AddHandler ticr.ShowNode, AddressOf ItemShowNodeHandler
-            AddHandler ticr.RequestContextMenu, AddressOf SetContextMenu
-            AddHandler ticr.RequestDynamicContextMenu, AddressOf SetDynamicContextMenu
-            PanelRules.Controls.Add(ticr)
+            CriterionRow.Top = (M_XCriteriaCollection.Count - 1) * 20
+            AddHandler CriterionRow.ItemChanged, AddressOf ItemChangedHandler
+            AddHandler CriterionRow.DeleteRequest, AddressOf ItemDeleteHandler
+            AddHandler CriterionRow.ShowNode, AddressOf ItemShowNodeHandler
+            AddHandler CriterionRow.RequestContextMenu, AddressOf SetContextMenu
+            AddHandler CriterionRow.RequestDynamicContextMenu, AddressOf SetDynamicContextMenu
+            PanelRules.Controls.Add(CriterionRow)
         Catch ex As Exception
 
         End Try
