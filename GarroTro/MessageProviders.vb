@@ -511,11 +511,8 @@ Public Class MessageProviderManager
         Try
             Dim assemb As Assembly = Assembly.LoadFrom(DLLFullPath)
             If assemb Is Null Then Exit Try
-            Dim aImpDwn As Type
+            Dim ProviderInterface As Type
             Dim typ As Type
-            Dim obj As Object
-
-            Dim IImpDwn As IMessageProvider
 
             Dim arrTypes() As Type = assemb.GetTypes()
 
@@ -524,15 +521,13 @@ Public Class MessageProviderManager
                     ' GetInterface matches by simple name, so an interface called
                     ' IMessageProvider from another namespace also matches. The cast below
                     ' then fails, and the inner Catch moves on to the next type.
-                    aImpDwn = typ.GetInterface("IMessageProvider")
-                    If Not aImpDwn Is Nothing Then
-                        obj = assemb.CreateInstance(typ.FullName)
-                        IImpDwn = CType(obj, IMessageProvider)
-                        Return IImpDwn
+                    ProviderInterface = typ.GetInterface("IMessageProvider")
+                    If Not ProviderInterface Is Nothing Then
+                        Return CType(assemb.CreateInstance(typ.FullName), IMessageProvider)
                     End If
                 Catch ex As Exception
                 Finally
-                    aImpDwn = Nothing
+                    ProviderInterface = Nothing
                 End Try
             Next
         Catch ex As Exception
