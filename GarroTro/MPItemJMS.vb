@@ -425,16 +425,16 @@ Public Class MPItemJMS
     Private Sub FieldAddCF(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
 
-            Dim ClopyText As String = "$fn:" & sender.text & "$"
+            Dim Placeholder As String = "$fn:" & sender.text & "$"
             If sender.text.tolower = "env(varname)" Then
                 Dim VariableName As Object = InputBox("Please enter the name of the Windows Environment variable", "Windows Environment Variable")
-                ClopyText = "$fn:Env(" + VariableName + ")$"
+                Placeholder = "$fn:Env(" + VariableName + ")$"
             ElseIf sender.text.tolower = "global(varname)" Then
                 Dim VariableName As Object = InputBox("Please enter the name of the Global variable", "Global Variable")
-                ClopyText = "$fn:Global(" + VariableName + ")$"
+                Placeholder = "$fn:Global(" + VariableName + ")$"
             End If
 
-            Utils.PasteText(m_ActiveTextControl, ClopyText, False)
+            Utils.PasteText(m_ActiveTextControl, Placeholder, False)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
