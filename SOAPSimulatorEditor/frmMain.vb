@@ -7,7 +7,6 @@ Imports csapi = GalreVo
 Imports gui = ActiproSoftware.UIStudio
 Imports animation = ActiproSoftware.UIStudio.Animation
 Imports math = System.Math
-Imports xsd = RenbeTor
 Imports xmlpanel = FenroRo
 Imports ado = System.Data.SqlClient
 Imports web = Microsoft.Web.Services3
@@ -741,7 +740,7 @@ Partial Public Class frmMain
 
    Private M_URIChanging As Boolean
 
-   Private m_ResponseCriteria As xsd.ExpectedResponse
+   Private m_ResponseCriteria As RenbeTor.ExpectedResponse
 
    Private M_RuntimeVariables As xmlpanel.ResponseVariableCollection
 
