@@ -189,8 +189,6 @@ Public Class RuntimeServerPanel
 
     Private Sub BuildMessageProviders()
         ' this builds the transport
-        Dim DetailPage As TabPage, DetailPolicy() As TabPage, DetailXraysList() As ListBox
-        Dim Index As Integer = 0
         tabPolicyType.Visible = True
         ' Show the page of the server's transport
         tabPolicyType.SelectedTab = Choose(m_RuntimeServer.ListenerType + 1, PanelHTTP, PanelMQ, PanelJMS)

@@ -142,15 +142,6 @@ Imports SOAPSimulator.ShellTraceListener
     ''' servers are not started. Disabled and local-only servers are skipped.
     ''' </summary>
     Public Sub StartSimulation()
-        Dim i As Integer
-        Dim TestName As String
-        Dim intTimeoutSecs As Integer
-        Dim bGrpValue As Boolean
-        Dim Remaddr As Net.Sockets.SocketException
-        Dim ActiveTestCases As RenbeTor.WSDL.TestCaseCollection
-        Dim TestHash As TestCaseXMLCollection
-        Dim TestGroup As RenbeTor.WSDL.TestGroup
-        Dim Group As RenbeTor.WSDL.Group
         Dim ReplacementTable As VariableTable
         Dim RuntimeServer As RuntimeServer
 
