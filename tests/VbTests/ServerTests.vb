@@ -77,6 +77,9 @@ Public Class ServerTests
             Assert.Equal(500, Status)
             Assert.Contains("env:Fault", Body)
             Assert.StartsWith("application/soap+xml", CType1)
+            ' each exchange is recorded after its answer is sent
+            Dim Until As Date = Date.Now.AddSeconds(10)
+            Do While Processed.Count < 3 AndAlso Date.Now < Until : Threading.Thread.Sleep(50) : Loop
             Dim Stats As SimulationStatistics = Servers(0).Statistics
             Assert.Equal(2, Stats.NbrOfSucceedMessages)
             Assert.Equal(1, Stats.NbrOfFailedMessages)
@@ -127,6 +130,8 @@ Public Class ServerTests
                 ' then one request no rule matches, and a matched one again
                 Post(Server.ListenerPrefix, String.Format(QuoteRequest, "MSFT").Replace("urn:q", "urn:stockquote"), "text/xml", Status, ContentType)
                 Post(Server.ListenerPrefix, String.Format(QuoteRequest, "ABC").Replace("urn:q", "urn:stockquote"), "text/xml", Status, ContentType)
+                Dim Until As Date = Date.Now.AddSeconds(10)
+                Do While Server.Statistics.NbrOfSucceedMessages < 2 AndAlso Date.Now < Until : Threading.Thread.Sleep(50) : Loop
                 Window.UpdateStatistics()
                 Assert.Equal(2, Server.Statistics.NbrOfSucceedMessages)
                 Dim Panels As Control = CType(Member(Window, "PanelServers"), Control)
