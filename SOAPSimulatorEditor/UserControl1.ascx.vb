@@ -52,6 +52,7 @@ Partial Public Class XPathExpressionv2
         m_Initializing = True
         txXPath.Text = Variable.Name
         ShowCriteria(Variable, IL, ImageIndex)
+        btnDynamic.Visible = ShowDynamicSelector
         m_Initializing = False
     End Sub
 

@@ -304,6 +304,12 @@ Public Class ProjectClassTests
             Assert.Equal(1, Items.Items.Count)
             Assert.Equal("$fn:Global(Host)$", Items.Items(0).Text)
             Assert.Equal("acme.example", Items.Items(0).SubItems(1).Text)
+            ' Cancel puts back the stored state of the proxy and prefix boxes.
+            Ctl(Of CheckBox)(s, "cbProxy").Checked = True
+            Ctl(Of CheckBox)(s, "cbSOAPPrefixes").Checked = True
+            Click(s, "btnCancel_Click")
+            Assert.False(s.UseProxy)
+            Assert.False(s.SOAPBodyChildPrefix)
         End Using
     End Sub
 
@@ -479,6 +485,12 @@ Public Class ProjectClassTests
             p.ItemDeleteHandler(Ctl(Of Panel)(p, "PanelRules").Controls.OfType(Of XPathExpressionv2)().First())
             Assert.Equal(1, Rules.Count)
             Assert.StartsWith("Msg:There must be at least one XPath expression", w.Messages())
+            ' The rows show the dynamic selector's button only when the panel asks for it.
+            f.Show()
+            Assert.True(Ctl(Of Button)(Ctl(Of Panel)(p, "PanelRules").Controls.OfType(Of XPathExpressionv2)().First(), "btnDynamic").Visible)
+            p.ShowDynamicSelector = False
+            p.UpdateSource(Rules, "", BODY)
+            Assert.False(Ctl(Of Button)(Ctl(Of Panel)(p, "PanelRules").Controls.OfType(Of XPathExpressionv2)().First(), "btnDynamic").Visible)
             ' Dropping a file shows that file's document.
             Dim File As String = IO.Path.GetTempFileName()
             IO.File.WriteAllText(File, "<Order><Id>1</Id></Order>")
