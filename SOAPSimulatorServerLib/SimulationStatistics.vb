@@ -192,9 +192,9 @@ Imports SOAPSimulator.ShellTraceListener
 
     ''' <summary>
     ''' Holds the monitor on this object for the whole update, so concurrent callers cannot
-    ''' interleave increments. Exactly one of PassHits or FailHits grows per call. For example, a
-    ''' pass item with CriteriaClean 2 adds 1 to PassHits and 2 to CriteriaClean, while FailHits and
-    ''' CriteriaTriggered stay put.
+    ''' interleave increments. TotalHits and exactly one of PassHits or FailHits grow per call. For
+    ''' example, a pass item with CriteriaClean 2 adds 1 to TotalHits and PassHits and 2 to
+    ''' CriteriaClean, while FailHits and CriteriaTriggered stay put.
     ''' </summary>
     Public Sub UpdateStats(ByVal StatItem As TestCaseStatistics)
         ' Thread safe method to update the stats in real time
@@ -205,6 +205,7 @@ Imports SOAPSimulator.ShellTraceListener
         ' Update cumulative counters
         TransferErrors += StatItem.TransferErrors
 
+        TotalHits += 1
         ' Any HitType other than pass is counted as a failure, so other enum values land in
         ' FailHits and CriteriaTriggered.
         If StatItem.HitType = Compression.testCaseStatsItemHitType.pass Then
