@@ -134,9 +134,9 @@ Public Class MPItemEMS
         SaveValues(M_Item, False)
     End Sub
     ''' <summary>
-    ''' Copies the controls into Item in a fixed order. If one assignment throws, for example
-    ''' because a property's type rejects the text, the fields after it keep their old values and
-    ''' the exception is shown in a dialog.
+    ''' Copies the controls into Item in a fixed order. The expiry text is read with Val, so empty
+    ''' or non-numeric text saves 0. If one assignment throws, the fields after it keep their old
+    ''' values and the exception is shown in a dialog.
     ''' </summary>
     Public Sub SaveValues(ByRef Item As MessageProviderProperties, ByVal Initialize As Boolean)
         Try
@@ -154,7 +154,7 @@ Public Class MPItemEMS
                 Item.PropertiesEMS.EMSGetQueueName = txEmsGetQueueName.Text
                 Item.PropertiesEMS.EMSReadTimeout = txReadTimeout.Text
                 Item.PropertiesEMS.UseMsgExpiry = cxUseMsgExpiry.Checked
-                Item.PropertiesEMS.EMSMsgExpiry = txMsgExpiry.Text
+                Item.PropertiesEMS.EMSMsgExpiry = CInt(Val(txMsgExpiry.Text))
                 Item.PropertiesEMS.UseCorrelationID = cxUseCorrelationId.Checked
                 Item.PropertiesEMS.EMSMsgPersistence = cbPersistence.SelectedIndex
                 Item.PropertiesEMS.EMSMsgFormat = cbMsgFormat.SelectedIndex

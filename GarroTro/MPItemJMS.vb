@@ -162,10 +162,9 @@ Public Class MPItemJMS
                 Item.PropertiesJMS.JmsGetQueueName = txJmsGetQueueName.Text
                 Item.PropertiesJMS.JmsReadTimeout = txReadTimeout.Text
                 Item.PropertiesJMS.UseMsgExpiry = cxUseMsgExpiry.Checked
-                ' CInt turns "5000" into 5000. Empty or non-numeric text throws, and the Catch
-                ' shows a dialog. Fields assigned above keep their new values; the ones below are
-                ' not updated.
-                Item.PropertiesJMS.JmsMsgExpiry = CInt(txMsgExpiry.Text)
+                ' Val turns "5000" into 5000, and empty or non-numeric text into 0, so the
+                ' fields below are saved too.
+                Item.PropertiesJMS.JmsMsgExpiry = CInt(Val(txMsgExpiry.Text))
                 Item.PropertiesJMS.UseCorrelationID = cxUseCorrelationId.Checked
                 Item.PropertiesJMS.JmsMsgPersistence = cbPersistence.SelectedIndex()
                 Item.PropertiesJMS.JmsMsgFormat = cbMsgFormat.SelectedIndex()

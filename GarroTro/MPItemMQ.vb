@@ -140,7 +140,7 @@ Public Class MPItemMQ
                 Item.PropertiesMQ.MqUser = txMqUser.Text
                 Item.PropertiesMQ.MqPassword = txMqPassword.Text
                 Item.PropertiesMQ.MqReadTimeout = txReadTimeout.Text
-                Item.PropertiesMQ.MqMsgExpiry = txMsgExpiry.Text
+                Item.PropertiesMQ.MqMsgExpiry = CInt(Val(txMsgExpiry.Text))
                 Item.PropertiesMQ.UseMsgExpiry = cxUseMsgExpiry.Checked
                 Item.PropertiesMQ.MqMsgCCSID = txMsgCCSID.Text
                 Item.PropertiesMQ.UseMsgCCSID = cxUseCCSID.Checked

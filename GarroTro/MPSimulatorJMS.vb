@@ -172,7 +172,7 @@ Public Class MPSimulatorJMS
                 Item.PropertiesJMS.JmsPutQueueName = txJmsPutQueueName.Text
                 Item.PropertiesJMS.JmsGetQueueName = txJmsGetQueueName.Text
                 Item.PropertiesJMS.UseMsgExpiry = cxUseMsgExpiry.Checked
-                Item.PropertiesJMS.JmsMsgExpiry = txMsgExpiry.Text
+                Item.PropertiesJMS.JmsMsgExpiry = CInt(Val(txMsgExpiry.Text))
                 Item.PropertiesJMS.UseCorrelationID = cxUseCorrelationId.Checked
                 Item.PropertiesJMS.JmsMsgPersistence = cbPersistence.SelectedIndex
                 Item.PropertiesJMS.JmsMsgFormat = cbMsgFormat.SelectedIndex

@@ -158,7 +158,7 @@ Public Class MPSimulatorMQ
 
     ''' <summary>
     ''' Copies the controls into Item field by field. If CInt fails, for example on an empty or
-    ''' non-numeric expiry box, the dialog is shown and every field after it keeps its old value,
+    ''' non-numeric CCSID box, the dialog is shown and every field after it keeps its old value,
     ''' while the fields before it are already written.
     ''' </summary>
     Public Sub SaveValues(ByRef Item As MessageProviderProperties, ByVal Initialize As Boolean)
@@ -173,8 +173,9 @@ Public Class MPSimulatorMQ
                 Item.PropertiesMQ.MqGetQueueName = txMqGetQueueName.Text
                 Item.PropertiesMQ.MqUser = txMqUser.Text
                 Item.PropertiesMQ.MqPassword = txMqPassword.Text
-                ' CInt("5000") gives 5000. Decimal text is rounded rather than rejected.
-                Item.PropertiesMQ.MqMsgExpiry = CInt(txMsgExpiry.Text)
+                ' Val("5000") gives 5000, and empty or non-numeric text 0. Decimal text is
+                ' rounded rather than rejected.
+                Item.PropertiesMQ.MqMsgExpiry = CInt(Val(txMsgExpiry.Text))
                 Item.PropertiesMQ.UseMsgExpiry = cxUseMsgExpiry.Checked
                 Item.PropertiesMQ.UseCorrelationID = cxUseCorrelationId.Checked
                 Item.PropertiesMQ.MqMsgCCSID = CInt(txMsgCCSID.Text)
