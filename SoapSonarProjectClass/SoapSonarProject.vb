@@ -653,12 +653,15 @@ Imports System.Xml.Serialization
                 If .WSIIllegalSoapEnabled = True Then
                     Dependancy = Dependancy Or LorbeDor.WSI11.WSIProfile.SoapBinding
                 End If
+                .WSI.WSIDepandancyChain(Dependancy, WSIData)
 
                 WSIDependancy.AttachmentsHR = WSIData.AttachmentsHR
                 WSIDependancy.MessageHR = WSIData.MessageHR
                 If WSDLProject.WSDLXSD Is Nothing = False Then WSIDependancy.WSDLData = WSDLProject.WSDLXSD.XMLText
                 WSIDependancy.WSIDependancy = Dependancy
 
+                .WSI.GetStaticWSIDataDependancy(WSIDependancy)
+                .TestData.SetMember("WSI", .WSI)
             End If
 
             ' The log object is set last. A non-empty string returned by SetMember is taken as the
