@@ -352,10 +352,10 @@ Public Class SOAPSimulatorSettings
                 End If
             End If
 
-            ' This and SOAPBodyChildPrefix can only set their box, never clear it. A stored
-            ' "0" leaves the box as it already is, which on a fresh form is unchecked.
-            If Not Suite.GetValue("UseProxy") Is Null AndAlso Suite.GetValue("UseProxy") = "1" Then
-                cbProxy.Checked = True
+            ' This and SOAPBodyChildPrefix check their box for a stored "1" and clear it for any
+            ' other stored value.
+            If Not Suite.GetValue("UseProxy") Is Null Then
+                cbProxy.Checked = Suite.GetValue("UseProxy") = "1"
             End If
 
             If Not Suite.GetValue("Proxy") Is Null Then
@@ -377,8 +377,8 @@ Public Class SOAPSimulatorSettings
                 cbSOAPVersion.Text = "SOAP 1.1"
             End If
 
-            If Not Suite.GetValue("SOAPBodyChildPrefix") Is Null AndAlso Suite.GetValue("SOAPBodyChildPrefix") = "1" Then
-                cbSOAPPrefixes.Checked = True
+            If Not Suite.GetValue("SOAPBodyChildPrefix") Is Null Then
+                cbSOAPPrefixes.Checked = Suite.GetValue("SOAPBodyChildPrefix") = "1"
             End If
 
             If Not Suite.GetValue("LogDefault") Is Null Then
