@@ -41,8 +41,8 @@ Public Class GarroTroTests
         Return CType(Parent.Controls.Find(Name, True)(0), T)
     End Function
 
-    ''' <summary>Closes the next modal dialog (message box, input box), typing Answer into it first.</summary>
-    Private Shared Sub AnswerNextDialog(Optional ByVal Answer As String = Nothing)
+    ''' <summary>Closes the next modal dialog (message box, input box), typing Answer into it first; dispose the timer to stop waiting.</summary>
+    Private Shared Function AnswerNextDialog(Optional ByVal Answer As String = Nothing) As Timer
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
@@ -55,7 +55,8 @@ Public Class GarroTroTests
                                Next
                            End Sub
         t.Start()
-    End Sub
+        Return t
+    End Function
 
     ' M1
     <Fact> Public Sub GetInterfaceClassInstance_GivesDefaultForNone_AndLoadsTheMQPlugin()
@@ -283,12 +284,19 @@ Public Class GarroTroTests
 
     <Fact> Public Sub MPItemJMS_And_MPItemEMS_RoundTripTheirSettings_AndCopyTheirReference()
         Dim jms As New MessageProviderProperties With {.NameAlias = "Quotes", .ProviderType = MessageProviderProperties.MessageProviderPropertyType.JMS}
-        jms.PropertiesJMS.JmsPutQueueName = "q.in" : jms.PropertiesJMS.JmsFactoryType = MessageProviderPropertiesJMS.MPPropertiesJmsFactoryType.Topic
+        jms.PropertiesJMS.JmsPutQueueName = "q.in" : jms.PropertiesJMS.JmsFactoryType = MessageProviderPropertiesJMS.MPPropertiesJmsFactoryType.Topic : jms.PropertiesJMS.JmsMsgExpiry = 5000
         Dim jp As New MPItemJMS(jms, Nothing, Nothing, Nothing, 0)
         Assert.Equal("Topic", Ctl(Of ComboBox)(jp, "cbJmsFactoryType").Text)
         Ctl(Of TextBox)(jp, "txJmsGetQueueName").Text = "q.out"
         Ctl(Of ComboBox)(jp, "cbMsgFormat").SelectedIndex = 0
-        jp.SaveValues()
+        ' An empty expiry box saves no expiry and does not stop the fields after it.
+        Ctl(Of TextBox)(jp, "txMsgExpiry").Text = ""
+        Ctl(Of TextBox)(jp, "txDebugFile").Text = "jms.log"
+        Using AnswerNextDialog()
+            jp.SaveValues()
+        End Using
+        Assert.Equal(0, jms.PropertiesJMS.JmsMsgExpiry)
+        Assert.Equal("jms.log", jms.PropertiesJMS.JmsDebugFile)
         Assert.Equal("q.out", jms.PropertiesJMS.JmsGetQueueName)
         Assert.Equal(MessageProviderPropertiesJMS.MPPropertiesJmsMsgFormat.Map, jms.PropertiesJMS.JmsMsgFormat)
         Assert.Equal("Quotes", jms.PropertiesJMS.NameAlias)

@@ -400,11 +400,13 @@ Public Class ServerTests
         Assert.Equal(1, Server.NbrOfFailedMessages)
         Assert.Equal(2, Server.CriteriaClean)
         Assert.Equal(1, Server.TransferErrors)
+        Assert.Equal(2, Server.TotalHits)
         Assert.Equal(2, Stats.TotalMessages)
         Assert.Same(Server, Stats.GetStatObject("h", "80", "/s"))
         Assert.Same(Client, Stats.GetClientStatObject("h"))
         Server.Reset()
         Assert.Equal(0, Server.PassHits)
+        Assert.Equal(0, Server.TotalHits)
     End Sub
 
     <Fact>
